@@ -1,0 +1,527 @@
+Imports System.IO
+Imports System.Math
+Imports System.Net
+Imports Microsoft.Reporting.WinForms
+
+Imports NationalInstruments.UI
+Imports NationalInstruments.UI.WindowsForms
+
+Partial Public Class Main_Frm
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Builds the peak-velocity report from the dvMaxVel rows, the dvMaxV summary grid and the
+    ''' header in rData, then shows it in ReportView_Frm.
+    ''' </summary>
+    Private Sub PrintData_MaxVelocity(ByVal rData As stEventHead)
+
+        Dim bConvert As Boolean
+
+        ' vecsum and vptime are replaced by the ConvertData results only when it returns True;
+        ' otherwise rData keeps its own values.
+        bConvert = ConvertData(Select_title)
+
+        If bConvert Then
+
+            rData.Result.vecsum = dConvertVecSum
+            rData.Result.vptime = dConvertTime
+
+
+        End If
+
+        ' Column 6 is overwritten in the grid itself, so the zeros stay in dvMaxVel after the
+        ' report closes. The grid must have at least seven columns.
+        For i As Integer = 0 To dvMaxVel.Rows.Count - 1
+            If SoundEnable = False Then
+                dvMaxVel.Rows(i).Cells(6).Value = "0"
+            End If
+        Next
+
+        Dim resultSet As New DataSet()
+        Dim resultTable As DataTable = GetDataTableFromDGV(dvMaxVel)
+
+        Me.Cursor = Cursors.WaitCursor
+
+        resultSet.Tables.Add(resultTable)
+        ' This name must match the ReportDataSource name below and the dataset name inside both
+        ' rdlc files.
+        resultSet.Tables(0).TableName = "ResultData"
+
+        Dim resultView As DataView = resultSet.Tables(0).DefaultView
+
+
+        Debug.Print(grpMaxV_Z.Plots(0).GetXData(0))
+
+        ' Both report layouts load the graph images by these fixed paths, so the folder must
+        ' exist. The sound layout also needs graph5.png.
+        If SoundEnable = True Then
+            ReportView_Frm.rvMain.LocalReport.ReportEmbeddedResource = "WaveCall.rptMaxVelocity.rdlc"
+            ' The graph is rendered at 3500/1.7 by 1050/1.7, truncated to 2058 x 617 pixels.
+            GRAPH_BMP_SAVE("c:\wavecall\graph2.png", grpMaxV_Z, New Point(3500, 1050))
+            GRAPH_BMP_SAVE("c:\wavecall\graph3.png", grpMaxV_Y, New Point(3500, 1050))
+            GRAPH_BMP_SAVE("c:\wavecall\graph4.png", grpMaxV_X, New Point(3500, 1050))
+            GRAPH_BMP_SAVE("c:\wavecall\graph5.png", grpMaxV_Mic, New Point(3500, 1050))
+        Else
+            ReportView_Frm.rvMain.LocalReport.ReportEmbeddedResource = "WaveCall.rptMaxVelocity_NoneSound.rdlc"
+            GRAPH_BMP_SAVE("c:\wavecall\graph2.png", grpMaxV_Z, New Point(3500, 1050))
+            GRAPH_BMP_SAVE("c:\wavecall\graph3.png", grpMaxV_Y, New Point(3500, 1050))
+            GRAPH_BMP_SAVE("c:\wavecall\graph4.png", grpMaxV_X, New Point(3500, 1050))
+        End If
+
+
+        ' Clear comes before Add because ReportView_Frm is reused, and repeated prints would
+        ' otherwise add more sources.
+        ReportView_Frm.rvMain.LocalReport.DataSources.Clear()
+        ReportView_Frm.rvMain.LocalReport.DataSources.Add(New ReportDataSource("ResultData", resultView))
+
+        ' Every name added here must be declared as a parameter in the chosen rdlc, or
+        ' SetParameters throws.
+        Dim _rp As New List(Of ReportParameter)
+
+
+        _rp.Add(New ReportParameter("ProductVer", "WAVE ONRe V 1.5"))
+        _rp.Add(New ReportParameter("SoftwareVer", "1.5"))
+
+        _rp.Add(New ReportParameter("LoggerID", EnDecord_Module.fromIP(rData.parameter.ip)))
+        _rp.Add(New ReportParameter("ProductSN", CStr(rData.ProductNo)))
+        _rp.Add(New ReportParameter("CalibrationDate", rData.CalibrationDate))
+
+        _rp.Add(New ReportParameter("Project", rData.parameter.project))
+        _rp.Add(New ReportParameter("UserName", rData.parameter.user))
+        _rp.Add(New ReportParameter("Company", rData.parameter.company))
+        _rp.Add(New ReportParameter("Location", rData.parameter.location))
+
+        _rp.Add(New ReportParameter("DateTime", EnDecord_Module.fromEventTIme(rData.Result.EventTime, True, True, True)))
+        _rp.Add(New ReportParameter("Measuring", EnDecord_Module.fromMeasureMode(rData.parameter.measmode)))
+        _rp.Add(New ReportParameter("RecordTime", EnDecord_Module.fromREC(rData.Result.rec)))
+        _rp.Add(New ReportParameter("SamplingRate", EnDecord_Module.fromSampling(rData.parameter.sampling)))
+        _rp.Add(New ReportParameter("TimeInterval", EnDecord_Module.fromTi(rData.parameter.ti)))
+
+        _rp.Add(New ReportParameter("TrigLevel", CStr(Round(rData.parameter.geotrig, RoundPoint))))
+        _rp.Add(New ReportParameter("BatteryLevel", CStr(rData.battery)))
+        ' In dvMaxV, row 0 holds the maxima and row 1 their times. Columns 0 to 4 are vertical,
+        ' longitudinal, transverse, sound and vector. An empty cell makes Value.ToString throw.
+        _rp.Add(New ReportParameter("Vert_Max", dvMaxV.Rows(0).Cells(0).Value.ToString))
+        _rp.Add(New ReportParameter("Vert_MaxTime", dvMaxV.Rows(1).Cells(0).Value.ToString))
+        _rp.Add(New ReportParameter("Long_Max", dvMaxV.Rows(0).Cells(1).Value.ToString))
+        _rp.Add(New ReportParameter("Long_MaxTime", dvMaxV.Rows(1).Cells(1).Value.ToString))
+        _rp.Add(New ReportParameter("Trans_Max", dvMaxV.Rows(0).Cells(2).Value.ToString))
+        _rp.Add(New ReportParameter("Trans_MaxTime", dvMaxV.Rows(1).Cells(2).Value.ToString))
+        _rp.Add(New ReportParameter("Sound_Max", dvMaxV.Rows(0).Cells(3).Value.ToString))
+        _rp.Add(New ReportParameter("Sound_MaxTime", dvMaxV.Rows(1).Cells(3).Value.ToString))
+        _rp.Add(New ReportParameter("VectorData", dvMaxV.Rows(0).Cells(4).Value.ToString))
+        _rp.Add(New ReportParameter("Vector_Time", dvMaxV.Rows(1).Cells(4).Value.ToString))
+
+
+        ' A Nothing MaxVectorFile also compares equal to "" in VB, so it takes the zero branch
+        ' too.
+        If MaxVectorFile <> "" Then
+
+            Dim rMaxData As stEventHead = ReadFile(MaxVectorFile, True)
+
+            Dim Acc_X() As Double
+            Dim Acc_Y() As Double
+            Dim Acc_Z() As Double
+
+            Dim Vel_X() As Double
+            Dim Vel_Y() As Double
+            Dim Vel_Z() As Double
+
+            Dim Disp_X() As Double
+            Dim Disp_Y() As Double
+            Dim Disp_Z() As Double
+
+            ' Val reads the leading number of the fromREC text and gives 0 if there is none. Max
+            ' throws on an empty array, so the file must contain samples.
+            If fromMeasureMode(rMaxData.parameter.measmode) <> "HISTOGRAM" Then
+                Acc_X = Differential(rMaxData.RawData.Geo_X, Val(fromREC(rMaxData.Result.rec)))
+                Disp_X = Intergrate(rMaxData.RawData.Geo_X, Val(fromREC(rMaxData.Result.rec)))
+
+                Acc_Y = Differential(rMaxData.RawData.Geo_Y, Val(fromREC(rMaxData.Result.rec)))
+                Disp_Y = Intergrate(rMaxData.RawData.Geo_Y, Val(fromREC(rMaxData.Result.rec)))
+
+                Acc_Z = Differential(rMaxData.RawData.Geo_Z, Val(fromREC(rMaxData.Result.rec)))
+                Disp_Z = Intergrate(rMaxData.RawData.Geo_Z, Val(fromREC(rMaxData.Result.rec)))
+
+                _rp.Add(New ReportParameter("Disp_Z", "Z: " & CStr(Round(Disp_Z.Max, RoundPoint))))
+                _rp.Add(New ReportParameter("Disp_Y", "Y: " & CStr(Round(Disp_Y.Max, RoundPoint))))
+                _rp.Add(New ReportParameter("Disp_X", "X: " & CStr(Round(Disp_X.Max, RoundPoint))))
+            Else
+                Acc_X = Differential(rMaxData.RawData.Histo_X, Val(fromREC(rMaxData.Result.rec)))
+                Vel_X = Intergrate(rMaxData.RawData.Histo_X, Val(fromREC(rMaxData.Result.rec)))
+
+                Acc_Y = Differential(rMaxData.RawData.Histo_Y, Val(fromREC(rMaxData.Result.rec)))
+                Vel_Y = Intergrate(rMaxData.RawData.Histo_Y, Val(fromREC(rMaxData.Result.rec)))
+
+                Acc_Z = Differential(rMaxData.RawData.Histo_Z, Val(fromREC(rMaxData.Result.rec)))
+                Vel_Z = Intergrate(rMaxData.RawData.Histo_Z, Val(fromREC(rMaxData.Result.rec)))
+
+                ' In histogram mode the Disp_ parameters carry the integrated histogram values.
+                _rp.Add(New ReportParameter("Disp_Z", "Z: " & CStr(Round(Vel_Z.Max, RoundPoint))))
+                _rp.Add(New ReportParameter("Disp_Y", "Y: " & CStr(Round(Vel_Y.Max, RoundPoint))))
+                _rp.Add(New ReportParameter("Disp_X", "X: " & CStr(Round(Vel_X.Max, RoundPoint))))
+            End If
+
+
+        Else
+            _rp.Add(New ReportParameter("Disp_Z", "Z: 0"))
+            _rp.Add(New ReportParameter("Disp_Y", "Y: 0"))
+            _rp.Add(New ReportParameter("Disp_X", "X: 0"))
+        End If
+
+        ' Any other printer_option2 value adds no SoundTitle parameter.
+        Select Case rData.parameter.printer_option2
+            Case "00"
+                _rp.Add(New ReportParameter("SoundTitle", "Sound (dB A)"))
+            Case "01"
+                _rp.Add(New ReportParameter("SoundTitle", "Sound (dB C)"))
+            Case "02"
+                _rp.Add(New ReportParameter("SoundTitle", "Sound (dB A)"))
+
+        End Select
+
+        ' This must be set before the report renders, or the PNG files saved above are not loaded.
+        ReportView_Frm.rvMain.LocalReport.EnableExternalImages = True
+
+        ReportView_Frm.rvMain.LocalReport.SetParameters(_rp)
+        ReportView_Frm.rvMain.AutoSize = True
+        ReportView_Frm.Show()
+        ReportView_Frm.rvMain.RefreshReport()
+    End Sub
+    ''' <summary>
+    ''' Temporarily enlarges the graph and its axis captions, writes it to FileName as PNG, then
+    ''' restores the size. Any error jumps to the end and is not reported to the caller.
+    ''' </summary>
+    Public Overridable Overloads Sub GRAPH_BMP_SAVE(ByVal FileName As String, _
+                                        ByRef GRAPHNAME As NationalInstruments.UI.WindowsForms.ScatterGraph, _
+                                        ByVal GSize As System.Drawing.Point)
+
+        On Error GoTo IMGSAVE_ERR
+        Dim GIMG As Image
+
+        ' Holds the on-screen size so it can be restored after the export.
+        Dim myRect As System.Drawing.Rectangle
+
+        GIMG = New Bitmap(GRAPHNAME.Width, GRAPHNAME.Height)
+        myRect = New System.Drawing.Rectangle
+        myRect.X = 0
+        myRect.Y = 0
+        myRect.Width = GRAPHNAME.Width
+        myRect.Height = GRAPHNAME.Height
+
+
+        ' BeginUpdate suspends redrawing while the graph is resized only for the file output.
+        GRAPHNAME.BeginUpdate()
+        GRAPHNAME.Width = Fix(GSize.X / 1.7)
+        GRAPHNAME.Height = Fix(GSize.Y / 1.7)
+
+
+        ' This minimum width is not set back after the export.
+        GRAPHNAME.YAxes(0).MinimumWidth = 70
+
+        Dim myFont As System.Drawing.Font
+        myFont = GRAPHNAME.YAxes(0).CaptionFont
+        GRAPHNAME.YAxes(0).CaptionFont = New Font(myFont.FontFamily, 18, myFont.Style, GraphicsUnit.Point)
+        GRAPHNAME.XAxes(0).CaptionFont = New Font(myFont.FontFamily, 18, myFont.Style, GraphicsUnit.Point)
+
+        GRAPHNAME.ToFile(FileName, NationalInstruments.UI.ImageType.Png)
+
+        ' Captions are set back to 9 point whatever size they had before the call.
+        GRAPHNAME.YAxes(0).CaptionFont = New Font(myFont.FontFamily, 9, myFont.Style, GraphicsUnit.Point)
+        GRAPHNAME.XAxes(0).CaptionFont = New Font(myFont.FontFamily, 9, myFont.Style, GraphicsUnit.Point)
+
+        GRAPHNAME.Width = myRect.Width
+        GRAPHNAME.Height = myRect.Height
+
+        GRAPHNAME.EndUpdate()
+
+        GRAPHNAME.Update()
+        GRAPHNAME.Refresh()
+
+IMGSAVE_ERR:
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Same export for a legend, scaling the legend font instead of the axis captions.
+    ''' </summary>
+    Public Overridable Overloads Sub GRAPH_BMP_SAVE(ByVal FileName As String, _
+                                    ByRef GRAPHNAME As NationalInstruments.UI.WindowsForms.Legend, _
+                                    ByVal GSize As System.Drawing.Point)
+
+        On Error GoTo IMGSAVE_ERR
+        Dim GIMG As Image
+
+        Dim myRect As System.Drawing.Rectangle
+
+        GIMG = New Bitmap(GRAPHNAME.Width, GRAPHNAME.Height)
+        myRect = New System.Drawing.Rectangle
+        myRect.X = 0
+        myRect.Y = 0
+        myRect.Width = GRAPHNAME.Width
+        myRect.Height = GRAPHNAME.Height
+
+        GRAPHNAME.BeginUpdate()
+        GRAPHNAME.Width = Fix(GSize.X / 1.7)
+        GRAPHNAME.Height = Fix(GSize.Y / 1.7)
+
+        Dim myFont As System.Drawing.Font
+        myFont = GRAPHNAME.Font
+        GRAPHNAME.Font = New Font(myFont.FontFamily, 18, myFont.Style, GraphicsUnit.Point)
+
+
+        GRAPHNAME.ToFile(FileName, NationalInstruments.UI.ImageType.Png)
+        GRAPHNAME.Font = New Font(myFont.FontFamily, 9, myFont.Style, GraphicsUnit.Point)
+
+        GRAPHNAME.Width = myRect.Width
+        GRAPHNAME.Height = myRect.Height
+        GRAPHNAME.EndUpdate()
+        GRAPHNAME.Refresh()
+
+
+        GRAPHNAME.EndUpdate()
+
+IMGSAVE_ERR:
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+
+        Dim ftpserver As DirectoryInfo
+
+
+        Try
+
+            ftpserver = New DirectoryInfo("ftp://172.30.1.202/realtime/")
+
+            Debug.Print(FileLen("c:\smartcall\data.txt"))
+        Catch ex As Exception
+            Debug.Print(ex.Message)
+        End Try
+
+        Dim nc As New System.Net.WebClient
+
+        nc.Credentials = New NetworkCredential(SystemConfig.ID, SystemConfig.PASS)
+
+    End Sub
+
+
+    Private Sub ToolStripStatusLabel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripStatusLabel1.Click
+        If RealTimeFlag Then
+
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Polls once at once. Later polls run from RealTime_Timer when Realtime_Interval seconds have
+    ''' passed.
+    ''' </summary>
+    Private Sub StartToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartToolStripMenuItem.Click
+
+
+        RealTimeFlag = True
+        ToolStripStatusLabel1.BackColor = Color.LightGreen
+        RealTIme_StartTIme = Now
+        CheckFTP()
+
+        RealTime_Timer.Enabled = True
+    End Sub
+
+    Private Sub StopToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopToolStripMenuItem.Click
+        RealTimeFlag = False
+        ToolStripStatusLabel1.BackColor = Color.Orange
+        RealTime_Timer.Enabled = False
+    End Sub
+
+    Private Sub SetupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetupToolStripMenuItem.Click
+        RealTimeDownload.Show()
+    End Sub
+
+    Private Sub RealTime_Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RealTime_Timer.Tick
+        ' DateDiff counts whole seconds, so the real period is the interval rounded up to the next
+        ' timer tick.
+        If DateDiff(DateInterval.Second, RealTIme_StartTIme, Now) >= Realtime_Interval Then
+            ' The start time is reset before CheckFTP runs. A tick during its DoEvents calls
+            ' therefore does not poll again until the interval passes again.
+            RealTIme_StartTIme = Now
+            CheckFTP()
+        End If
+
+
+    End Sub
+    ''' <summary>
+    ''' Takes the second-to-last entry of the "usbdisk" listing as the folder, then that folder's
+    ''' second-to-last entry as the newest file. With fewer than two entries the index is -1, the
+    ''' empty Catch swallows the error, and nothing happens.
+    ''' </summary>
+    Private Sub CheckFTP()
+        Dim sRoot As String = ""
+        Dim sFolder As String
+        Dim sContent As String
+
+        INIControl.GetINI("SAVE", "PATH", sRoot)
+
+        'ファイルリストの取得
+
+        Dim FileList As New List(Of String)
+
+        Try
+            FileList.AddRange(GetList("usbdisk"))
+            System.Windows.Forms.Application.DoEvents()
+            Debug.Print(FileList.Count)
+
+            sFolder = FileList.Item(FileList.Count - 2)
+            FileList.Clear()
+            FileList.AddRange(GetList(sFolder))
+            System.Windows.Forms.Application.DoEvents()
+
+            sContent = FileList.Item(FileList.Count - 2)
+
+            ToolStripStatusLabel1.Text = "RealData:/" & sContent & " [" & Now & "]"
+
+            ' RealTime_LastFile is updated before the download, so the same name is not fetched
+            ' again even if Download_FTP throws.
+            If RealTime_LastFile <> sContent Then
+                ToolStripStatusLabel1.Text = "RealData:/" & sContent & " [" & "NEW" & "]"
+
+                RealTime_LastFile = sContent
+
+                Debug.Print(sContent)
+
+                ' sContent is expected as "folder/file". A name that is not .txt is still marked
+                ' as seen and still triggers RefreshDir.
+                If sContent.ToString.EndsWith(".txt") Then
+                    Dim Str() As String = sContent.Split("/")
+                    Download_FTP(Str(0), sRoot, Str(1))
+
+                End If
+                System.Windows.Forms.Application.DoEvents()
+
+                Call RefreshDir()
+
+            End If
+
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+
+        StartRealData()
+
+    End Sub
+
+    ''' <summary>
+    ''' Live capture runs in steps: send the connection command, wait in ReadTimer for
+    ''' ReturnInfo.ReadFlag, write the header and send the request, then poll with Request_Timer.
+    ''' </summary>
+    Private Sub StartRealData()
+
+        Dim saveFileDialog1 As New SaveFileDialog()
+
+        If saveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            Return
+        End If
+
+        ToolStripStatusLabel1.BackColor = Color.LightGreen
+        RealSaveFileName = saveFileDialog1.FileName.ToString
+        DownloadCount = 0
+        ' The flag is cleared before the connection command, so only a flag set after it starts
+        ' the request step.
+        ReturnInfo.ReadFlag = False
+        LanControl.COMMAND_REAL_CONNECTION()
+        ReadTimer.Enabled = True
+
+
+        grpRTG_Z.ClearData()
+        grpRTG_Y.ClearData()
+        grpRTG_X.ClearData()
+        grpRTG_S.ClearData()
+        RTCount = 0
+        ' Limits each live plot to 100000 retained points.
+        grpRTG_X.Plots(0).HistoryCapacity = 100000
+        grpRTG_Y.Plots(0).HistoryCapacity = 100000
+        grpRTG_Z.Plots(0).HistoryCapacity = 100000
+        grpRTG_S.Plots(0).HistoryCapacity = 100000
+
+        TabControl1.SelectedIndex = 4
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Downloads the first entry of the "realtime" listing on every tick. It does not compare with
+    ''' the previous name, so an unchanged file is fetched again. An empty listing ends in the
+    ''' Catch.
+    ''' </summary>
+    Private Sub CheckRealFTP()
+        Dim sRoot As String = ""
+        Dim sContent As String
+
+        INIControl.GetINI("SAVE", "PATH", sRoot)
+
+        'ファイルリストの取得
+
+        Dim FileList As New List(Of String)
+
+        Try
+            FileList.AddRange(GetList("realtime"))
+            System.Windows.Forms.Application.DoEvents()
+            Debug.Print(FileList.Count)
+            System.Windows.Forms.Application.DoEvents()
+
+            sContent = FileList.Item(0)
+
+            ToolStripStatusLabel1.Text = "RealData:/" & sContent & " [" & Now & "]"
+
+            ToolStripStatusLabel1.Text = "RealData:/" & sContent & " [" & "NEW" & "]"
+
+            RealTime_LastFile = sContent
+
+            Debug.Print(sContent)
+
+            If sContent.ToString.EndsWith(".txt") Then
+                Dim Str() As String = sContent.Split("/")
+                RealDownload_FTP(Str(0), sRoot, Str(1))
+                WriteFile(sRoot & "\" & Str(0) & Str(1))
+            End If
+            System.Windows.Forms.Application.DoEvents()
+
+        Catch ex As Exception
+            Debug.Print("Nothing")
+        End Try
+
+    End Sub
+
+    Private Sub StartToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartToolStripMenuItem1.Click
+        StartRealData()
+    End Sub
+
+    Private Sub Request_Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Request_Timer.Tick
+
+        CheckRealFTP()
+
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Request_Timer.Enabled = False
+        LanControl.COMMAND_REAL_CLOSE()
+    End Sub
+
+    ''' <summary>
+    ''' ReadTimer turns itself off after the first flag, so the header file and the request are sent
+    ''' once for each start.
+    ''' </summary>
+    Private Sub ReadTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadTimer.Tick
+        If ReturnInfo.ReadFlag Then
+            ReturnInfo.ReadFlag = False
+            MakeHeadFile("DATA.TXT")
+            LanControl.COMMAND_REAL_REQUEST()
+            Request_Timer.Enabled = True
+            ReadTimer.Enabled = False
+        End If
+    End Sub
+End Class
