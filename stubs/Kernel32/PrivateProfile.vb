@@ -24,7 +24,7 @@ Public Module PrivateProfile
         Dim sectionEnd As Integer
         Dim index As Integer = FindKey(lines, lpApplicationName, lpKeyName, sectionEnd)
         If index >= 0 Then
-            lines(index) = lpKeyName & "=" & lpString
+            lines(index) = lines(index).Substring(0, lines(index).IndexOf("="c) + 1) & lpString
         ElseIf sectionEnd >= 0 Then
             lines.Insert(sectionEnd, lpKeyName & "=" & lpString)
         Else
