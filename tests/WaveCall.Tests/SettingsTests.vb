@@ -1,3 +1,4 @@
+<Collection("INIControl")>
 Public Class SettingsTests
 
     <Fact>
