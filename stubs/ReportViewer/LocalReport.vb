@@ -57,17 +57,20 @@ Public Class LocalReport
     End Function
 
     Private Function Item(ByVal x As XElement) As Control
-        Dim c As Control = New Label With {.Text = Text(x, Nothing)}
-        If x.Name.LocalName = "Image" Then
-            ' External images only; the source is a path such as c:\wavecall\graph1.png, "file://" allowed.
-            Dim path As String = Text(x, Nothing).Replace("file://", "")
-            c = New PictureBox With {.SizeMode = PictureBoxSizeMode.Zoom}
-            If EnableExternalImages AndAlso Kid(x, "Source").Value = "External" AndAlso File.Exists(path) Then
-                CType(c, PictureBox).Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(path)))
-            End If
-        ElseIf x.Name.LocalName = "Tablix" Then
-            c = Table(x)
-        End If
+        Dim c As Control
+        Select Case x.Name.LocalName
+            Case "Textbox"
+                c = New Label With {.Text = Text(x, Nothing), .UseMnemonic = False}
+            Case "Image"
+                ' External images only; the source is a path such as c:\wavecall\graph1.png, "file://" allowed.
+                Dim path As String = Text(x, Nothing).Replace("file://", "")
+                c = New PictureBox With {.SizeMode = PictureBoxSizeMode.Zoom}
+                If EnableExternalImages AndAlso Kid(x, "Source").Value = "External" AndAlso File.Exists(path) Then
+                    CType(c, PictureBox).Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(path)))
+                End If
+            Case Else
+                c = Table(x)
+        End Select
         c.SetBounds(Cm(x, "Left"), Cm(x, "Top"), Cm(x, "Width"), If(TypeOf c Is DataGridView, c.Height, Cm(x, "Height")))
         Return c
     End Function
