@@ -30,9 +30,6 @@ Public Class DataLogger_Frm
     Private Sub AddList(ByVal lstData As List(Of String))
         lstDir.Items.Clear()
         lstDir.Items.Add("[ROOT]")
-        ' Drops the final entry from the listing. An empty list makes Last throw, and Remove
-        ' deletes the first entry equal to that value.
-        lstData.Remove(lstData.Last)
         lstDir.Items.AddRange(lstData.ToArray)
     End Sub
 

@@ -371,12 +371,12 @@ IMGSAVE_ERR:
             System.Windows.Forms.Application.DoEvents()
             Debug.Print(FileList.Count)
 
-            sFolder = FileList.Item(FileList.Count - 2)
+            sFolder = FileList.Item(FileList.Count - 1)
             FileList.Clear()
             FileList.AddRange(GetList(sFolder))
             System.Windows.Forms.Application.DoEvents()
 
-            sContent = FileList.Item(FileList.Count - 2)
+            sContent = FileList.Item(FileList.Count - 1)
 
             ToolStripStatusLabel1.Text = "RealData:/" & sContent & " [" & Now & "]"
 
