@@ -58,11 +58,17 @@ Namespace Global.NationalInstruments.Analysis.Dsp
                     size *= 2
                 End While
             Else
+                Dim cosTable(n - 1) As Double, sinTable(n - 1) As Double
+                For i As Integer = 0 To n - 1
+                    cosTable(i) = System.Math.Cos(2 * System.Math.PI * i / n) : sinTable(i) = -System.Math.Sin(2 * System.Math.PI * i / n)
+                Next
                 For k As Integer = 0 To n - 1
+                    Dim index As Integer = 0 ' (k * i) Mod n
                     For i As Integer = 0 To n - 1
-                        Dim angle As Double = -2 * System.Math.PI * ((CLng(k) * i) Mod n) / n
-                        result(k).Re += data(i) * System.Math.Cos(angle)
-                        result(k).Im += data(i) * System.Math.Sin(angle)
+                        result(k).Re += data(i) * cosTable(index)
+                        result(k).Im += data(i) * sinTable(index)
+                        index += k
+                        If index >= n Then index -= n
                     Next
                 Next
             End If

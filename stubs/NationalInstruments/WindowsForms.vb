@@ -134,7 +134,7 @@ Namespace Global.NationalInstruments.UI.WindowsForms
         End Function
 
         ''' <summary>Major tick values: powers of ten on a log axis, else Interval or a round step.</summary>
-        Private Shared Function Ticks(axis As Axis, span As Double(), pixels As Single) As List(Of Double)
+        Private Shared Function Ticks(axis As Axis, span As Double(), pixels As Single, spacing As Single) As List(Of Double)
             Dim result As New List(Of Double)
             If axis.ScaleType = ScaleType.Logarithmic Then
                 For k As Integer = CInt(Math.Ceiling(span(0) - 0.000001)) To CInt(Math.Floor(span(1) + 0.000001))
@@ -144,7 +144,7 @@ Namespace Global.NationalInstruments.UI.WindowsForms
             End If
             Dim stepSize As Double = axis.MajorDivisions.Interval
             If axis.AutoSpacing OrElse stepSize <= 0 Then
-                Dim raw As Double = (span(1) - span(0)) / Math.Max(2, pixels / 80)
+                Dim raw As Double = (span(1) - span(0)) / Math.Max(2, pixels / spacing)
                 Dim p As Double = 10 ^ Math.Floor(Math.Log10(raw))
                 stepSize = If(raw <= p, p, If(raw <= 2 * p, 2 * p, If(raw <= 5 * p, 5 * p, 10 * p)))
             End If
@@ -167,7 +167,9 @@ Namespace Global.NationalInstruments.UI.WindowsForms
             If XAxes.Count = 0 OrElse YAxes.Count = 0 Then Return
             Dim xa As XAxis = XAxes(0), ya As YAxis = YAxes(0)
             Dim xs As Double() = Span(xa, True), ys As Double() = Span(ya, False)
-            Dim yTicks = Ticks(ya, ys, Height), xTicks = Ticks(xa, xs, Width)
+            ' Room between X labels: the width of the label at the left end (a date label is wide).
+            Dim xSpacing As Single = Math.Max(80, g.MeasureString(Label(xa, xs(0)), xa.MajorDivisions.LabelFont).Width + 20)
+            Dim yTicks = Ticks(ya, ys, Height, 50), xTicks = Ticks(xa, xs, Width, xSpacing)
             Dim yLabels = yTicks.Concat(ya.CustomDivisions.Select(Function(d) d.Value))
             Dim labelWidth As Single = 0
             For Each v In yLabels
