@@ -524,4 +524,54 @@ IMGSAVE_ERR:
             ReadTimer.Enabled = False
         End If
     End Sub
+    ''' <summary>
+    ''' Writes the logger info ReturnInfo holds as label,value lines into FileName beside
+    ''' RealSaveFileName: the header of a real-time capture.
+    ''' </summary>
+    Private Sub MakeHeadFile(ByVal FileName As String)
+        Dim text_out As New StreamWriter(Path.Combine(Path.GetDirectoryName(RealSaveFileName), FileName), False, System.Text.Encoding.UTF8)
+        text_out.WriteLine("Date/Time," & ReturnInfo.dTime)
+        text_out.WriteLine("Battery," & ReturnInfo.Battery)
+        text_out.WriteLine("Project," & ReturnInfo.ProjectName)
+        text_out.WriteLine("Company," & ReturnInfo.CompanyName)
+        text_out.WriteLine("User Name," & ReturnInfo.UserName)
+        text_out.WriteLine("Location," & ReturnInfo.Location)
+        text_out.WriteLine("USB Size," & ReturnInfo.USBSize)
+        text_out.WriteLine("Used USB," & ReturnInfo.UsedUSB)
+        text_out.WriteLine("USB Events," & ReturnInfo.USBEventCount)
+        text_out.WriteLine("Record Time," & ReturnInfo.RecordTime)
+        text_out.WriteLine("Method," & ReturnInfo.MeasureMode)
+        text_out.WriteLine("Unit," & ReturnInfo.Unit)
+        text_out.WriteLine("Geo Trigger," & ReturnInfo.GeoTrigger)
+        text_out.WriteLine("Eco Trigger," & ReturnInfo.EcoTrigger)
+        text_out.WriteLine("Mic Trigger," & ReturnInfo.MicTrigger)
+        text_out.WriteLine("Time Interval," & ReturnInfo.Ti)
+        text_out.WriteLine("Sampling," & ReturnInfo.Sampling)
+        text_out.WriteLine("IP," & ReturnInfo.IP)
+        text_out.WriteLine("Port," & ReturnInfo.Port)
+        text_out.WriteLine("Self Test X," & ReturnInfo.SelfX)
+        text_out.WriteLine("Self Test Y," & ReturnInfo.SelfY)
+        text_out.WriteLine("Self Test Z," & ReturnInfo.SelfZ)
+        text_out.WriteLine("Self Test Mic," & ReturnInfo.SelfMic)
+        text_out.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Appends the lines of one downloaded real-time chunk (time,Z,Y,X,mic) to RealSaveFileName
+    ''' and plots each sample on the Real Time (GEO) graphs, time on X.
+    ''' </summary>
+    Private Sub WriteFile(ByVal FileName As String)
+        Dim text_out As New StreamWriter(RealSaveFileName, True, System.Text.Encoding.UTF8)
+        For Each txt As String In File.ReadAllLines(FileName)
+            Dim Str() As String = txt.Split(","c)
+            text_out.WriteLine(txt)
+            grpRTG_Z.Plots(0).PlotXYAppend(Val(Str(0)), Val(Str(1)))
+            grpRTG_Y.Plots(0).PlotXYAppend(Val(Str(0)), Val(Str(2)))
+            grpRTG_X.Plots(0).PlotXYAppend(Val(Str(0)), Val(Str(3)))
+            grpRTG_S.Plots(0).PlotXYAppend(Val(Str(0)), Val(Str(4)))
+            RTCount += 1
+        Next
+        text_out.Close()
+        DownloadCount += 1
+    End Sub
 End Class

@@ -2,7 +2,7 @@ Partial Public Class Main_Frm
     Inherits System.Windows.Forms.Form
 
     Public LanControl As New LAN_Module
-    Public MaxVelocity As New List(Of stMax_Velocity)
+    Friend MaxVelocity As New List(Of stMax_Velocity)
     Public Select_title As String = ""
     Public DefaultLocation As New Point
     Public RealTIme_StartTIme As New DateTime
