@@ -1,0 +1,151 @@
+Imports System.Reflection
+
+''' <summary>
+''' The main window's jobs, on a Main_Frm that is constructed but never loaded (Load would open
+''' the UDP link), with Main_Module.INIControl on a temporary settings file.
+''' </summary>
+<Collection("INIControl")>
+Public Class MainFrmTests
+    Implements IDisposable
+
+    ReadOnly mainIni As IniFileClass = Main_Module.INIControl
+    ReadOnly iniName As String = "main-" & Guid.NewGuid().ToString("N") & ".ini"
+    ReadOnly folder As String = NewTempFolder()
+    ReadOnly frm As New Main_Frm
+
+    Sub New()
+        Main_Module.INIControl = New IniFileClass(iniName)
+        Main_Module.INIControl.SetINI("MAIN", "DEFAULTPATH", folder)
+        Main_Module.INIControl.SetINI("LEVEL", "VERT", "3")
+        Main_Module.INIControl.SetINI("LEVEL", "LONG", "2")
+        Main_Module.INIControl.SetINI("LEVEL", "TRANS", "1")
+        Main_Module.INIControl.SetINI("LEVEL", "SOUND", "90")
+    End Sub
+
+    Sub Dispose() Implements IDisposable.Dispose
+        frm.Dispose()
+        Main_Module.INIControl = mainIni
+        File.Delete(AppDomain.CurrentDomain.BaseDirectory & iniName)
+    End Sub
+
+    Function Run(name As String, ParamArray args() As Object) As Object
+        Return GetType(Main_Frm).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, args)
+    End Function
+
+    Function Field(name As String) As Object
+        Return GetType(Main_Frm).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
+    End Function
+
+    ''' <summary>Lists the folder as the program does, then opens row i as a double click does.</summary>
+    Sub Open(i As Integer)
+        frm.RefreshDir()
+        frm.dvList.CurrentCell = frm.dvList.Rows(i).Cells(0)
+        Run("LoadData")
+    End Sub
+
+    Shared Function Peak(data As Double()) As Double
+        Return Math.Round(data.OrderBy(Function(v) -Math.Abs(v)).First(), 4)
+    End Function
+
+    <Fact>
+    Sub ListingShowsEventFilesAndFillsMaxVelocity()
+        Dim small = MakeEvent("3")
+        Dim big = MakeEvent("0")
+        big.Result.vecsum = 9.5F : big.Result.x_pzv = 7.25F : big.Result.EventTime = "24-01-03-11-00-00-00-00"
+        WriteEvent(folder, "a.txt", small)
+        Dim bigFile = WriteEvent(folder, "b.txt", big)
+        File.WriteAllText(Path.Combine(folder, "notes.txt"), "not an event file, just some words")
+
+        frm.RefreshDir()
+
+        Assert.Equal(2, frm.dvList.RowCount)
+        Assert.Equal("GEOTRIG", frm.dvList.Rows(0).Cells(3).Value)
+        Assert.Equal("MANUAL", frm.dvList.Rows(1).Cells(3).Value)
+        Assert.Equal(bigFile, frm.dvList.Rows(1).Cells(12).Value)
+        Assert.Equal(2, frm.dvMaxVel.RowCount)
+        Assert.Equal(7.25, frm.dvMaxV.Rows(0).Cells(2).Value)
+        Assert.Equal(#1/3/2024 11:00:00 AM#, frm.dvMaxV.Rows(1).Cells(2).Value)
+        Assert.Equal("9.5", frm.dvMaxV.Rows(0).Cells(4).Value)
+        Assert.Equal(bigFile, Field("MaxVectorFile"))
+        Assert.Equal({3.5, 7.25}, frm.grpMaxV_X.Plots(0).GetYData())
+
+        Run("SearchDir", NewTempFolder())
+        Assert.Equal(0, frm.dvList.RowCount)
+    End Sub
+
+    <Fact>
+    Sub OpeningVelocityEventDrawsPeaksSpectrumAndThresholds()
+        Dim e = MakeEvent("3")
+        WriteEvent(folder, "v.txt", e)
+
+        Open(0)
+
+        Assert.Equal(0, frm.TabControl1.SelectedIndex)
+        Assert.Equal(CSng(Peak(e.RawData.Geo_Z)), CSng(frm.dvMax.Rows(0).Cells(0).Value))
+        Assert.Equal(CSng(Peak(e.RawData.Geo_Y)), CSng(frm.dvMax.Rows(0).Cells(1).Value))
+        Assert.Equal(CSng(Peak(e.RawData.Geo_X)), CSng(frm.dvMax.Rows(0).Cells(2).Value))
+        Assert.Equal({40.0, 30.0, 20.0, 50.0}, Enumerable.Range(0, 4).Select(Function(c) CDbl(frm.dvSpectrumMax.Rows(0).Cells(c).Value)))
+        Assert.Equal({3.0, 3.0}, frm.grpZ.Plots(1).GetYData())
+        Assert.Equal({-1.0, -1.0}, frm.grpX.Plots(2).GetYData())
+    End Sub
+
+    <Fact>
+    Sub OpeningHistogramEventFillsHistogramTab()
+        Dim e = MakeEvent("2")
+        WriteEvent(folder, "h.txt", e)
+        Main_Module.HistoCalibration = 1
+
+        Open(0)
+
+        Assert.Equal(2, frm.TabControl1.SelectedIndex)
+        Assert.Equal(60, frm.grpHistoZ.Plots(0).GetYData().Length)
+        Assert.Equal(CSng(Peak(e.RawData.Histo_Z)), CSng(frm.dvHistoMax.Rows(0).Cells(1).Value))
+    End Sub
+
+    <Fact>
+    Sub OpeningEnvironmentalEventFillsStatistics()
+        Dim e = MakeEvent("0", "1")
+        e.Result.z_Leq = 61.5
+        WriteEvent(folder, "g.txt", e)
+
+        Open(0)
+
+        Assert.Equal(5, frm.TabControl1.SelectedIndex)
+        Assert.Equal(61.5, frm.dvVib.Rows(0).Cells(2).Value)
+        Assert.Equal(1024, frm.grpRTE_Z.Plots(0).GetYData().Length)
+    End Sub
+
+    <Fact>
+    Sub ExportWritesHeaderPeaksAndSamples()
+        Dim e = MakeEvent("3")
+        WriteEvent(folder, "v.txt", e)
+        Open(0)
+        Dim csv = Path.Combine(folder, "out.csv")
+
+        Run("Save_FIle", csv, False)
+
+        Dim lines = File.ReadAllLines(csv)
+        Assert.Equal("Project,PROJECT-1,Company,COMPANY-2", lines(0))
+        Assert.Equal("V," & frm.dvMax.Rows(0).Cells(0).Value & ",40", lines(8))
+        Assert.Equal(13 + 1024, lines.Length)
+    End Sub
+
+    <Fact>
+    Sub WriteFileAppendsChunkAndPlotsIt()
+        Dim target = Path.Combine(folder, "rt.csv")
+        File.WriteAllText(target, "0,1,2,3,4" & vbCrLf)
+        GetType(Main_Frm).GetField("RealSaveFileName", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frm, target)
+        Dim chunk = Path.Combine(folder, "realtime1.txt")
+        File.WriteAllLines(chunk, {"1.5,0.1,0.2,0.3,70", "1.75,-0.4,0.5,0.6,71"})
+
+        Run("WriteFile", chunk)
+
+        Assert.Equal({"0,1,2,3,4", "1.5,0.1,0.2,0.3,70", "1.75,-0.4,0.5,0.6,71"}, File.ReadAllLines(target))
+        Assert.Equal({1.5, 1.75}, frm.grpRTG_Z.Plots(0).GetXData())
+        Assert.Equal({0.1, -0.4}, frm.grpRTG_Z.Plots(0).GetYData())
+        Assert.Equal({70.0, 71.0}, frm.grpRTG_S.Plots(0).GetYData())
+        Assert.Equal(2, Field("RTCount"))
+        Assert.Equal(1, Field("DownloadCount"))
+    End Sub
+
+End Class
