@@ -5,7 +5,7 @@ Public Class EthernetSetup_Frm
         ' this works even when a child control has focus. Nothing locks it again while the form
         ' stays open.
         If (e.Control) Then
-            If (e.KeyValue = Keys.M) Then
+            If (e.KeyCode = Keys.M) Then
                 fmMain.Enabled = True
                 btSend.Visible = True
             End If

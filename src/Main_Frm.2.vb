@@ -30,13 +30,13 @@ Partial Public Class Main_Frm
         Dim Flag As Boolean = True
         Dim str As String
         If e.Control Then
-            If e.KeyValue = Keys.M Then
-            ElseIf e.KeyValue = Keys.C Then
+            If e.KeyCode = Keys.M Then
+            ElseIf e.KeyCode = Keys.C Then
                 ' Ctrl+C only sets LoadCancel; it is up to the running load to check it and stop.
                 LoadCancel = True
             End If
 
-            If e.KeyValue = Keys.D Then
+            If e.KeyCode = Keys.D Then
                 ' Rows with HISTOGRAM in column 3 are not opened here; column 12 holds the file
                 ' passed to ReadFile.
                 If dvList.CurrentRow.Cells(3).Value <> "HISTOGRAM" Then
@@ -46,14 +46,14 @@ Partial Public Class Main_Frm
                     Me.Cursor = Cursors.Default
                 End If
             End If
-            If e.KeyValue = Keys.N Then
+            If e.KeyCode = Keys.N Then
                 ' Flag is always True, so this Xor flips SoundEnable; the new state is saved right
                 ' away and the form is re-laid out.
                 SoundEnable = SoundEnable Xor Flag
                 INIControl.SetINI("SETUP", "SOUNDENABLE", SoundEnable)
                 Call ResizeForm()
             End If
-            If e.KeyValue = Keys.T Then
+            If e.KeyCode = Keys.T Then
                 ' The current calibration is the default text. Cancel or an empty entry keeps the
                 ' old value, but it is still written back below.
                 str = InputBox("Histogram Data", , HistoCalibration)
@@ -65,7 +65,7 @@ Partial Public Class Main_Frm
                 INIControl.SetINI("SETUP", "HISTOCAL", HistoCalibration)
             End If
         End If
-        If e.Alt And e.KeyValue = Keys.M Then
+        If e.Alt And e.KeyCode = Keys.M Then
             ' Show opens the editor without blocking, so the main form stays usable.
             EditProduct_Frm.Show()
         End If
