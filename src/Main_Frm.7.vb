@@ -362,6 +362,10 @@ Partial Public Class Main_Frm
         WaveONSetup_Frm.Show()
     End Sub
 
+    Private Sub WCDMASetupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WCDMASetupToolStripMenuItem.Click
+        WCDMASetup_Frm.Show()
+    End Sub
+
     Private Sub DownloadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DownloadToolStripMenuItem.Click
         ' Download cannot open while real-time mode is active.
         If ((RealTimeFlag = True)) Then
