@@ -34,7 +34,7 @@ Public Class Form1
         DataS.Clear()
         Dim txt As String = sr.ReadLine
 
-        While Not sr.EndOfStream
+        While txt IsNot Nothing
             Dim Str = txt.Split(","c)
             Debug.Print(txt)
             ' Columns are time, Z, Y, X, mic in that order; each field is converted to Double
@@ -123,7 +123,7 @@ Public Class Form1
         End If
 
 
-        Dim fScale As Integer = 2
+        Dim fScale As Double = DataZ.Count / 1024 ' seconds of data at the 1024 samples/s Button2 takes
         'Z축 진동속도
         ReportGraph_Frm.rDataZ = DPM(DataZ.ToArray, DataZ.Count / fScale / 2, 1)
         'Y축 진동속도

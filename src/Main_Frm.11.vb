@@ -500,13 +500,21 @@ IMGSAVE_ERR:
         StartRealData()
     End Sub
 
+    Private Sub RTGraphToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RTGraphToolStripMenuItem.Click
+        TabControl1.SelectedTab = TabPage5
+    End Sub
+
+    Private Sub OpenRealTimeDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenRealTimeDataToolStripMenuItem.Click
+        Form1.Show()
+    End Sub
+
     Private Sub Request_Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Request_Timer.Tick
 
         CheckRealFTP()
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click, StopToolStripMenuItem1.Click
         Request_Timer.Enabled = False
         LanControl.COMMAND_REAL_CLOSE()
     End Sub

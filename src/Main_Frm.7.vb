@@ -366,6 +366,26 @@ Partial Public Class Main_Frm
         WCDMASetup_Frm.Show()
     End Sub
 
+    Private Sub btShaChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btShaChart.Click
+        SHAChart_Frm.readData = ReadFile(dvList.CurrentRow.Cells(12).Value, True)
+        SHAChart_Frm.FileName = dvList.CurrentRow.Cells(12).Value
+        SHAChart_Frm.Show()
+    End Sub
+
+    ''' <summary>
+    ''' One row a selected event, in list order. PPV is the largest of the three axis peaks; an event
+    ''' without mic samples gets the MicPeak -100000 that Draw_Graph leaves out.
+    ''' </summary>
+    Private Sub btSD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSD.Click
+        ScaleDistance_Frm.ReturnData = New List(Of stSD)
+        For Each r As DataGridViewRow In dvList.SelectedCells.Cast(Of DataGridViewCell).Select(Function(c) c.OwningRow).Distinct.OrderBy(Function(c) c.Index)
+            ScaleDistance_Frm.ReturnData.Add(New stSD With {.dDate = r.Cells(1).Value, .Serial = r.Cells(2).Value, .TranPeak = r.Cells(6).Value, .VertPeak = r.Cells(4).Value, .LongPeak = r.Cells(5).Value, _
+                .MicPeak = If(ReadFile(r.Cells(12).Value, False).geo_dbl_NumOfEvents > 0, r.Cells(7).Value, -100000), .PPV = Math.Max(Math.Max(r.Cells(4).Value, r.Cells(5).Value), r.Cells(6).Value), .Location = r.Cells(9).Value})
+        Next
+        ScaleDistance_Frm.LoadData()
+        ScaleDistance_Frm.Show()
+    End Sub
+
     Private Sub DownloadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DownloadToolStripMenuItem.Click
         ' Download cannot open while real-time mode is active.
         If ((RealTimeFlag = True)) Then

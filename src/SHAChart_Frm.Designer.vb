@@ -535,6 +535,7 @@ Partial Class SHAChart_Frm
         '
         'ScatterPlot7
         '
+        Me.ScatterPlot7.HistoryCapacity = 1000000
         Me.ScatterPlot7.LineColor = System.Drawing.Color.Red
         Me.ScatterPlot7.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
         Me.ScatterPlot7.XAxis = Me.XAxis4

@@ -148,4 +148,61 @@ Public Class MainFrmTests
         Assert.Equal(1, Field("DownloadCount"))
     End Sub
 
+    <Fact>
+    Sub ShaChartOpensSelectedEvent()
+        Dim fileName = WriteEvent(folder, "s.txt", MakeEvent("3"))
+        Open(0)
+
+        Run("btShaChart_Click", Nothing, EventArgs.Empty)
+
+        Dim sha = Global.WaveCall.My.MyProject.Forms.SHAChart_Frm
+        Assert.True(sha.Visible)
+        Assert.Equal(fileName, sha.FileName)
+        Assert.Equal(1024, sha.readData.RawData.Geo_Z.Length)
+        sha.Dispose()
+    End Sub
+
+    <Fact>
+    Sub ScaleDistanceListsSelectedRowsInListOrder()
+        Dim loud = MakeEvent("3")
+        loud.Result.dBL_pv = 120
+        WriteEvent(folder, "a.txt", loud)
+        WriteEvent(folder, "b.txt", MakeEvent("3"))
+        WriteEvent(folder, "c.txt", MakeEvent("0", "1", "PIT-9    "))
+        frm.RefreshDir()
+        frm.dvList.Rows(2).Cells(1).Selected = True
+        frm.dvList.Rows(0).Cells(4).Selected = True
+
+        Run("btSD_Click", Nothing, EventArgs.Empty)
+
+        Dim sd = Global.WaveCall.My.MyProject.Forms.ScaleDistance_Frm
+        Assert.Equal(2, sd.dvMain.RowCount)
+        Assert.Equal({"SITE-A", "PIT-9"}, sd.ReturnData.Select(Function(r) r.Location))
+        Assert.Equal({3.5, 3.5}, sd.ReturnData.Select(Function(r) r.TranPeak))
+        Assert.Equal({4.5, 4.5}, sd.ReturnData.Select(Function(r) r.PPV))
+        ' The environmental event has no mic samples, so the air chart leaves it out.
+        Assert.Equal({120.0, -100000.0}, sd.ReturnData.Select(Function(r) r.MicPeak))
+        sd.Dispose()
+    End Sub
+
+    <Fact>
+    Sub OpenRealTimeDataShowsMainFrequenciesAndDpmOfWholeCsv()
+        ' Four seconds at 1024 samples/s: Z 12 Hz, Y 25 Hz, X 40 Hz, mic 60 Hz.
+        Dim csv = Path.Combine(folder, "rt.csv")
+        File.WriteAllLines(csv, Enumerable.Range(0, 4096).Select(Function(i) String.Join(",", {i / 1024.0, Math.Sin(2 * Math.PI * 12 * i / 1024),
+            Math.Sin(2 * Math.PI * 25 * i / 1024), Math.Sin(2 * Math.PI * 40 * i / 1024), 80 + Math.Sin(2 * Math.PI * 60 * i / 1024)}.Select(Function(v) CStr(v)))))
+
+        Run("OpenRealTimeDataToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Dim f1 = Global.WaveCall.My.MyProject.Forms.Form1
+        GetType(Form1).GetMethod("FileLoad", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f1, {csv})
+        f1.Button2.PerformClick()
+        f1.Button3.PerformClick()
+
+        Assert.Equal({"12", "25", "40", "60"}, {f1.Label2.Text, f1.Label3.Text, f1.Label4.Text, f1.Label5.Text})
+        Dim dpm = Global.WaveCall.My.MyProject.Forms.ReportGraph_Frm
+        Assert.All(dpm.rDataZ, Sub(p) Assert.InRange(p.Freq, 11.5, 12.5))
+        dpm.Dispose()
+        f1.Dispose()
+    End Sub
+
 End Class
