@@ -463,10 +463,10 @@ Module EnDecord_Module
         Dim recString As String
         Dim strArray() As String = StrString.Split("-")
 
-        recString = Hex("&h" + strArray(0)) + "." + _
-                    Hex("&h" + strArray(1)) + "." + _
-                    Hex("&h" + strArray(2)) + "." + _
-                    Hex("&h" + strArray(3))
+        recString = CInt("&h" + strArray(0)) & "." & _
+                    CInt("&h" + strArray(1)) & "." & _
+                    CInt("&h" + strArray(2)) & "." & _
+                    CInt("&h" + strArray(3))
 
         Return recString
     End Function

@@ -21,7 +21,7 @@ Public Class EventFileTests
         Assert.Equal("36000", EnDecord_Module.fromTi_Value(head.parameter.ti))
         Assert.Equal("GEOTRIG", EnDecord_Module.fromMeasureMode(head.parameter.measmode))
         Assert.Equal("1024", EnDecord_Module.fromSampling(head.parameter.sampling))
-        Assert.Equal("C0.A8.0.A", EnDecord_Module.fromIP(head.parameter.ip))
+        Assert.Equal("192.168.0.10", EnDecord_Module.fromIP(head.parameter.ip))
     End Sub
 
     <Fact>
