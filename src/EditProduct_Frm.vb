@@ -33,6 +33,6 @@ Public Class EditProduct_Frm
         ' Empty means today, as eight digits yyyyMMdd; the box keeps it, so OK then saves that
         ' same date.
         If txtCalibrate.Text = "" Then txtCalibrate.Text = Format(Now(), "yyyyMMdd")
-        Main_Frm.LanControl.COMMAND_SET_CALIBRATION(Format(txtCalibrate.Text, "yyyyMMdd"))
+        Main_Frm.LanControl.COMMAND_SET_CALIBRATION(txtCalibrate.Text)
     End Sub
 End Class

@@ -164,11 +164,11 @@ Module Ftp_Module
     End Sub
 
     Private Function IsInsideFolder(ByVal BaseFolder As String, ByVal FullName As String) As Boolean
-        Dim BaseFull As String = Path.GetFullPath(BaseFolder & "\").Replace("\"c, Path.DirectorySeparatorChar)
+        Dim BaseFull As String = Path.GetFullPath((BaseFolder & "\").Replace("\"c, Path.DirectorySeparatorChar))
         If Not BaseFull.EndsWith(Path.DirectorySeparatorChar.ToString()) Then
             BaseFull &= Path.DirectorySeparatorChar
         End If
-        Dim TargetFull As String = Path.GetFullPath(FullName).Replace("\"c, Path.DirectorySeparatorChar)
+        Dim TargetFull As String = Path.GetFullPath(FullName.Replace("\"c, Path.DirectorySeparatorChar))
         Return TargetFull.StartsWith(BaseFull, StringComparison.OrdinalIgnoreCase) AndAlso TargetFull.Length > BaseFull.Length
     End Function
 End Module

@@ -351,9 +351,9 @@ IMGSAVE_ERR:
 
     End Sub
     ''' <summary>
-    ''' Takes the second-to-last entry of the "usbdisk" listing as the folder, then that folder's
-    ''' second-to-last entry as the newest file. With fewer than two entries the index is -1, the
-    ''' empty Catch swallows the error, and nothing happens.
+    ''' Takes the last entry of the "usbdisk" listing as the folder, then that folder's last entry
+    ''' as the newest file. With an empty listing the index is -1, the empty Catch swallows the
+    ''' error, and nothing happens.
     ''' </summary>
     Private Sub CheckFTP()
         Dim sRoot As String = ""

@@ -13,6 +13,8 @@ Partial Public Class Main_Frm
     '----------------------------------------------------------------------------------
     Private Sub Main_Frm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         LanControl.Close()
+        ' LAN's parsing thread outlives Abort (On Error Resume Next), so End stops the process as Program Exit does.
+        End
     End Sub
     Public Sub RefreshDir()
         ' The path is read from the INI on every refresh, so a changed DEFAULTPATH takes effect
@@ -70,6 +72,15 @@ Partial Public Class Main_Frm
             EditProduct_Frm.Show()
         End If
     End Sub
+
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+        ' Mono's DataGridView keeps keys from KeyPreview, so Ctrl keys in a grid come here.
+        If TypeOf ActiveControl Is DataGridView AndAlso (keyData And Keys.Control) <> 0 Then
+            Main_Frm_KeyDown(Me, New KeyEventArgs(keyData))
+            Return True
+        End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
+    End Function
 
     Private Sub Main_Frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Any failing step is skipped and loading goes on, so a bad INI entry or a failed connect

@@ -72,4 +72,29 @@ Public Class DialogTests
         Assert.Equal(45, interval.GetValue(Global.WaveCall.My.MyProject.Forms.Main_Frm))
     End Sub
 
+    <Fact>
+    Sub EditProductOkSavesSerialAndCalibrationDate()
+        Dim form As New EditProduct_Frm
+        form.Show()
+        form.txtProduct.Text = "004321"
+        form.txtCalibrate.Text = "20251105"
+        form.btOK.PerformClick()
+
+        Assert.Equal("004321", Main_Module.INIControl.toGetINI("SETUP", "PRODUCTNO"))
+        Assert.Equal("20251105", Main_Module.SystemConfig.CalibrateDate)
+    End Sub
+
+    <Fact>
+    Sub SensorSetupOkSavesAccelerationParameters()
+        Dim form As New EthernetSetup_Frm
+        form.Show()
+        form.optACC.Checked = True
+        form.txtAccY.Text = "0.75"
+        form.Button1.PerformClick()
+
+        Assert.Equal("True", Main_Module.INIControl.toGetINI("SETUP", "ACC"))
+        Assert.Equal("False", Main_Module.INIControl.toGetINI("SETUP", "SPEED"))
+        Assert.Equal("0.75", Main_Module.INIControl.toGetINI("SETUP", "ACCY"))
+    End Sub
+
 End Class
