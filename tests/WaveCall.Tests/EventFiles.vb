@@ -1,3 +1,5 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Makes event files in the logger's format through the program's own Main_Module.WriteFIle.
 ''' </summary>
