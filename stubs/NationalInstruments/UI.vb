@@ -36,8 +36,8 @@ Namespace Global.NationalInstruments.UI
     Public Enum AxisMode
         AutoScale = 0
         GrowOnly = 1
-        Fixed = 2
         FixedFromZero = 3
+        Fixed = 4
     End Enum
     Public Enum FillStyle
         None
