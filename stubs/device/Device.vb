@@ -160,6 +160,16 @@ Module Device
                 e.RawData.Eco_X = Decay(m, px * 5, fx, rate, 60) : e.RawData.Eco_Y = Decay(m, py * 5, fy, rate, 62)
                 e.RawData.Eco_Z = Decay(m, pz * 5, fz, rate, 64) : e.RawData.Eco_dbl = Decay(m, 5, 8, rate, 70)
                 e.RawData.Eco_dba = Decay(m, 5, 8, rate, 66) : e.RawData.Eco_dbc = Decay(m, 5, 8, rate, 68)
+                Dim z = Levels(e.RawData.Eco_Z), y = Levels(e.RawData.Eco_Y), x = Levels(e.RawData.Eco_X)
+                Dim a = Levels(e.RawData.Eco_dba), c = Levels(e.RawData.Eco_dbc), l = Levels(e.RawData.Eco_dbl)
+                With e.Result
+                    .z_dBV = z(0) : .z_Leq = z(1) : .z_Lmax = z(2) : .z_Lmin = z(3) : .z_L05 = z(4) : .z_L10 = z(5) : .z_L50 = z(6) : .z_L90 = z(7) : .z_L95 = z(8)
+                    .y_dBV = y(0) : .y_Leq = y(1) : .y_Lmax = y(2) : .y_Lmin = y(3) : .y_L05 = y(4) : .y_L10 = y(5) : .y_L50 = y(6) : .y_L90 = y(7) : .y_L95 = y(8)
+                    .x_dBV = x(0) : .x_Leq = x(1) : .x_Lmax = x(2) : .x_Lmin = x(3) : .x_L05 = x(4) : .x_L10 = x(5) : .x_L50 = x(6) : .x_L90 = x(7) : .x_L95 = x(8)
+                    .dBA_Lp = a(0) : .dBA_Leq = a(1) : .dBA_Lmax = a(2) : .dBA_Lmin = a(3) : .dBA_L05 = a(4) : .dBA_L10 = a(5) : .dBA_L50 = a(6) : .dBA_L90 = a(7) : .dBA_L95 = a(8)
+                    .dBC_Lp = c(0) : .dBC_Leq = c(1) : .dBC_Lmax = c(2) : .dBC_Lmin = c(3) : .dBC_L05 = c(4) : .dBC_L10 = c(5) : .dBC_L50 = c(6) : .dBC_L90 = c(7) : .dBC_L95 = c(8)
+                    .dBL_Lp = l(0) : .dBL_Leq = l(1) : .dBL_Lmax = l(2) : .dBL_Lmin = l(3) : .dBL_L05 = l(4) : .dBL_L10 = l(5) : .dBL_L50 = l(6) : .dBL_L90 = l(7) : .dBL_L95 = l(8)
+                End With
             Else
                 e.geo_x_NumOfEvents = n : e.geo_y_NumOfEvents = n : e.geo_z_NumOfEvents = n : e.geo_dbl_NumOfEvents = n
                 e.RawData.Geo_X = Decay(n, px, fx, rate) : e.RawData.Geo_Y = Decay(n, py, fy, rate)
@@ -173,6 +183,15 @@ Module Device
             "event {0} mode {1} GeoMode {2}: X {3} Hz {4:0.0}, Y {5} Hz {6:0.0}, Z {7} Hz {8:0.0} mm/s",
             fileName, measmode, geoMode, e.Result.x_frq, e.Result.x_pzv, e.Result.y_frq, e.Result.y_pzv, e.Result.z_frq, e.Result.z_pzv))
     End Sub
+
+    ''' <summary>A level series' statistics: last level, Leq (energy mean), Lmax, Lmin, L05, L10, L50, L90, L95
+    ''' (the level exceeded that share of the time).</summary>
+    Function Levels(series As Double()) As Double()
+        Dim sorted = series.OrderByDescending(Function(v) v).ToArray()
+        Dim leq As Double = 10 * Math.Log10(series.Average(Function(v) Math.Pow(10, v / 10)))
+        Dim at = Function(p As Integer) sorted(Math.Min(sorted.Length - 1, sorted.Length * p \ 100))
+        Return {series.Last(), leq, sorted.First(), sorted.Last(), at(5), at(10), at(50), at(90), at(95)}
+    End Function
 
     ''' <summary>While real time runs: a file of 1024 lines "time,Z,Y,X,mic" a second into home/pi/realtime.</summary>
     Sub WriteChunks()
