@@ -137,12 +137,6 @@ Partial Public Class Main_Frm
 
         On Error Resume Next
 
-        If ConvertData(Select_title) = True Then
-            rData.Result.vecsum = CSng(dConvertVecSum)
-            rData.Result.vptime = CInt(dConvertTime)
-        End If
-
-
         ' With sound, four graphs are saved and each is passed 500 as the second value. Without
         ' sound, the three remaining graphs are passed 1100.
         If SoundEnable = True Then

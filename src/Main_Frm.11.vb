@@ -15,20 +15,6 @@ Partial Public Class Main_Frm
     ''' </summary>
     Private Sub PrintData_MaxVelocity(ByVal rData As stEventHead)
 
-        Dim bConvert As Boolean
-
-        ' vecsum and vptime are replaced by the ConvertData results only when it returns True;
-        ' otherwise rData keeps its own values.
-        bConvert = ConvertData(Select_title)
-
-        If bConvert Then
-
-            rData.Result.vecsum = dConvertVecSum
-            rData.Result.vptime = dConvertTime
-
-
-        End If
-
         ' Column 6 is overwritten in the grid itself, so the zeros stay in dvMaxVel after the
         ' report closes. The grid must have at least seven columns.
         For i As Integer = 0 To dvMaxVel.Rows.Count - 1

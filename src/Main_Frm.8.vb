@@ -165,13 +165,15 @@ Partial Public Class Main_Frm
         Return Max
     End Function
     Private Sub DPM_Open(ByVal rData As stEventHead)
-        ' Only index 0 clears GraphDIN; any other index, including -1 with nothing selected, sets
-        ' it.
-        If cmbDPM.SelectedIndex = 0 Then
+        ' USBM (0) and DGMS (2) clear GraphDIN; any other index, including -1 with nothing
+        ' selected, sets it. DGMS also gets its own limit curves and their legend.
+        If cmbDPM.SelectedIndex = 0 Or cmbDPM.SelectedIndex = 2 Then
             ReportGraph_Frm.GraphDIN = False
         Else
             ReportGraph_Frm.GraphDIN = True
         End If
+        ReportGraph_Frm.GraphDGMS = cmbDPM.SelectedIndex = 2
+        ReportGraph_Frm.Legend2.Visible = ReportGraph_Frm.GraphDGMS
         ' fSacle is Length / rec / 2, rounded to Integer. With 2048 samples and a rec value of 2
         ' it is 512, so a half-cycle spanning 8 samples gives Freq 64.
         ReportGraph_Frm.rDataX = DPM(rData.RawData.Geo_X, rData.RawData.Geo_X.Length / Val(fromREC(rData.Result.rec)) / 2, 1)
@@ -183,7 +185,7 @@ Partial Public Class Main_Frm
     End Sub
 
     Private Function Differential(ByVal Value() As Double, ByVal RecTime As Double) As Double()
-        Dim fValue(Value.Length - 1) As Object
+        Dim fValue(Value.Length - 1) As Double
         Dim deraltT As Double = RecTime / Value.Length
         Dim i As Integer
         'Middle
@@ -194,7 +196,7 @@ Partial Public Class Main_Frm
         fValue(0) = fValue(1)
         fValue(fValue.Length - 1) = fValue(i - 1)
 
-        Return Value
+        Return fValue
 
     End Function
     Private Function Intergrate(ByVal Value() As Double, ByVal RecTime As Double) As Double()

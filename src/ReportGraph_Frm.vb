@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Two graphs share one position and size: grpMain has logarithmic axes, grpDin linear ones.
-''' DrawGraph hides whichever one is not used.
+''' DrawGraph shows the one used and hides the other.
 ''' </summary>
 Public Class ReportGraph_Frm
 
@@ -106,6 +106,7 @@ Public Class ReportGraph_Frm
 
         If GraphDIN = True Then
             grpMain.Visible = False
+            grpDin.Visible = True
             With Me
                 ' Z, Y and X go to plots 3, 4 and 5, matching the legend items.
                 For i = 0 To rDataZ.Count - 1
@@ -120,6 +121,7 @@ Public Class ReportGraph_Frm
             End With
         Else
             grpDin.Visible = False
+            grpMain.Visible = True
             With Me
                 For i = 0 To rDataZ.Count - 1
                     grpMain.Plots(3).PlotXYAppend(rDataZ(i).Freq, rDataZ(i).Value)

@@ -66,7 +66,7 @@ Public Class LocalReport
                 Dim path As String = Text(x, Nothing).Replace("file://", "")
                 c = New PictureBox With {.SizeMode = PictureBoxSizeMode.Zoom}
                 If EnableExternalImages AndAlso Kid(x, "Source").Value = "External" AndAlso File.Exists(path) Then
-                    CType(c, PictureBox).Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(path)))
+                    CType(c, PictureBox).Image = Image.FromFile(path)
                 End If
             Case Else
                 c = Table(x)
