@@ -40,7 +40,7 @@ Namespace Global.NationalInstruments.UI.WindowsForms
         Protected updating As Integer
 
         Friend Sub New()
-            SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint, True)
+            SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint, True)
         End Sub
 
         Friend MustOverride Sub Draw(g As Graphics)
