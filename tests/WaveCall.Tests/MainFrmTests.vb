@@ -205,4 +205,25 @@ Public Class MainFrmTests
         f1.Dispose()
     End Sub
 
+    <Fact>
+    Sub DeleteRemovesFileAndRow()
+        WriteEvent(folder, "a.txt", MakeEvent("3"))
+        Dim gone = WriteEvent(folder, "b.txt", MakeEvent("0"))
+        frm.RefreshDir()
+        frm.dvList.CurrentCell = frm.dvList.Rows(1).Cells(0)
+        Dim answer As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler answer.Tick, Sub()
+                                    ' Answers the program's message boxes ("Delete file?", "Done") with Yes.
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                        If f IsNot frm Then f.DialogResult = DialogResult.Yes
+                                    Next
+                                End Sub
+        answer.Start()
+        Run("btDelete_Click", frm, EventArgs.Empty)
+        answer.Stop()
+
+        Assert.False(File.Exists(gone))
+        Assert.Equal(1, frm.dvList.RowCount)
+    End Sub
+
 End Class
