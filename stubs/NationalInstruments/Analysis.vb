@@ -29,34 +29,28 @@ End Namespace
 Namespace Global.NationalInstruments.Analysis.Dsp
 
     Public Class Transforms
-        ''' <summary>Discrete Fourier transform of real data of any length (radix-2 FFT when the length is a power of two).</summary>
+        ''' <summary>Discrete Fourier transform of real data of any length.</summary>
         Public Shared Function RealFft(data As Double()) As ComplexDouble()
-            Dim n As Integer = data.Length
+            Dim x(data.Length - 1) As ComplexDouble
+            For i As Integer = 0 To data.Length - 1 : x(i).Re = data(i) : Next
+            Return Transform(x)
+        End Function
+
+        ''' <summary>Halves even lengths (radix-2 FFT) down to an odd length, which gets a plain DFT.</summary>
+        Private Shared Function Transform(x As ComplexDouble()) As ComplexDouble()
+            Dim n As Integer = x.Length
             Dim result(n - 1) As ComplexDouble
-            If n > 0 AndAlso (n And (n - 1)) = 0 Then
-                Dim bits As Integer = 0
-                While (1 << bits) < n : bits += 1 : End While
-                For i As Integer = 0 To n - 1
-                    Dim r As Integer = 0
-                    For b As Integer = 0 To bits - 1
-                        If (i And (1 << b)) <> 0 Then r = r Or (1 << (bits - 1 - b))
-                    Next
-                    result(r).Re = data(i)
+            If n Mod 2 = 0 Then
+                Dim half As Integer = n \ 2
+                Dim evens(half - 1) As ComplexDouble, odds(half - 1) As ComplexDouble
+                For i As Integer = 0 To half - 1 : evens(i) = x(2 * i) : odds(i) = x(2 * i + 1) : Next
+                evens = Transform(evens) : odds = Transform(odds)
+                For k As Integer = 0 To half - 1
+                    Dim c As Double = System.Math.Cos(-2 * System.Math.PI * k / n), s As Double = System.Math.Sin(-2 * System.Math.PI * k / n)
+                    Dim tRe As Double = odds(k).Re * c - odds(k).Im * s, tIm As Double = odds(k).Re * s + odds(k).Im * c
+                    result(k).Re = evens(k).Re + tRe : result(k).Im = evens(k).Im + tIm
+                    result(k + half).Re = evens(k).Re - tRe : result(k + half).Im = evens(k).Im - tIm
                 Next
-                Dim size As Integer = 2
-                While size <= n
-                    Dim angle As Double = -2 * System.Math.PI / size
-                    For start As Integer = 0 To n - 1 Step size
-                        For k As Integer = 0 To size \ 2 - 1
-                            Dim c As Double = System.Math.Cos(angle * k), s As Double = System.Math.Sin(angle * k)
-                            Dim a As ComplexDouble = result(start + k), b2 As ComplexDouble = result(start + k + size \ 2)
-                            Dim tRe As Double = b2.Re * c - b2.Im * s, tIm As Double = b2.Re * s + b2.Im * c
-                            result(start + k).Re = a.Re + tRe : result(start + k).Im = a.Im + tIm
-                            result(start + k + size \ 2).Re = a.Re - tRe : result(start + k + size \ 2).Im = a.Im - tIm
-                        Next
-                    Next
-                    size *= 2
-                End While
             Else
                 Dim cosTable(n - 1) As Double, sinTable(n - 1) As Double
                 For i As Integer = 0 To n - 1
@@ -65,8 +59,8 @@ Namespace Global.NationalInstruments.Analysis.Dsp
                 For k As Integer = 0 To n - 1
                     Dim index As Integer = 0 ' (k * i) Mod n
                     For i As Integer = 0 To n - 1
-                        result(k).Re += data(i) * cosTable(index)
-                        result(k).Im += data(i) * sinTable(index)
+                        result(k).Re += x(i).Re * cosTable(index) - x(i).Im * sinTable(index)
+                        result(k).Im += x(i).Re * sinTable(index) + x(i).Im * cosTable(index)
                         index += k
                         If index >= n Then index -= n
                     Next
