@@ -11,7 +11,7 @@ Module Device
     ''' <summary>$RETURN INFO's 23 fields, Info(1) to Info(23), in the order RAW_Parsing_Data reads them.
     ''' Coded fields are written as the program decodes them from an event file (fromREC etc.).</summary>
     Dim Info() As String = {"$RETURN INFO", "", "12.5", "WAVECALL ", "LOGGER CO", "OPERATOR ", "SITE-A   ",
-        "7629", "", "", "02-00", "03", "00", "0.5", "60", "100", "0A-01", "00", "192.168.0.10", "5000", "1", "1", "1", "1"}
+        "7629", "", "", "02-00", "03", "00", "0.5", "60", "100", "0A-01", "00", "127.0.0.1", "5000", "1", "1", "1", "1"}
     ''' <summary>What the other $SET commands send, by their name.</summary>
     Dim Kept As New Dictionary(Of String, String) From {{"TIME", ""}, {"GEOSENSOR", "V"},
         {"GEOSENSOR VELO PARAM", "001.000,001.000,001.000"}, {"GEOSENSOR ACC PARAM", "001.000,001.000,001.000"},
