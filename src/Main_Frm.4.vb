@@ -143,7 +143,6 @@ Partial Public Class Main_Frm
                 grpdb.YAxes(0).Caption = "Mic."
                 '20150604
                 grpMaxV_Mic.YAxes(0).Caption = "Mic."
-                dvHistoMax.Columns(3).HeaderText = "Mic (dB A)"
                 dvSpectrumMax.Columns(3).HeaderText = "Mic (dB A)"
                 grpSpecS.YAxes(0).Caption = "Mic (dB A)"
                 grpHistoS.YAxes(0).Caption = "Mic (dB A)"
@@ -157,7 +156,6 @@ Partial Public Class Main_Frm
                 grpdb.YAxes(0).Caption = "Mic."
                 '20150604
                 grpMaxV_Mic.YAxes(0).Caption = "Mic."
-                dvHistoMax.Columns(3).HeaderText = "Mic (dB C)"
                 dvSpectrumMax.Columns(3).HeaderText = "Mic (dB C)"
                 grpSpecS.YAxes(0).Caption = "Mic (dB C)"
                 grpHistoS.YAxes(0).Caption = "Mic (dB C)"

@@ -13,6 +13,7 @@ Partial Class Main_Frm
         '
         'ScatterPlot4
         '
+        Me.ScatterPlot4.HistoryCapacity = 1000000
         Me.ScatterPlot4.LineColor = System.Drawing.Color.Fuchsia
         Me.ScatterPlot4.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserColor
         Me.ScatterPlot4.LineWidth = 2.0!

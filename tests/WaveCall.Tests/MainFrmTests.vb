@@ -84,6 +84,7 @@ Public Class MainFrmTests
         Assert.Equal(CSng(Peak(e.RawData.Geo_Z)), CSng(frm.dvMax.Rows(0).Cells(0).Value))
         Assert.Equal(CSng(Peak(e.RawData.Geo_Y)), CSng(frm.dvMax.Rows(0).Cells(1).Value))
         Assert.Equal(CSng(Peak(e.RawData.Geo_X)), CSng(frm.dvMax.Rows(0).Cells(2).Value))
+        Assert.Equal(CSng(Peak(e.RawData.Geo_dBl)), CSng(frm.dvMax.Rows(0).Cells(3).Value))
         Assert.Equal({40.0, 30.0, 20.0, 50.0}, Enumerable.Range(0, 4).Select(Function(c) CDbl(frm.dvSpectrumMax.Rows(0).Cells(c).Value)))
         Assert.Equal({3.0, 3.0}, frm.grpZ.Plots(1).GetYData())
         Assert.Equal({-1.0, -1.0}, frm.grpX.Plots(2).GetYData())
