@@ -5,7 +5,7 @@ Public Class DataLogger_Frm
     Private Sub DataLogger_Frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         INIControl.GetINI("SAVE", "PATH", lbPath.Text)
         Dim lstData As New List(Of String)
-        ' If listing fails, the error is swallowed, the success message is skipped and the list
+        ' If listing fails, the error is shown, the success message is skipped and the list
         ' stays as it was.
         Try
             lstData.AddRange(GetList("usbdisk"))
@@ -14,7 +14,7 @@ Public Class DataLogger_Frm
             AddList(lstData)
             MsgBox("Connect Successful")
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

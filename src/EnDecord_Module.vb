@@ -11,7 +11,7 @@ Module EnDecord_Module
         Dim EventHead As New stEventHead
 
         Try
-            FileRead = New BinaryReader(File.Open(FileName, FileMode.Open))
+            FileRead = New BinaryReader(File.Open(FileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
 
             Debug.Print(FileRead.BaseStream.Length)
             Dim allData() As Byte = FileRead.ReadBytes(FileRead.BaseStream.Length)
@@ -122,7 +122,7 @@ Module EnDecord_Module
                 .parameter.user = Text.Encoding.ASCII.GetString(allData, wi, 9) : wi += 9
                 .parameter.location = Text.Encoding.ASCII.GetString(allData, wi, 9) : wi += 9
                 .parameter.ip = BitConverter.ToString(allData, wi, 4) : wi += 4
-                .parameter.port = BitConverter.ToSingle(allData, wi) : wi += 2
+                .parameter.port = BitConverter.ToUInt16(allData, wi) : wi += 2
 
                 ' selftest
                 .x_SelfTestResult = BitConverter.ToString(allData, wi, 1) : wi += 1
@@ -282,8 +282,8 @@ Module EnDecord_Module
 
         If _mSec Then
             ' The two millisecond bytes are joined and passed through Val, so "01-23" gives
-            ' ".123". Val drops leading zeros, so "00-05" gives ".5".
-            Str = Str + "." & Val(strArray(6) + strArray(7))
+            ' ".123". Three digits are kept, so "00-05" gives ".005".
+            Str = Str + "." & Format(Val(strArray(6) + strArray(7)), "000")
         End If
 
         ' With _Date only, Trim removes the trailing space that was added after the date.

@@ -24,7 +24,7 @@ Public Class Form1
     Private Sub FileLoad(ByVal Filename As String)
 
 
-        Dim sr As New StreamReader(Filename, System.Text.Encoding.UTF8)
+        Using sr As New StreamReader(Filename, System.Text.Encoding.UTF8)
 
 
         dTime.Clear()
@@ -48,12 +48,14 @@ Public Class Form1
         End While
 
         sr.Close()
+        End Using
 
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' 1024 is the sampling rate for every channel; each label shows the dominant frequency at
-        ' or above 3 Hz.
+        ' or above 3 Hz. Nothing is analysed before a file is loaded.
+        If DataZ.Count = 0 Then Exit Sub
         Label2.Text = FFT_GRAPH(DataZ.ToArray, 1024, ScatterGraph4)
         Label3.Text = FFT_GRAPH(DataY.ToArray, 1024, ScatterGraph3)
         Label4.Text = FFT_GRAPH(DataX.ToArray, 1024, ScatterGraph2)

@@ -25,7 +25,7 @@ Module Ftp_Module
             Dim Response As FtpWebResponse = Resquest.GetResponse()
             Debug.Print(Response.StatusCode)
             Dim ResponseStream As Stream = Response.GetResponseStream()
-            ResponseStream.ReadTimeout = 5
+            ResponseStream.ReadTimeout = 2000
             Dim Buffer As Byte() = New Byte(1024) {}
 
 
@@ -259,7 +259,9 @@ Public Class LAN_Module
     Public Sub Receve(ByVal Data As String) Handles mainClient.RxData
         LockFlag = True
 
-        RETURN_RAW_DATA_QUE.Enqueue(Data)
+        SyncLock RETURN_RAW_DATA_QUE
+            RETURN_RAW_DATA_QUE.Enqueue(Data)
+        End SyncLock
         Debug.Print(RETURN_RAW_DATA_QUE.Count)
 
         LockFlag = False
@@ -268,7 +270,7 @@ Public Class LAN_Module
     Private Sub RAW_Parsing_Data()
         On Error Resume Next
 
-        Dim lock As New Object
+        Dim lock As Object = RETURN_RAW_DATA_QUE
         Dim Data As String
 
         Dim ReturnParary As String()

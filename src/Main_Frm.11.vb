@@ -173,16 +173,18 @@ Partial Public Class Main_Frm
         ReportView_Frm.rvMain.AutoSize = True
         ReportView_Frm.Show()
         ReportView_Frm.rvMain.RefreshReport()
+        Me.Cursor = Cursors.Default
     End Sub
     ''' <summary>
     ''' Temporarily enlarges the graph and its axis captions, writes it to FileName as PNG, then
-    ''' restores the size. Any error jumps to the end and is not reported to the caller.
+    ''' restores the size. After an error the remaining steps still run, so the graph is restored,
+    ''' and the error is shown at the end.
     ''' </summary>
     Public Overridable Overloads Sub GRAPH_BMP_SAVE(ByVal FileName As String, _
                                         ByRef GRAPHNAME As NationalInstruments.UI.WindowsForms.ScatterGraph, _
                                         ByVal GSize As System.Drawing.Point)
 
-        On Error GoTo IMGSAVE_ERR
+        On Error Resume Next
         Dim GIMG As Image
 
         ' Holds the on-screen size so it can be restored after the export.
@@ -223,8 +225,10 @@ Partial Public Class Main_Frm
 
         GRAPHNAME.Update()
         GRAPHNAME.Refresh()
+        GIMG.Dispose()
 
 IMGSAVE_ERR:
+        If Err.Number <> 0 Then MsgBox(Err.Description)
 
     End Sub
 
@@ -236,7 +240,7 @@ IMGSAVE_ERR:
                                     ByRef GRAPHNAME As NationalInstruments.UI.WindowsForms.Legend, _
                                     ByVal GSize As System.Drawing.Point)
 
-        On Error GoTo IMGSAVE_ERR
+        On Error Resume Next
         Dim GIMG As Image
 
         Dim myRect As System.Drawing.Rectangle
@@ -267,8 +271,10 @@ IMGSAVE_ERR:
 
 
         GRAPHNAME.EndUpdate()
+        GIMG.Dispose()
 
 IMGSAVE_ERR:
+        If Err.Number <> 0 Then MsgBox(Err.Description)
 
     End Sub
 

@@ -39,9 +39,9 @@ Partial Public Class Main_Frm
             End If
 
             If e.KeyCode = Keys.D Then
-                ' Rows with HISTOGRAM in column 3 are not opened here; column 12 holds the file
-                ' passed to ReadFile.
-                If dvList.CurrentRow.Cells(3).Value <> "HISTOGRAM" Then
+                ' Rows with HISTOGRAM in column 3 are not opened here, nor is anything without a
+                ' current row; column 12 holds the file passed to ReadFile.
+                If dvList.CurrentRow IsNot Nothing AndAlso dvList.CurrentRow.Cells(3).Value <> "HISTOGRAM" Then
                     Me.Cursor = Cursors.WaitCursor
                     Call LoadData()
                     Call DPM_Open(ReadFile(dvList.CurrentRow.Cells(12).Value, True))
@@ -56,12 +56,10 @@ Partial Public Class Main_Frm
                 Call ResizeForm()
             End If
             If e.KeyCode = Keys.T Then
-                ' The current calibration is the default text. Cancel or an empty entry keeps the
-                ' old value, but it is still written back below.
+                ' The current calibration is the default text. Cancel, an empty or a non-numeric
+                ' entry keeps the old value, but it is still written back below.
                 str = InputBox("Histogram Data", , HistoCalibration)
-                If (str <> "") Then
-                    ' Val gives 0 for text that is not numeric, and that 0 is saved; only the
-                    ' check on the next load turns it back into 1.
+                If IsNumeric(str) Then
                     HistoCalibration = Val(str)
                 End If
                 INIControl.SetINI("SETUP", "HISTOCAL", HistoCalibration)

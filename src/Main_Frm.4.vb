@@ -10,6 +10,7 @@ Partial Public Class Main_Frm
     Private Sub Save_FIle_Find(ByVal fname As String, ByVal bMsg As Boolean, ByVal fname_org As String)
 
         Dim d As Double() 'Sound Data
+        Dim text_out As System.IO.StreamWriter = Nothing
 
         Try
             Dim stEvent As stEventHead
@@ -18,7 +19,7 @@ Partial Public Class Main_Frm
 
             ' False overwrites any existing file at fname. The header is read from fname_org, so
             ' the source and target can differ.
-            Dim text_out As New System.IO.StreamWriter(fname, False, System.Text.Encoding.UTF8)
+            text_out = New System.IO.StreamWriter(fname, False, System.Text.Encoding.UTF8)
 
             ' Header lines are label,value pairs, two pairs per line.
             text_out.WriteLine("Project," & stEvent.parameter.project & ",Company," & stEvent.parameter.company)
@@ -85,6 +86,7 @@ Partial Public Class Main_Frm
                 MsgBox("Save Complete..")
             End If
         Catch ex As Exception
+            If text_out IsNot Nothing Then text_out.Close()
             MsgBox(ex.Message)
 
         End Try
@@ -171,10 +173,10 @@ Partial Public Class Main_Frm
                 grpdb.YAxes(0).Caption = "Mic."
                 dvSpectrumMax.Columns(3).HeaderText = "Mic (dB L)"
                 grpSpecS.YAxes(0).Caption = "Mic (dB L)"
-                grpHistoS.YAxes(0).Caption = "Mic (dB A)"
+                grpHistoS.YAxes(0).Caption = "Mic (dB L)"
                 dvMax_RTG.Columns(3).HeaderText = "Mic (dB L)"
-                dvMaxV.Columns(3).HeaderText = "Mic (dB A)"
-                dvHistoMax.Columns(4).HeaderText = "Mic (dB A)"
+                dvMaxV.Columns(3).HeaderText = "Mic (dB L)"
+                dvHistoMax.Columns(4).HeaderText = "Mic (dB L)"
                 grpRTG_S.YAxes(0).Caption = "Mic (dB L)"
                 grpRTE_S.YAxes(0).Caption = "Mic (dB L)"
         End Select

@@ -205,9 +205,9 @@ Partial Public Class Main_Frm
 
             iRec = CDbl(fromREC_Value(rData.parameter.rec))
             ' Spacing between environmental points. For example, a record length of 3600 with 1800
-            ' dBA levels gives 2 seconds per point. The spacing comes from Eco_dba's length, while
-            ' the time axis below is sized from Eco_X's length.
-            DATE_POINT_CURR = iRec / rData.RawData.Eco_dba.Length
+            ' points gives 2 seconds per point. The spacing comes from Eco_X's length, as does the
+            ' time axis below.
+            DATE_POINT_CURR = iRec / rData.RawData.Eco_X.Length
             ' The graphs get DateTime labels because the X values below are dates converted to
             ' Double.
             grpRTE_X.XAxes(0).MajorDivisions.LabelFormat = New NationalInstruments.UI.FormatString(NationalInstruments.UI.FormatStringMode.DateTime, "yy-MM-dd HH:mm:ss")
@@ -253,15 +253,18 @@ Partial Public Class Main_Frm
                     ToolStripProgressBar1.Value = i
                     System.Windows.Forms.Application.DoEvents()
                     ' LoadCancel is reset once honoured, so the next load does not stop at its
-                    ' first point.
+                    ' first point. The time axis keeps only the stamps filled so far, and the
+                    ' graphs plot only that many points.
                     If LoadCancel Then
                         LoadCancel = False
                         ToolStripProgressBar1.Value = 0
+                        ReDim Preserve DateTimeReco(i)
                         Exit For
                     End If
                 Next
             Catch ex As Exception
                 Me.Enabled = True
+                MsgBox(ex.Message)
             End Try
 
 

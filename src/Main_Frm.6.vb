@@ -79,11 +79,12 @@ Partial Public Class Main_Frm
             GraphX1(int1) = DataConverter.Convert(ConvertTime.AddSeconds(DeltaTime * int1), GetType(Double))
             ToolStripProgressBar1.Value = int1
             Application.DoEvents()
-            ' LoadCancel is cleared here so the next load does not start cancelled. Time entries
-            ' after the cancel point keep their default of zero.
+            ' LoadCancel is cleared here so the next load does not start cancelled. The time axis
+            ' keeps only the entries filled so far, and the graphs plot only that many points.
             If LoadCancel = True Then
                 LoadCancel = False
                 ToolStripProgressBar1.Value = 0
+                ReDim Preserve GraphX1(int1)
                 Exit For
             End If
         Next
@@ -178,8 +179,9 @@ Partial Public Class Main_Frm
         dvHistoMax.Rows(1).Cells(1).Value = Format(ConvertTime, "yyyy-MM-dd HH:mm:ss")
 
         ' Here "Min" means the sample closest to zero, found by magnitude and shown with its sign.
-        ' The search starts from Max.
+        ' The search starts from Max, which is the result when no sample is closer to zero.
         VectorMaxValue = grpHistoZ.Plots(0).GetYData.Max
+        VectorMinValue = VectorMaxValue
         For int1 = 0 To grpHistoZ.Plots(0).GetYData.Length - 1
             If VectorMaxValue > Abs(grpHistoZ.Plots(0).GetYData(int1)) Then
                 VectorMaxValue = Abs(grpHistoZ.Plots(0).GetYData(int1))
@@ -205,6 +207,7 @@ Partial Public Class Main_Frm
 
         '220.1112
         VectorMaxValue = grpHistoY.Plots(0).GetYData.Max
+        VectorMinValue = VectorMaxValue
         For int1 = 0 To grpHistoY.Plots(0).GetYData.Length - 1
             If VectorMaxValue > Abs(grpHistoY.Plots(0).GetYData(int1)) Then
                 VectorMaxValue = Abs(grpHistoY.Plots(0).GetYData(int1))
@@ -230,6 +233,7 @@ Partial Public Class Main_Frm
         dvHistoMax.Rows(1).Cells(3).Value = Format(ConvertTime, "yyyy-MM-dd HH:mm:ss")
 
         VectorMaxValue = grpHistoX.Plots(0).GetYData.Max
+        VectorMinValue = VectorMaxValue
         For int1 = 0 To grpHistoX.Plots(0).GetYData.Length - 1
             If VectorMaxValue > Abs(grpHistoX.Plots(0).GetYData(int1)) Then
                 VectorMaxValue = Abs(grpHistoX.Plots(0).GetYData(int1))
@@ -256,6 +260,7 @@ Partial Public Class Main_Frm
         dvHistoMax.Rows(1).Cells(4).Value = Format(ConvertTime, "yyyy-MM-dd HH:mm:ss")
 
         VectorMaxValue = grpHistoS.Plots(0).GetYData.Max
+        VectorMinValue = VectorMaxValue
         For int1 = 0 To grpHistoS.Plots(0).GetYData.Length - 1
             If VectorMaxValue > Abs(grpHistoS.Plots(0).GetYData(int1)) Then
                 VectorMaxValue = Abs(grpHistoS.Plots(0).GetYData(int1))

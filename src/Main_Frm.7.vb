@@ -511,6 +511,7 @@ Partial Public Class Main_Frm
                 MsgBox("Save Complete..")
             End If
         Catch ex As Exception
+            If ewriter IsNot Nothing Then ewriter.Close()
             MsgBox(ex.Message)
         End Try
 

@@ -224,8 +224,9 @@ Partial Public Class Main_Frm
 
         Dim dA_Freq As Double = Revision(Val(lbFFT_S.Text))
 
-        ' The absolute dB(L) peak minus 32 is printed here; e.g. 120 gives 88.
-        parameters.Add(New ReportParameter("DBA", "dB(A): " & CStr(Math.Round((Math.Abs(rData.Result.dBL_pv) - 32), RoundPoint))))
+        ' The absolute dB(L) peak plus the A-weighting at the sound's main frequency is printed
+        ' here; e.g. 120 at 50 Hz gives 120 - 26.2 = 93.8.
+        parameters.Add(New ReportParameter("DBA", "dB(A): " & CStr(Math.Round((Math.Abs(rData.Result.dBL_pv) + dA_Freq), RoundPoint))))
 
         parameters.Add(New ReportParameter("SoundFrq", "Freq(Hz): " & CStr(Math.Round(Val(lbFFT_S.Text), RoundPoint))))
 

@@ -335,8 +335,8 @@ Module Main_Module
 
         mData1 = mData
 
-        ' Any exception, including a failed conversion or a file error, is swallowed here, and the
-        ' caller gets no signal.
+        ' Any exception, including a failed conversion or a file error, closes the file and goes
+        ' on to the caller.
         Try
             lByte.AddRange(BitConverter.GetBytes(mData1.Result.x_dBV))
             lByte.AddRange(BitConverter.GetBytes(mData1.Result.y_dBV))
@@ -598,13 +598,14 @@ Module Main_Module
             Debug.Print(CStr(lByte.Count))
             ' The file is opened only after the whole buffer is built, so a conversion failure
             ' above leaves the file unopened.
-            bw = New System.IO.BinaryWriter(System.IO.File.Open(FileName, IO.FileMode.OpenOrCreate))
+            bw = New System.IO.BinaryWriter(System.IO.File.Open(FileName, IO.FileMode.Create))
             bw.Write(lByte.ToArray())
             bw.Close()
 
 
         Catch ex As Exception
-
+            If bw IsNot Nothing Then bw.Close()
+            Throw
         End Try
 
     End Sub

@@ -216,9 +216,10 @@ Public Class SHAChart_Frm
             End If
         Next
 
-        ' i picks the combination used for the vector-sum chart and the result labels.
+        ' i picks the combination used for the vector-sum chart and the result labels: the one
+        ' with the smallest of the three minima.
         i = IIf(PPVData(zTemp).PPVX < PPVData(yTemp).PPVY, zTemp, yTemp)
-        i = IIf(PPVData(i).PPVX < PPVData(xTemp).PPVY, i, xTemp)
+        i = IIf(Math.Min(PPVData(zTemp).PPVX, PPVData(yTemp).PPVY) < PPVData(xTemp).PPVZ, i, xTemp)
 
         Debug.Print(zTemp & "/" & yTemp & "/" & xTemp)
 

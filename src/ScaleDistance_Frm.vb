@@ -115,6 +115,7 @@ Public Class ScaleDistance_Frm
         ReportView_Frm.rvMain.AutoSize = True
         ReportView_Frm.Show()
         ReportView_Frm.rvMain.RefreshReport()
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave.Click
@@ -140,9 +141,11 @@ Public Class ScaleDistance_Frm
         For Each row As DataGridViewRow In dvMain.Rows
             For Each cell As DataGridViewCell In row.Cells
                 Debug.Print(cell.Value)
-                ' Values are written without quoting. ReadData splits on every comma, so a comma
-                ' inside a value shifts every later column.
-                outData &= cell.Value & ","
+                ' A value holding a comma or a quote is written in quotes, its quotes doubled, so
+                ' that ReadData reads it back as one field.
+                Dim cellText As String = "" & cell.Value
+                If cellText.Contains(",") Or cellText.Contains("""") Then cellText = """" & cellText.Replace("""", """""") & """"
+                outData &= cellText & ","
             Next
             outData = Microsoft.VisualBasic.Left(outData, outData.Count - 1)
             strCVS.WriteLine(outData)
@@ -162,7 +165,7 @@ Public Class ScaleDistance_Frm
     End Sub
 
     Private Sub ReadData(ByVal FileName As String)
-        Dim sr As New System.IO.StreamReader(FileName)
+        Using sr As New System.IO.StreamReader(FileName)
         Dim strData As String
         Dim tempData As New stSD
         Dim BackData As New List(Of stSD)
@@ -172,8 +175,10 @@ Public Class ScaleDistance_Frm
         ' The first line is the header row written by SaveData and is skipped.
         strData = sr.ReadLine
         Do Until strData Is Nothing
-            ' The split fields fill the columns by position, in the order SaveData wrote them.
-            rowIndex = dvMain.Rows.Add(strData.Split(","c))
+            ' The fields, quoted ones unquoted, fill the columns by position, in the order SaveData
+            ' wrote them.
+            Dim fields As New FileIO.TextFieldParser(New System.IO.StringReader(strData)) With {.Delimiters = {","}, .TrimWhiteSpace = False}
+            rowIndex = dvMain.Rows.Add(fields.ReadFields())
             tempData.dDate = dvMain.Rows(rowIndex).Cells(1).Value
             tempData.Serial = dvMain.Rows(rowIndex).Cells(0).Value
             tempData.TranPeak = dvMain.Rows(rowIndex).Cells(2).Value
@@ -189,6 +194,7 @@ Public Class ScaleDistance_Frm
         ' holds after a load.
         ReturnData = BackData
         sr.Close()
+        End Using
     End Sub
 
 End Class

@@ -72,6 +72,8 @@ Public Class TCPIPClass
         Catch ex As Exception
             'SOCKET 오류가 날 경우에는 
             cListener.Close()
+            cListener = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
+            cListener.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, True)
             cListener.Bind(New IPEndPoint(IPAddress.Any, cPort))
         End Try
 
@@ -108,7 +110,8 @@ Public Class TCPIPClass
         Do While (1 = 1)
 
             Try
-                ' Blocks until a client connects, and replaces cClient.
+                ' Blocks until a client connects, and replaces cClient, closed first.
+                If cClient IsNot Nothing Then cClient.Close()
                 cClient = cListener.Accept()
             Catch ex As Exception
             End Try
@@ -124,7 +127,8 @@ Public Class TCPIPClass
                         WholeString = System.Text.ASCIIEncoding.ASCII.GetString(ReceiveByte, 0, NumberOfBytes)
                         RaiseEvent RxData(WholeString)
                     Else
-
+                        ' 0 bytes: the client closed its side, so the next one is accepted.
+                        Exit Do
                     End If
 
                     Thread.Sleep(10)

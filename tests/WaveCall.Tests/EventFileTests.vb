@@ -15,6 +15,8 @@ Public Class EventFileTests
         Assert.Equal(1024, head.RawData.Geo_Z.Length)
         Assert.Equal(CSng(EventFiles.Wave(1024, 4.5, 40, 1024)(7)), CSng(head.RawData.Geo_Z(7)))
         Assert.Equal("2024-01-02 10:20:30.123", EnDecord_Module.fromEventTIme(head.Result.EventTime))
+        Assert.Equal("2024-01-02 10:20:30.005", EnDecord_Module.fromEventTIme("24-01-02-10-20-30-00-05"))
+        Assert.Equal(5000, head.parameter.port)
         Assert.Equal("30 s", EnDecord_Module.fromREC(head.parameter.rec))
         Assert.Equal("30", EnDecord_Module.fromREC_Value(head.parameter.rec))
         Assert.Equal("10 h", EnDecord_Module.fromTi(head.parameter.ti))
@@ -22,6 +24,20 @@ Public Class EventFileTests
         Assert.Equal("GEOTRIG", EnDecord_Module.fromMeasureMode(head.parameter.measmode))
         Assert.Equal("1024", EnDecord_Module.fromSampling(head.parameter.sampling))
         Assert.Equal("192.168.0.10", EnDecord_Module.fromIP(head.parameter.ip))
+    End Sub
+
+    <Fact>
+    Sub RewritingWithFewerSamplesLeavesNoOldBytesAndAFailedWriteThrows()
+        Dim folder = NewTempFolder()
+        Dim fileName = WriteEvent(folder, "e.txt", MakeEvent("3"))
+        Dim fresh = WriteEvent(folder, "fresh.txt", MakeEvent("2"))
+
+        WriteEvent(folder, "e.txt", MakeEvent("2"))
+
+        Assert.Equal(File.ReadAllBytes(fresh), File.ReadAllBytes(fileName))
+        Dim bad = MakeEvent("2")
+        bad.parameter.ip = "not-an-ip"
+        Assert.ThrowsAny(Of Exception)(Sub() WriteEvent(folder, "bad.txt", bad))
     End Sub
 
     <Fact>

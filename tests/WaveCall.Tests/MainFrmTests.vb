@@ -101,12 +101,17 @@ Public Class MainFrmTests
         Assert.Equal(2, frm.TabControl1.SelectedIndex)
         Assert.Equal(60, frm.grpHistoZ.Plots(0).GetYData().Length)
         Assert.Equal(CSng(Peak(e.RawData.Histo_Z)), CSng(frm.dvHistoMax.Rows(0).Cells(1).Value))
+        ' The event's sound is dB(L) (printer_option2 "02").
+        Assert.Equal("Mic (dB L)", frm.dvHistoMax.Columns(4).HeaderText)
+        Assert.Equal("Mic (dB L)", frm.grpHistoS.YAxes(0).Caption)
     End Sub
 
     <Fact>
     Sub OpeningEnvironmentalEventFillsStatistics()
         Dim e = MakeEvent("0", "1")
         e.Result.z_Leq = 61.5
+        ' Fewer dB(A) levels than vibration points: the time axis still spans the 30 s record.
+        e.eco_dba_NumOfEvents = 512 : e.RawData.Eco_dba = e.RawData.Eco_dba.Take(512).ToArray()
         WriteEvent(folder, "g.txt", e)
 
         Open(0)
@@ -114,6 +119,30 @@ Public Class MainFrmTests
         Assert.Equal(5, frm.TabControl1.SelectedIndex)
         Assert.Equal(61.5, frm.dvVib.Rows(0).Cells(2).Value)
         Assert.Equal(1024, frm.grpRTE_Z.Plots(0).GetYData().Length)
+        Dim times = frm.grpRTE_Z.Plots(0).GetXData()
+        Assert.InRange((ToDate(times.Last()) - ToDate(times.First())).TotalSeconds, 29.9, 30.0)
+    End Sub
+
+    Shared Function ToDate(x As Double) As Date
+        Return NationalInstruments.DataConverter.Convert(x, GetType(Date))
+    End Function
+
+    <Fact>
+    Sub CtrlCDuringALoadPlotsOnlyTheTimesFilledSoFar()
+        WriteEvent(folder, "a.txt", MakeEvent("0", "1"))
+        frm.RefreshDir()
+        frm.dvList.CurrentCell = frm.dvList.Rows(0).Cells(0)
+        ' Ctrl+C pressed while the load runs.
+        Dim ctrlC As New System.Windows.Forms.Timer With {.Interval = 1}
+        AddHandler ctrlC.Tick, Sub() Press(System.Windows.Forms.Keys.C)
+        ctrlC.Start()
+        Run("LoadData")
+        ctrlC.Dispose()
+
+        Dim times = frm.grpRTE_Z.Plots(0).GetXData()
+        Assert.InRange(times.Length, 1, 1023)
+        Assert.Equal(times.Length, frm.grpRTE_Z.Plots(0).GetYData().Length)
+        Assert.True(times.Min() > 0)
     End Sub
 
     <Fact>
@@ -183,6 +212,16 @@ Public Class MainFrmTests
         Assert.Equal({4.5, 4.5}, sd.ReturnData.Select(Function(r) r.PPV))
         ' The environmental event has no mic samples, so the air chart leaves it out.
         Assert.Equal({120.0, -100000.0}, sd.ReturnData.Select(Function(r) r.MicPeak))
+
+        ' Saved and loaded back, a description with a comma and a quote stays one field.
+        sd.dvMain.Rows(0).Cells(9).Value = "north, by the ""old"" gate"
+        Dim wsdf = Path.Combine(folder, "sd.wsdf")
+        For Each name In {"SaveData", "ReadData"}
+            GetType(ScaleDistance_Frm).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(sd, {wsdf})
+        Next
+        Assert.Equal(2, sd.dvMain.RowCount)
+        Assert.Equal("north, by the ""old"" gate", sd.dvMain.Rows(0).Cells(9).Value)
+        Assert.Equal({"SITE-A", "PIT-9"}, sd.ReturnData.Select(Function(r) r.Location))
         sd.Dispose()
     End Sub
 
@@ -195,6 +234,8 @@ Public Class MainFrmTests
 
         Run("OpenRealTimeDataToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Dim f1 = Global.WaveCall.My.MyProject.Forms.Form1
+        ' Before a file is loaded there is nothing to analyse.
+        f1.Button2.PerformClick()
         GetType(Form1).GetMethod("FileLoad", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f1, {csv})
         f1.Button2.PerformClick()
         f1.Button3.PerformClick()

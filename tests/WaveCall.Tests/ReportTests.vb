@@ -39,7 +39,7 @@ Partial Public Class MainFrmTests
         Dim texts = MainFrmTests.Texts(shown)
         Assert.Equal("WAVE ON Vibration Report (with sound)", texts(0))
         For Each expected In {"Location: SITE-A   ", "PTZ Z: " & Math.Round(Peak(z), 4), "Freq Z: 40", "Freq X: 20",
-                              "Time Z: 1.25", "PAV Z: " & Math.Round(pav, 4), "USBM TEXT: DGMS India", "DBA: dB(A): 88"}
+                              "Time Z: 1.25", "PAV Z: " & Math.Round(pav, 4), "USBM TEXT: DGMS India", "DBA: dB(A): 93.8"}
             Assert.Contains(expected, texts)
         Next
         ' The DPM chart with its legends and the Z, Y, X and sound graphs.
@@ -108,6 +108,8 @@ Partial Public Class MainFrmTests
 
     <Fact>
     Sub CtrlDDrawsTheEventOnTheChosenStandardsLimitCurves()
+        ' With no event listed Ctrl+D does nothing.
+        Press(System.Windows.Forms.Keys.D)
         Dim e = MakeEvent("3")
         e.Result.rec = "1-0"
         WriteEvent(folder, "v.txt", e)
@@ -128,6 +130,25 @@ Partial Public Class MainFrmTests
         Assert.True(chart.grpDin.Visible)
         Assert.False(chart.grpMain.Visible)
         chart.Dispose()
+    End Sub
+
+    <Fact>
+    Sub GraphImageThatCannotBeWrittenIsReportedAndTheGraphRestored()
+        Dim size = frm.grpZ.Size
+        Dim answer As New System.Windows.Forms.Timer With {.Interval = 200}
+        Dim shown As String = Nothing
+        AddHandler answer.Tick, Sub()
+                                    ' Reads and closes the program's message box.
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                        If f IsNot frm Then shown = String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) : f.Close()
+                                    Next
+                                End Sub
+        answer.Start()
+        frm.GRAPH_BMP_SAVE(Path.Combine(folder, "missing", "graph.png"), frm.grpZ, New System.Drawing.Point(3500, 1050))
+        answer.Stop()
+
+        Assert.Equal(size, frm.grpZ.Size)
+        Assert.NotNull(shown)
     End Sub
 
 End Class
