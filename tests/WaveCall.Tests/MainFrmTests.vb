@@ -193,6 +193,36 @@ Public Class MainFrmTests
     End Sub
 
     <Fact>
+    Sub ShaShowsTheCombinationWithTheSmallestSummedPeakOfAnyAxis()
+        ' The small Y decides. Given Y's samples on every axis, all three agree on Y's best
+        ' combination, which a loud X and a louder Z must not change.
+        Dim e = MakeEvent("3")
+        Dim y = e.RawData.Geo_Y
+        Dim shown As New List(Of String)
+        For Each loud In {False, True}
+            Dim sha As New SHAChart_Frm
+            sha.readData = e
+            sha.readData.RawData.Geo_X = If(loud, e.RawData.Geo_X.Select(Function(v) v * 100).ToArray(), y)
+            sha.readData.RawData.Geo_Z = If(loud, e.RawData.Geo_Z.Select(Function(v) v * 10).ToArray(), y)
+            sha.Show()
+            Dim answer As New System.Windows.Forms.Timer With {.Interval = 200}
+            AddHandler answer.Tick, Sub()
+                                        ' Closes "Calculation Complete...".
+                                        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                            If f IsNot frm And f IsNot sha Then f.DialogResult = DialogResult.OK
+                                        Next
+                                    End Sub
+            answer.Start()
+            sha.btCalc.PerformClick()
+            answer.Dispose()
+            shown.Add(sha.lbHoleNumber.Text & "/" & sha.lbRowNumber.Text & "/" & sha.lbYPPVSum.Text)
+            sha.Dispose()
+        Next
+
+        Assert.Equal(shown(0), shown(1))
+    End Sub
+
+    <Fact>
     Sub ScaleDistanceListsSelectedRowsInListOrder()
         Dim loud = MakeEvent("3")
         loud.Result.dBL_pv = 120
