@@ -13,18 +13,18 @@ Partial Class Main_Frm
         Me.YAxis24.Caption = "Mic"
         Me.ScatterPlot63.HistoryCapacity = 1000000
         Me.ScatterPlot63.LineColor = System.Drawing.Color.Black
-        Me.ScatterPlot63.LineColorPrecedence = CType(1, NationalInstruments.UI.ColorPrecedence)
+        Me.ScatterPlot63.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
         Me.ScatterPlot63.LineStyle = NationalInstruments.UI.LineStyle.Dash
         Me.ScatterPlot63.XAxis = Me.XAxis24
         Me.ScatterPlot63.YAxis = Me.YAxis24
         Me.ScatterPlot64.LineColor = System.Drawing.Color.Black
-        Me.ScatterPlot64.LineColorPrecedence = CType(1, NationalInstruments.UI.ColorPrecedence)
+        Me.ScatterPlot64.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
         Me.ScatterPlot64.LineStyle = NationalInstruments.UI.LineStyle.Dash
         Me.ScatterPlot64.XAxis = Me.XAxis24
         Me.ScatterPlot64.YAxis = Me.YAxis24
         Me.grpRTE_X.Border = NationalInstruments.UI.Border.None
         Me.grpRTE_X.CaptionBackColor = System.Drawing.Color.White
-        Me.grpRTE_X.CaptionPosition = CType(2, NationalInstruments.UI.CaptionPosition)
+        Me.grpRTE_X.CaptionPosition = NationalInstruments.UI.CaptionPosition.Left
         Me.grpRTE_X.Cursors.AddRange(New NationalInstruments.UI.XYCursor() {Me.XyCursor21})
         Me.grpRTE_X.Location = New System.Drawing.Point(2, 437)
         Me.grpRTE_X.Name = "grpRTE_X"
@@ -36,17 +36,17 @@ Partial Class Main_Frm
         Me.grpRTE_X.UseColorGenerator = True
         Me.grpRTE_X.XAxes.AddRange(New NationalInstruments.UI.XAxis() {Me.XAxis25})
         Me.grpRTE_X.YAxes.AddRange(New NationalInstruments.UI.YAxis() {Me.YAxis25})
-        Me.XyCursor21.HorizontalCrosshairMode = CType(0, NationalInstruments.UI.CursorCrosshairMode)
+        Me.XyCursor21.HorizontalCrosshairMode = NationalInstruments.UI.CursorCrosshairMode.None
         Me.XyCursor21.Plot = Me.ScatterPlot65
         Me.XyCursor21.PointStyle = NationalInstruments.UI.PointStyle.SolidTriangleUp
-        Me.XyCursor21.VerticalCrosshairMode = CType(0, NationalInstruments.UI.CursorCrosshairMode)
+        Me.XyCursor21.VerticalCrosshairMode = NationalInstruments.UI.CursorCrosshairMode.None
         Me.XyCursor21.Visible = False
         Me.ScatterPlot65.FillMode = CType(3, NationalInstruments.UI.PlotFillMode)
         Me.ScatterPlot65.FillToBaseColor = System.Drawing.Color.Blue
         Me.ScatterPlot65.FillToBaseStyle = NationalInstruments.UI.FillStyle.None
         Me.ScatterPlot65.HistoryCapacity = 1000000
         Me.ScatterPlot65.LineColor = System.Drawing.Color.Blue
-        Me.ScatterPlot65.LineColorPrecedence = CType(1, NationalInstruments.UI.ColorPrecedence)
+        Me.ScatterPlot65.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
         Me.ScatterPlot65.LineStep = CType(3, NationalInstruments.UI.LineStep)
         Me.ScatterPlot65.LineStyle = NationalInstruments.UI.LineStyle.None
         Me.ScatterPlot65.LineToBaseColor = System.Drawing.Color.Blue
@@ -58,19 +58,19 @@ Partial Class Main_Frm
         Me.YAxis25.Caption = "Trans. (X)"
         Me.ScatterPlot66.HistoryCapacity = 1000000
         Me.ScatterPlot66.LineColor = System.Drawing.Color.Black
-        Me.ScatterPlot66.LineColorPrecedence = CType(1, NationalInstruments.UI.ColorPrecedence)
+        Me.ScatterPlot66.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
         Me.ScatterPlot66.LineStyle = NationalInstruments.UI.LineStyle.Dash
         Me.ScatterPlot66.XAxis = Me.XAxis25
         Me.ScatterPlot66.YAxis = Me.YAxis25
         Me.ScatterPlot67.HistoryCapacity = 1000000
         Me.ScatterPlot67.LineColor = System.Drawing.Color.Black
-        Me.ScatterPlot67.LineColorPrecedence = CType(1, NationalInstruments.UI.ColorPrecedence)
+        Me.ScatterPlot67.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
         Me.ScatterPlot67.LineStyle = NationalInstruments.UI.LineStyle.Dash
         Me.ScatterPlot67.XAxis = Me.XAxis25
         Me.ScatterPlot67.YAxis = Me.YAxis25
         Me.grpRTE_Y.Border = NationalInstruments.UI.Border.None
         Me.grpRTE_Y.CaptionBackColor = System.Drawing.Color.White
-        Me.grpRTE_Y.CaptionPosition = CType(2, NationalInstruments.UI.CaptionPosition)
+        Me.grpRTE_Y.CaptionPosition = NationalInstruments.UI.CaptionPosition.Left
         Me.grpRTE_Y.Cursors.AddRange(New NationalInstruments.UI.XYCursor() {Me.XyCursor22})
         Me.grpRTE_Y.Location = New System.Drawing.Point(2, 330)
         Me.grpRTE_Y.Name = "grpRTE_Y"
@@ -82,17 +82,17 @@ Partial Class Main_Frm
         Me.grpRTE_Y.UseColorGenerator = True
         Me.grpRTE_Y.XAxes.AddRange(New NationalInstruments.UI.XAxis() {Me.XAxis26})
         Me.grpRTE_Y.YAxes.AddRange(New NationalInstruments.UI.YAxis() {Me.YAxis26})
-        Me.XyCursor22.HorizontalCrosshairMode = CType(0, NationalInstruments.UI.CursorCrosshairMode)
+        Me.XyCursor22.HorizontalCrosshairMode = NationalInstruments.UI.CursorCrosshairMode.None
         Me.XyCursor22.Plot = Me.ScatterPlot68
         Me.XyCursor22.PointStyle = NationalInstruments.UI.PointStyle.SolidTriangleUp
-        Me.XyCursor22.VerticalCrosshairMode = CType(0, NationalInstruments.UI.CursorCrosshairMode)
+        Me.XyCursor22.VerticalCrosshairMode = NationalInstruments.UI.CursorCrosshairMode.None
         Me.XyCursor22.Visible = False
         Me.ScatterPlot68.FillMode = CType(3, NationalInstruments.UI.PlotFillMode)
         Me.ScatterPlot68.FillToBaseColor = System.Drawing.Color.Black
         Me.ScatterPlot68.FillToBaseStyle = NationalInstruments.UI.FillStyle.None
         Me.ScatterPlot68.HistoryCapacity = 1000000
         Me.ScatterPlot68.LineColor = System.Drawing.Color.Black
-        Me.ScatterPlot68.LineColorPrecedence = CType(1, NationalInstruments.UI.ColorPrecedence)
+        Me.ScatterPlot68.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
         Me.ScatterPlot68.LineStep = CType(3, NationalInstruments.UI.LineStep)
         Me.ScatterPlot68.LineStyle = NationalInstruments.UI.LineStyle.None
         Me.ScatterPlot68.LineToBaseColor = System.Drawing.Color.Black
@@ -104,19 +104,19 @@ Partial Class Main_Frm
         Me.YAxis26.Caption = "Long. (Y)"
         Me.ScatterPlot69.HistoryCapacity = 1000000
         Me.ScatterPlot69.LineColor = System.Drawing.Color.Black
-        Me.ScatterPlot69.LineColorPrecedence = CType(1, NationalInstruments.UI.ColorPrecedence)
+        Me.ScatterPlot69.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
         Me.ScatterPlot69.LineStyle = NationalInstruments.UI.LineStyle.Dash
         Me.ScatterPlot69.XAxis = Me.XAxis26
         Me.ScatterPlot69.YAxis = Me.YAxis26
         Me.ScatterPlot70.HistoryCapacity = 1000000
         Me.ScatterPlot70.LineColor = System.Drawing.Color.Black
-        Me.ScatterPlot70.LineColorPrecedence = CType(1, NationalInstruments.UI.ColorPrecedence)
+        Me.ScatterPlot70.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
         Me.ScatterPlot70.LineStyle = NationalInstruments.UI.LineStyle.Dash
         Me.ScatterPlot70.XAxis = Me.XAxis26
         Me.ScatterPlot70.YAxis = Me.YAxis26
         Me.grpRTE_Z.Border = NationalInstruments.UI.Border.None
         Me.grpRTE_Z.CaptionBackColor = System.Drawing.Color.White
-        Me.grpRTE_Z.CaptionPosition = CType(2, NationalInstruments.UI.CaptionPosition)
+        Me.grpRTE_Z.CaptionPosition = NationalInstruments.UI.CaptionPosition.Left
         Me.grpRTE_Z.Cursors.AddRange(New NationalInstruments.UI.XYCursor() {Me.XyCursor23})
         Me.grpRTE_Z.Location = New System.Drawing.Point(2, 223)
         Me.grpRTE_Z.Name = "grpRTE_Z"
@@ -128,17 +128,17 @@ Partial Class Main_Frm
         Me.grpRTE_Z.UseColorGenerator = True
         Me.grpRTE_Z.XAxes.AddRange(New NationalInstruments.UI.XAxis() {Me.XAxis27})
         Me.grpRTE_Z.YAxes.AddRange(New NationalInstruments.UI.YAxis() {Me.YAxis27})
-        Me.XyCursor23.HorizontalCrosshairMode = CType(0, NationalInstruments.UI.CursorCrosshairMode)
+        Me.XyCursor23.HorizontalCrosshairMode = NationalInstruments.UI.CursorCrosshairMode.None
         Me.XyCursor23.Plot = Me.ScatterPlot71
         Me.XyCursor23.PointStyle = NationalInstruments.UI.PointStyle.SolidTriangleUp
-        Me.XyCursor23.VerticalCrosshairMode = CType(0, NationalInstruments.UI.CursorCrosshairMode)
+        Me.XyCursor23.VerticalCrosshairMode = NationalInstruments.UI.CursorCrosshairMode.None
         Me.XyCursor23.Visible = False
         Me.ScatterPlot71.FillMode = CType(3, NationalInstruments.UI.PlotFillMode)
         Me.ScatterPlot71.FillToBaseColor = System.Drawing.Color.Red
         Me.ScatterPlot71.FillToBaseStyle = NationalInstruments.UI.FillStyle.None
         Me.ScatterPlot71.HistoryCapacity = 1000000
         Me.ScatterPlot71.LineColor = System.Drawing.Color.Red
-        Me.ScatterPlot71.LineColorPrecedence = CType(1, NationalInstruments.UI.ColorPrecedence)
+        Me.ScatterPlot71.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
         Me.ScatterPlot71.LineStep = CType(3, NationalInstruments.UI.LineStep)
         Me.ScatterPlot71.LineStyle = NationalInstruments.UI.LineStyle.None
         Me.ScatterPlot71.LineToBaseColor = System.Drawing.Color.Red
@@ -152,13 +152,13 @@ Partial Class Main_Frm
         Me.YAxis27.CaptionForeColor = System.Drawing.Color.Black
         Me.ScatterPlot72.HistoryCapacity = 1000000
         Me.ScatterPlot72.LineColor = System.Drawing.Color.Black
-        Me.ScatterPlot72.LineColorPrecedence = CType(1, NationalInstruments.UI.ColorPrecedence)
+        Me.ScatterPlot72.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
         Me.ScatterPlot72.LineStyle = NationalInstruments.UI.LineStyle.Dash
         Me.ScatterPlot72.XAxis = Me.XAxis27
         Me.ScatterPlot72.YAxis = Me.YAxis27
         Me.ScatterPlot73.HistoryCapacity = 1000000
         Me.ScatterPlot73.LineColor = System.Drawing.Color.Black
-        Me.ScatterPlot73.LineColorPrecedence = CType(1, NationalInstruments.UI.ColorPrecedence)
+        Me.ScatterPlot73.LineColorPrecedence = NationalInstruments.UI.ColorPrecedence.UserDefinedColor
         Me.ScatterPlot73.LineStyle = NationalInstruments.UI.LineStyle.Dash
         Me.ScatterPlot73.XAxis = Me.XAxis27
         Me.ScatterPlot73.YAxis = Me.YAxis27
