@@ -5,7 +5,7 @@ Partial Class Main_Frm
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart5()
+    Private Sub InitializeButtonsTimersLayout()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Main_Frm))
         Me.btPreview.Location = New System.Drawing.Point(208, 20)
         Me.btPreview.Name = "btPreview"
