@@ -6,7 +6,7 @@ Module EnDecord_Module
     ''' </summary>
     ''' <param name="FileName">ファイル名</param>
     ''' <returns>読み込みデータ</returns>
-    Friend Function ReadFile(ByVal FileName As String,ByVal DataMode As Boolean) As stEventHead
+    Friend Function ReadFile(ByVal FileName As String,ByVal ReadRawData As Boolean) As stEventHead
         Dim FileRead As System.IO.BinaryReader = Nothing
         Dim EventHead As New stEventHead
 
@@ -157,9 +157,9 @@ Module EnDecord_Module
                 .histo_z_mms_NumOfEvents = BitConverter.ToInt32(allData, wi) : wi += 4
 
             End With
-            ' With DataMode False only the fixed header is decoded, and the event blocks after it
+            ' With ReadRawData False only the fixed header is decoded, and the event blocks after it
             ' are never read.
-            If Not DataMode Then
+            If Not ReadRawData Then
                 FileRead.Close()
                 Return EventHead
             End If
@@ -261,12 +261,11 @@ Module EnDecord_Module
     End Function
     ''' <param name="Data">, "?date?time?msec</param>
     ''' <param name="_Date">?date</param>
-    ''' <param name="_TIme">?time</param>
+    ''' <param name="_Time">?time</param>
     ''' <param name="_mSec">?msec</param>
-    Friend Function fromEventTIme(ByVal Data As String, Optional ByVal _Date As Boolean = True, Optional ByVal _TIme As Boolean = True, Optional ByVal _mSec As Boolean = True) As String
-        Dim StrString As String = Data
+    Friend Function fromEventTime(ByVal Data As String, Optional ByVal _Date As Boolean = True, Optional ByVal _Time As Boolean = True, Optional ByVal _mSec As Boolean = True) As String
         Dim Str As String
-        Dim strArray() As String = StrString.Split("-")
+        Dim strArray() As String = Data.Split("-")
         If _Date Then
             ' The hex text of each byte is used as its digits, and "20" is put in front of the
             ' year. Time "0E-19-1E" would give "0E:19:1E", but "14-25-30" gives "14:25:30". The
@@ -276,7 +275,7 @@ Module EnDecord_Module
             Str = ""
         End If
 
-        If _TIme Then
+        If _Time Then
             Str = Str + strArray(3) + ":" + strArray(4) + ":" + strArray(5)
         End If
 
@@ -290,9 +289,8 @@ Module EnDecord_Module
         Return Trim(Str)
     End Function
     Friend Function fromREC(ByVal Data As String) As String
-        Dim StrString As String = Data
         Dim recString As String
-        Dim strArray() As String = StrString.Split("-")
+        Dim strArray() As String = Data.Split("-")
 
         ' The first byte is the amount in hex and the second is the unit code. For example,
         ' "1E-01" gives "30 m". An unknown unit code returns the bare number.
@@ -310,9 +308,8 @@ Module EnDecord_Module
         Return recString
     End Function
     Friend Function fromREC_Value(ByVal Data As String) As String
-        Dim StrString As String = Data
         Dim recString As String
-        Dim strArray() As String = StrString.Split("-")
+        Dim strArray() As String = Data.Split("-")
 
         ' This returns seconds, for example "1E-01" gives 30 * 60 = 1800. An unknown unit code
         ' leaves the amount unscaled.
@@ -404,40 +401,38 @@ Module EnDecord_Module
     End Function
 
     Friend Function fromTi(ByVal Data As String) As String
-        Dim StrString As String = Data
-        Dim recString As String
-        Dim strArray() As String = StrString.Split("-")
+        Dim tiString As String
+        Dim strArray() As String = Data.Split("-")
 
         ' The unit codes differ from fromREC: here "00" is minutes and "01" is hours. For example,
         ' "0A-01" gives "10 h".
-        recString = Val("&h" + strArray(0))
+        tiString = Val("&h" + strArray(0))
 
         Select Case strArray(1)
             Case "00"
-                recString = recString + " m"
+                tiString = tiString + " m"
             Case "01"
-                recString = recString + " h"
+                tiString = tiString + " h"
             Case Else
         End Select
-        Return recString
+        Return tiString
     End Function
     Friend Function fromTi_Value(ByVal Data As String) As String
-        Dim StrString As String = Data
-        Dim recString As String
-        Dim strArray() As String = StrString.Split("-")
+        Dim tiString As String
+        Dim strArray() As String = Data.Split("-")
 
         ' This returns seconds, for example "0A-01" gives 10 * 3600 = 36000. An unknown unit code
         ' leaves the amount unscaled.
-        recString = Val("&h" + strArray(0))
+        tiString = Val("&h" + strArray(0))
 
         Select Case strArray(1)
             Case "00"
-                recString = recString * 60
+                tiString = tiString * 60
             Case "01"
-                recString = recString * 3600
+                tiString = tiString * 3600
             Case Else
         End Select
-        Return recString
+        Return tiString
     End Function
 
     ''' <summary>
@@ -459,16 +454,15 @@ Module EnDecord_Module
     End Function
 
     Friend Function fromIP(ByVal Data As String) As String
-        Dim StrString As String = Data
-        Dim recString As String
-        Dim strArray() As String = StrString.Split("-")
+        Dim ipString As String
+        Dim strArray() As String = Data.Split("-")
 
-        recString = CInt("&h" + strArray(0)) & "." & _
+        ipString = CInt("&h" + strArray(0)) & "." & _
                     CInt("&h" + strArray(1)) & "." & _
                     CInt("&h" + strArray(2)) & "." & _
                     CInt("&h" + strArray(3))
 
-        Return recString
+        Return ipString
     End Function
 
 End Module

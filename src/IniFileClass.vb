@@ -16,7 +16,7 @@ Public Class IniFileClass
         End If
     End Sub
 
-    Public Sub GetINI(ByVal Section As String, ByVal Key As String, ByRef Object_Name As Object)
+    Public Sub GetINI(ByVal Section As String, ByVal Key As String, ByRef Value As Object)
         Dim RtnLength As Integer
         Dim RtnStr As New StringBuilder(256)
 
@@ -25,11 +25,11 @@ Public Class IniFileClass
         RtnLength = GetPrivateProfileString(Section, Key, "", RtnStr, RtnStr.Capacity, AppDomain.CurrentDomain.BaseDirectory + strFilename)
 
         If RtnLength > 0 Then
-            Object_Name = Left(RtnStr.ToString, RtnLength)
+            Value = Left(RtnStr.ToString, RtnLength)
         Else
             ' A missing key and an empty value both yield the Integer 0, so callers cannot tell
             ' them apart from a stored "0".
-            Object_Name = 0
+            Value = 0
         End If
     End Sub
 
@@ -66,9 +66,9 @@ Public Class IniFileClass
         On Error Resume Next
         If LOG_ENABLE = False Then Exit Sub
         ' Each Index has its own file, and the file is opened for append.
-        Dim wVal As New IO.StreamWriter("C:\MISATOR_LOG" & CStr(Index) & ".TXT", True)
-        wVal.WriteLine(Now & "." & Format(Now.Millisecond, "000") & ", " & EventName & ", " & CStr(Index) & ", " & Message & ", " & Protocol)
-        wVal.Close()
+        Dim LogWriter As New IO.StreamWriter("C:\MISATOR_LOG" & CStr(Index) & ".TXT", True)
+        LogWriter.WriteLine(Now & "." & Format(Now.Millisecond, "000") & ", " & EventName & ", " & CStr(Index) & ", " & Message & ", " & Protocol)
+        LogWriter.Close()
 
         ' The size is checked after writing, so a file can pass 10 MB (10485760 bytes) by one
         ' line. Renaming it makes the next write start a new file.

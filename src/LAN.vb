@@ -6,23 +6,23 @@ Imports System.Threading
 Module Ftp_Module
     Public Function GetList(ByVal DirectoryPath As String) As List(Of String)
         Try
-            Dim B As New Uri(Path.Combine("ftp://" & SystemConfig.IP & "/%2F/home/pi/" & DirectoryPath, ""))
-            Dim Resquest As FtpWebRequest = FtpWebRequest.Create(B)
+            Dim FtpUri As New Uri(Path.Combine("ftp://" & SystemConfig.IP & "/%2F/home/pi/" & DirectoryPath, ""))
+            Dim Request As FtpWebRequest = FtpWebRequest.Create(FtpUri)
 
-            Resquest.Credentials = New NetworkCredential(SystemConfig.ID, SystemConfig.PASS)
+            Request.Credentials = New NetworkCredential(SystemConfig.ID, SystemConfig.PASS)
 
-            Resquest.Method = WebRequestMethods.Ftp.ListDirectory
+            Request.Method = WebRequestMethods.Ftp.ListDirectory
 
 
-            Resquest.EnableSsl = False 'SSL 
-            Resquest.KeepAlive = False
+            Request.EnableSsl = False 'SSL 
+            Request.KeepAlive = False
 
-            Resquest.UseBinary = False
-            Resquest.UsePassive = False
+            Request.UseBinary = False
+            Request.UsePassive = False
 
-            Resquest.Timeout = 2000
-            Resquest.GetResponse()
-            Dim Response As FtpWebResponse = Resquest.GetResponse()
+            Request.Timeout = 2000
+            Request.GetResponse()
+            Dim Response As FtpWebResponse = Request.GetResponse()
             Debug.Print(Response.StatusCode)
             Dim ResponseStream As Stream = Response.GetResponseStream()
             ResponseStream.ReadTimeout = 2000
@@ -40,13 +40,13 @@ Module Ftp_Module
                 Debug.Print(Encoding.ASCII.GetString(Buffer))
             End While
             ResponseStream.Close()
-            DownloadStr = DownloadStr.Replace(Chr(13R), "")
+            DownloadStr = DownloadStr.Replace(ControlChars.Cr, "")
             Dim StrList As New List(Of String)
-            StrList.AddRange(DownloadStr.Split(Chr(10R)))
+            StrList.AddRange(DownloadStr.Split(ControlChars.Lf))
             Debug.Print(StrList(0).Split(Chr(32R)).Count)
 
             StrList.Remove(StrList.Last)
-            Resquest = Nothing
+            Request = Nothing
             Response.Close()
 
             Return StrList
@@ -57,30 +57,30 @@ Module Ftp_Module
     End Function
 
 
-    Public Sub Download_FTP(ByVal RemoteFile As String, ByVal LocalFile As String, ByVal FileName As String)
+    Public Sub Download_FTP(ByVal RemoteFolder As String, ByVal LocalFolder As String, ByVal FileName As String)
         Try
-            Dim B As New Uri(Path.Combine("ftp://" & SystemConfig.IP & "/%2F/home/pi/usbdisk/" & RemoteFile, FileName))
+            Dim FtpUri As New Uri(Path.Combine("ftp://" & SystemConfig.IP & "/%2F/home/pi/usbdisk/" & RemoteFolder, FileName))
 
-            Dim LocalFileFullName As String = LocalFile & "\" & RemoteFile & FileName
-            If Not IsInsideFolder(LocalFile, LocalFileFullName) Then
+            Dim LocalFileFullName As String = LocalFolder & "\" & RemoteFolder & FileName
+            If Not IsInsideFolder(LocalFolder, LocalFileFullName) Then
                 Exit Sub
             End If
 
-            Dim Resquest As FtpWebRequest = FtpWebRequest.Create(B)
+            Dim Request As FtpWebRequest = FtpWebRequest.Create(FtpUri)
 
-            Resquest.Credentials = New NetworkCredential(SystemConfig.ID, SystemConfig.PASS)
+            Request.Credentials = New NetworkCredential(SystemConfig.ID, SystemConfig.PASS)
 
-            Resquest.Method = WebRequestMethods.Ftp.DownloadFile
-
-
-            Resquest.EnableSsl = False 'SSL 
-            Resquest.KeepAlive = False
-
-            Resquest.UseBinary = False
-            Resquest.UsePassive = False
+            Request.Method = WebRequestMethods.Ftp.DownloadFile
 
 
-            Dim Response As FtpWebResponse = Resquest.GetResponse()
+            Request.EnableSsl = False 'SSL 
+            Request.KeepAlive = False
+
+            Request.UseBinary = False
+            Request.UsePassive = False
+
+
+            Dim Response As FtpWebResponse = Request.GetResponse()
             Dim ResponseStream As Stream = Response.GetResponseStream()
 
             Dim LocalFileStream As New FileStream(LocalFileFullName, FileMode.Create, FileAccess.Write)
@@ -103,31 +103,31 @@ Module Ftp_Module
 
         End Try
     End Sub
-    Public Sub RealDownload_FTP(ByVal RemoteFile As String, ByVal LocalFile As String, ByVal FileName As String)
+    Public Sub RealDownload_FTP(ByVal RemoteFolder As String, ByVal LocalFolder As String, ByVal FileName As String)
         Try
-            Dim B As New Uri(Path.Combine("ftp://" & SystemConfig.IP & "/%2F/home/pi/" & RemoteFile, FileName))
+            Dim FtpUri As New Uri(Path.Combine("ftp://" & SystemConfig.IP & "/%2F/home/pi/" & RemoteFolder, FileName))
 
-            Dim LocalFileFullName As String = LocalFile & "\" & RemoteFile & FileName
-            If Not IsInsideFolder(LocalFile, LocalFileFullName) Then
+            Dim LocalFileFullName As String = LocalFolder & "\" & RemoteFolder & FileName
+            If Not IsInsideFolder(LocalFolder, LocalFileFullName) Then
                 Exit Sub
             End If
 
 
-            Dim Resquest As FtpWebRequest = FtpWebRequest.Create(B)
+            Dim Request As FtpWebRequest = FtpWebRequest.Create(FtpUri)
 
-            Resquest.Credentials = New NetworkCredential(SystemConfig.ID, SystemConfig.PASS)
+            Request.Credentials = New NetworkCredential(SystemConfig.ID, SystemConfig.PASS)
 
-            Resquest.Method = WebRequestMethods.Ftp.DownloadFile
-
-
-            Resquest.EnableSsl = False 'SSL 
-            Resquest.KeepAlive = False
-
-            Resquest.UseBinary = False
-            Resquest.UsePassive = False
+            Request.Method = WebRequestMethods.Ftp.DownloadFile
 
 
-            Dim Response As FtpWebResponse = Resquest.GetResponse()
+            Request.EnableSsl = False 'SSL 
+            Request.KeepAlive = False
+
+            Request.UseBinary = False
+            Request.UsePassive = False
+
+
+            Dim Response As FtpWebResponse = Request.GetResponse()
             Dim ResponseStream As Stream = Response.GetResponseStream()
 
             Dim LocalFileStream As New FileStream(LocalFileFullName, FileMode.Create, FileAccess.Write)
@@ -148,13 +148,13 @@ Module Ftp_Module
             ResponseStream.Close()
 
 
-            Dim File_Delete As FtpWebRequest = FtpWebRequest.Create(B)
+            Dim DeleteRequest As FtpWebRequest = FtpWebRequest.Create(FtpUri)
 
-            File_Delete.Credentials = New NetworkCredential(SystemConfig.ID, SystemConfig.PASS)
+            DeleteRequest.Credentials = New NetworkCredential(SystemConfig.ID, SystemConfig.PASS)
 
-            File_Delete.Method = WebRequestMethods.Ftp.DeleteFile
+            DeleteRequest.Method = WebRequestMethods.Ftp.DeleteFile
 
-            Response = File_Delete.GetResponse()
+            Response = DeleteRequest.GetResponse()
 
             Response.Close()
 
@@ -176,7 +176,7 @@ Public Class LAN_Module
 
     Public WithEvents mainClient As TCPClass
     Private RETURN_DATA As String
-    Private RETUEN_DATA_QUE As New Queue(Of Byte())
+    Private RETURN_DATA_QUE As New Queue(Of Byte())
     Private RETURN_RAW_DATA_QUE As New Queue(Of String)
     Dim RETURN_RAW_DATA As Byte()
     Dim RAW_DATA_THREAD As Thread 'Get Data from USB
@@ -198,7 +198,7 @@ Public Class LAN_Module
     Public ControlMode As emCommunicationMode
     Private LockFlag As Boolean
     Private LockParsing As Boolean
-    Private STARTTIME As Long = Fix(DateTime.UtcNow.Ticks / 10000000) * 10000000 - 10000000
+    Private STARTTIME As Long = Fix(DateTime.UtcNow.Ticks / TimeSpan.TicksPerSecond) * TimeSpan.TicksPerSecond - TimeSpan.TicksPerSecond
     Public ReadOnly Property Status As Boolean
         Get
             If ControlMode = emCommunicationMode.mLAN Then
@@ -216,7 +216,7 @@ Public Class LAN_Module
 
         mainClient = New TCPClass(IpAddress, Port)
 
-        CLIENT_THREAD = New Thread(AddressOf Parsing_Therad)
+        CLIENT_THREAD = New Thread(AddressOf Parsing_Thread)
         CLIENT_THREAD.Priority = ThreadPriority.Normal
         CLIENT_THREAD.IsBackground = False
         CLIENT_THREAD.Start()
@@ -256,7 +256,7 @@ Public Class LAN_Module
         mainClient = Nothing
     End Sub
 
-    Public Sub Receve(ByVal Data As String) Handles mainClient.RxData
+    Public Sub Receive(ByVal Data As String) Handles mainClient.RxData
         LockFlag = True
 
         SyncLock RETURN_RAW_DATA_QUE
@@ -270,14 +270,13 @@ Public Class LAN_Module
     Private Sub RAW_Parsing_Data()
         On Error Resume Next
 
-        Dim lock As Object = RETURN_RAW_DATA_QUE
         Dim Data As String
 
-        Dim ReturnParary As String()
+        Dim ReturnPara As String()
         Dim ReturnTIPara As String()
         Dim ReturnIPPara As String()
         Do
-            SyncLock lock
+            SyncLock RETURN_RAW_DATA_QUE
 
                 If RETURN_RAW_DATA_QUE.Count > 0 Then
 
@@ -285,40 +284,40 @@ Public Class LAN_Module
                     Data = Data.Replace("#", "")
                     If Data.StartsWith("$RETURN INFO") Then
                         COMMAND_ACK()
-                        ReturnParary = Data.Split(",")
+                        ReturnPara = Data.Split(",")
 
 
-                        ReturnInfo.dTime = ReturnParary(1)
-                        ReturnInfo.Battery = ReturnParary(2)
-                        ReturnInfo.ProjectName = ReturnParary(3)
-                        ReturnInfo.CompanyName = ReturnParary(4)
-                        ReturnInfo.UserName = ReturnParary(5)
-                        ReturnInfo.Location = ReturnParary(6)
-                        ReturnInfo.USBSize = ReturnParary(7)
-                        ReturnInfo.UsedUSB = ReturnParary(8)
-                        ReturnInfo.USBEventCount = ReturnParary(9)
-                        ReturnInfo.RecordTime = ReturnParary(10)
-                        ReturnInfo.MeasureMode = ReturnParary(11)
-                        ReturnInfo.Unit = ReturnParary(12)
-                        ReturnInfo.GeoTrigger = ReturnParary(13)
-                        ReturnInfo.EcoTrigger = ReturnParary(14)
-                        ReturnInfo.MicTrigger = ReturnParary(15)
-                        ReturnInfo.Ti = ReturnParary(16)
-                        ReturnInfo.Sampling = ReturnParary(17)
-                        ReturnInfo.IP = ReturnParary(18)
-                        ReturnInfo.Port = ReturnParary(19)
-                        ReturnInfo.SelfX = ReturnParary(20)
-                        ReturnInfo.SelfY = ReturnParary(21)
-                        ReturnInfo.SelfZ = ReturnParary(22)
-                        ReturnInfo.SelfMic = ReturnParary(23)
+                        ReturnInfo.dTime = ReturnPara(1)
+                        ReturnInfo.Battery = ReturnPara(2)
+                        ReturnInfo.ProjectName = ReturnPara(3)
+                        ReturnInfo.CompanyName = ReturnPara(4)
+                        ReturnInfo.UserName = ReturnPara(5)
+                        ReturnInfo.Location = ReturnPara(6)
+                        ReturnInfo.USBSize = ReturnPara(7)
+                        ReturnInfo.UsedUSB = ReturnPara(8)
+                        ReturnInfo.USBEventCount = ReturnPara(9)
+                        ReturnInfo.RecordTime = ReturnPara(10)
+                        ReturnInfo.MeasureMode = ReturnPara(11)
+                        ReturnInfo.Unit = ReturnPara(12)
+                        ReturnInfo.GeoTrigger = ReturnPara(13)
+                        ReturnInfo.EcoTrigger = ReturnPara(14)
+                        ReturnInfo.MicTrigger = ReturnPara(15)
+                        ReturnInfo.Ti = ReturnPara(16)
+                        ReturnInfo.Sampling = ReturnPara(17)
+                        ReturnInfo.IP = ReturnPara(18)
+                        ReturnInfo.Port = ReturnPara(19)
+                        ReturnInfo.SelfX = ReturnPara(20)
+                        ReturnInfo.SelfY = ReturnPara(21)
+                        ReturnInfo.SelfZ = ReturnPara(22)
+                        ReturnInfo.SelfMic = ReturnPara(23)
 
                         ReturnInfo.ReadFlag = True
 
 
                     ElseIf Data.StartsWith("$REALTIME DATA") Then
                         COMMAND_ACK()
-                        ReturnParary = Data.Split(",")
-                        ReturnRealPath.PathName = ReturnParary(1)
+                        ReturnPara = Data.Split(",")
+                        ReturnRealPath.PathName = ReturnPara(1)
 
                         ReturnRealPath.ReadFlag = True
 
@@ -350,7 +349,7 @@ Public Class LAN_Module
         Loop
     End Sub
 
-    Private Sub Parsing_Therad()
+    Private Sub Parsing_Thread()
         Dim lock As New Object
 
         Dim RETURN_DATA As Byte()
@@ -360,10 +359,10 @@ Public Class LAN_Module
 
             SyncLock lock
 
-                If RETUEN_DATA_QUE.Count > 0 And LockParsing = False Then
+                If RETURN_DATA_QUE.Count > 0 And LockParsing = False Then
 
                     Try
-                        RETURN_DATA = RETUEN_DATA_QUE.Dequeue
+                        RETURN_DATA = RETURN_DATA_QUE.Dequeue
                         ASC = Encoding.ASCII.GetString(RETURN_DATA)
 
                         Thread.Sleep(1)

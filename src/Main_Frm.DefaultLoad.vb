@@ -201,7 +201,7 @@ Partial Public Class Main_Frm
         If rData.GeoMode = "01" Then
             Dim XTmp As Date
             Dim iRec As Double, DATE_POINT_CURR As Double, DateTimeReco() As Double
-            XTmp = fromEventTIme(rData.Result.EventTime, True, True, True)
+            XTmp = fromEventTime(rData.Result.EventTime, True, True, True)
 
             iRec = CDbl(fromREC_Value(rData.parameter.rec))
             ' Spacing between environmental points. For example, a record length of 3600 with 1800

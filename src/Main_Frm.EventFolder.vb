@@ -85,7 +85,7 @@ Partial Public Class Main_Frm
 
             ' Column 3 is the title LoadData, Save_FIle and Preview read, column 12 the path
             ' they open.
-            dvList.Rows.Add(dvList.RowCount + 1, EnDecord_Module.fromEventTIme(stEvent.Result.EventTime, True, True, True), stEvent.ProductNo, _
+            dvList.Rows.Add(dvList.RowCount + 1, EnDecord_Module.fromEventTime(stEvent.Result.EventTime, True, True, True), stEvent.ProductNo, _
                             EnDecord_Module.fromMeasureMode(stEvent.parameter.measmode), _
                             Round(stEvent.Result.z_pzv, RoundPoint), Round(stEvent.Result.y_pzv, RoundPoint), Round(stEvent.Result.x_pzv, RoundPoint), _
                             Round(stEvent.Result.dBL_pv, RoundPoint), Round(stEvent.Result.vecsum, RoundPoint), Trim(stEvent.parameter.location), _
@@ -93,7 +93,7 @@ Partial Public Class Main_Frm
                             EnDecord_Module.fromREC(stEvent.parameter.rec), Round(stEvent.parameter.geotrig, RoundPoint), Trim(stEvent.parameter.company))
 
             MaxData.FileName = sFile
-            MaxData.dTime = CDate(EnDecord_Module.fromEventTIme(stEvent.Result.EventTime, True, True, False))
+            MaxData.dTime = CDate(EnDecord_Module.fromEventTime(stEvent.Result.EventTime, True, True, False))
             MaxData.XValue = Round(stEvent.Result.x_pzv, RoundPoint)
             MaxData.YValue = Round(stEvent.Result.y_pzv, RoundPoint)
             MaxData.ZValue = Round(stEvent.Result.z_pzv, RoundPoint)

@@ -54,7 +54,7 @@ Partial Public Class Main_Frm
         Main_Module.INIControl.GetINI("LEVEL", "TRANS", CTran)
         Main_Module.INIControl.GetINI("LEVEL", "SOUND", CSound)
 
-        ConvertTime = fromEventTIme(rData.Result.EventTime, True, True, True)
+        ConvertTime = fromEventTime(rData.Result.EventTime, True, True, True)
         ti = fromTi_Value(rData.parameter.ti)
         ' Seconds between samples, derived from the event length. A 60 s event with 600 samples
         ' gives 0.1 s.

@@ -25,7 +25,7 @@ Partial Public Class Main_Frm
             text_out.WriteLine("Project," & stEvent.parameter.project & ",Company," & stEvent.parameter.company)
             text_out.WriteLine("Location," & stEvent.parameter.location & ",User Name," & stEvent.parameter.user)
             text_out.WriteLine("Product S/N," & stEvent.ProductNo & ",Logger ID," & EnDecord_Module.fromIP(stEvent.parameter.ip))
-            text_out.WriteLine("Date/Time," & EnDecord_Module.fromEventTIme(stEvent.Result.EventTime, True, True, True) & ",Method," & EnDecord_Module.fromMeasureMode(stEvent.parameter.measmode))
+            text_out.WriteLine("Date/Time," & EnDecord_Module.fromEventTime(stEvent.Result.EventTime, True, True, True) & ",Method," & EnDecord_Module.fromMeasureMode(stEvent.parameter.measmode))
             text_out.WriteLine("Sampling Freq.(Hz)," & EnDecord_Module.fromSampling(stEvent.parameter.sampling) & ",Record Time(s)," & EnDecord_Module.fromREC(stEvent.parameter.rec))
 
             text_out.WriteLine("# of Sampling," & stEvent.geo_x_NumOfEvents & ",")

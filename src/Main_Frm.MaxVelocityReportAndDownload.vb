@@ -77,7 +77,7 @@ Partial Public Class Main_Frm
         _rp.Add(New ReportParameter("Company", rData.parameter.company))
         _rp.Add(New ReportParameter("Location", rData.parameter.location))
 
-        _rp.Add(New ReportParameter("DateTime", EnDecord_Module.fromEventTIme(rData.Result.EventTime, True, True, True)))
+        _rp.Add(New ReportParameter("DateTime", EnDecord_Module.fromEventTime(rData.Result.EventTime, True, True, True)))
         _rp.Add(New ReportParameter("Measuring", EnDecord_Module.fromMeasureMode(rData.parameter.measmode)))
         _rp.Add(New ReportParameter("RecordTime", EnDecord_Module.fromREC(rData.Result.rec)))
         _rp.Add(New ReportParameter("SamplingRate", EnDecord_Module.fromSampling(rData.parameter.sampling)))

@@ -454,7 +454,7 @@ Partial Public Class Main_Frm
             ewriter.WriteLine("Project," & data.parameter.project & ",Company," & data.parameter.company)
             ewriter.WriteLine("Location," & data.parameter.location & ",User Name," & data.parameter.user)
             ewriter.WriteLine("Product S/N," & data.ProductNo & ",Logger ID," & fromIP(data.parameter.ip))
-            ewriter.WriteLine("Date/Time," & fromEventTIme(data.Result.EventTime, True, True, True) & ",Method," & fromMeasureMode(data.parameter.measmode))
+            ewriter.WriteLine("Date/Time," & fromEventTime(data.Result.EventTime, True, True, True) & ",Method," & fromMeasureMode(data.parameter.measmode))
             ewriter.WriteLine("Sampling Freq.(Hz)," & fromSampling(data.parameter.sampling) & ",Record Time(s)," & fromREC(data.parameter.rec))
             ewriter.WriteLine("# of Sampling," & data.geo_x_NumOfEvents & ",")
             ewriter.WriteLine("Time Interval(min.)," & fromTi(data.parameter.ti) & ",Trigger Level," & data.parameter.geotrig)

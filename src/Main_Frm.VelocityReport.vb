@@ -142,7 +142,7 @@ Partial Public Class Main_Frm
         parameters.Add(New ReportParameter("UserName", rData.parameter.user))
         parameters.Add(New ReportParameter("Company", rData.parameter.company))
         parameters.Add(New ReportParameter("Location", rData.parameter.location))
-        parameters.Add(New ReportParameter("DateTime", EnDecord_Module.fromEventTIme(rData.Result.EventTime, True, True, True)))
+        parameters.Add(New ReportParameter("DateTime", EnDecord_Module.fromEventTime(rData.Result.EventTime, True, True, True)))
         parameters.Add(New ReportParameter("Measuring", EnDecord_Module.fromMeasureMode(rData.parameter.measmode)))
         parameters.Add(New ReportParameter("RecordTime", EnDecord_Module.fromREC(rData.Result.rec)))
         parameters.Add(New ReportParameter("SamplingRate", EnDecord_Module.fromSampling(rData.parameter.sampling)))

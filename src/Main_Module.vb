@@ -325,7 +325,7 @@ Module Main_Module
     ''' the file format. BitConverter uses the machine's byte order, which is little-endian on x86
     ''' Windows.
     ''' </summary>
-    Friend Sub WriteFIle(ByVal FileName As String, ByVal mData As stEventHead, ByVal NewFile As Boolean)
+    Friend Sub WriteFile(ByVal FileName As String, ByVal mData As stEventHead, ByVal NewFile As Boolean)
         Dim bw As System.IO.BinaryWriter = Nothing
 
         Dim byteArray() As Byte
@@ -613,26 +613,26 @@ Module Main_Module
     ''' Overwrites the 9-byte project field at offset 371 in place and leaves the file length
     ''' unchanged. Errors are not caught here and reach the caller.
     ''' </summary>
-    Public Sub SetProject(FIleName As String, Value As String)
+    Public Sub SetProject(FileName As String, Value As String)
         Dim br As System.IO.BinaryReader = Nothing
         Dim bw As System.IO.BinaryWriter = Nothing
 
-        br = New System.IO.BinaryReader(System.IO.File.Open(FIleName, IO.FileMode.Open))
+        br = New System.IO.BinaryReader(System.IO.File.Open(FileName, IO.FileMode.Open))
         Dim i As Integer
         ' Pads to 9 characters, so "ABC" gets 6 spaces. Values longer than 9 are cut to their
         ' first 9 characters, and characters outside ASCII become '?'.
         For i = 0 To 8 - Value.Length
             Value = Value & " "
         Next
-        Dim nameby() As Byte
-        nameby = System.Text.ASCIIEncoding.ASCII.GetBytes(Value)
-        Dim temp As Byte()
-        temp = br.ReadBytes(CInt(br.BaseStream.Length))
+        Dim valueBytes() As Byte
+        valueBytes = System.Text.ASCIIEncoding.ASCII.GetBytes(Value)
+        Dim fileBytes As Byte()
+        fileBytes = br.ReadBytes(CInt(br.BaseStream.Length))
         i = 0
         ' The whole file is held in memory, and a file shorter than offset plus 9 bytes throws
         ' here before anything is written.
         For i = 0 To 8
-            temp(371 + i) = nameby(i)
+            fileBytes(371 + i) = valueBytes(i)
         Next
 
         ' The reader must be closed before the file is reopened, because File.Open with no share
@@ -641,8 +641,8 @@ Module Main_Module
 
         ' OpenOrCreate does not truncate. That is enough here because the buffer has the file's
         ' own length.
-        bw = New System.IO.BinaryWriter(System.IO.File.Open(FIleName, IO.FileMode.OpenOrCreate))
-        bw.Write(temp)
+        bw = New System.IO.BinaryWriter(System.IO.File.Open(FileName, IO.FileMode.OpenOrCreate))
+        bw.Write(fileBytes)
         bw.Close()
 
     End Sub
@@ -650,56 +650,56 @@ Module Main_Module
     ''' <summary>
     ''' Same steps as SetProject, for the company field at offset 380.
     ''' </summary>
-    Public Sub SetCompany(FIleName As String, Value As String)
+    Public Sub SetCompany(FileName As String, Value As String)
         Dim br As System.IO.BinaryReader = Nothing
         Dim bw As System.IO.BinaryWriter = Nothing
 
-        br = New System.IO.BinaryReader(System.IO.File.Open(FIleName, IO.FileMode.Open))
+        br = New System.IO.BinaryReader(System.IO.File.Open(FileName, IO.FileMode.Open))
         Dim i As Integer
         For i = 0 To 8 - Value.Length
             Value = Value & " "
         Next
-        Dim nameby() As Byte
-        nameby = System.Text.ASCIIEncoding.ASCII.GetBytes(Value)
-        Dim temp As Byte()
-        temp = br.ReadBytes(CInt(br.BaseStream.Length))
+        Dim valueBytes() As Byte
+        valueBytes = System.Text.ASCIIEncoding.ASCII.GetBytes(Value)
+        Dim fileBytes As Byte()
+        fileBytes = br.ReadBytes(CInt(br.BaseStream.Length))
         i = 0
         For i = 0 To 8
-            temp(380 + i) = nameby(i)
+            fileBytes(380 + i) = valueBytes(i)
         Next
 
         br.Close()
 
-        bw = New System.IO.BinaryWriter(System.IO.File.Open(FIleName, IO.FileMode.OpenOrCreate))
-        bw.Write(temp)
+        bw = New System.IO.BinaryWriter(System.IO.File.Open(FileName, IO.FileMode.OpenOrCreate))
+        bw.Write(fileBytes)
         bw.Close()
 
     End Sub
     ''' <summary>
     ''' Same steps as SetProject, for the user field at offset 389.
     ''' </summary>
-    Public Sub SetUserName(FIleName As String, Value As String)
+    Public Sub SetUserName(FileName As String, Value As String)
         Dim br As System.IO.BinaryReader = Nothing
         Dim bw As System.IO.BinaryWriter = Nothing
 
-        br = New System.IO.BinaryReader(System.IO.File.Open(FIleName, IO.FileMode.Open))
+        br = New System.IO.BinaryReader(System.IO.File.Open(FileName, IO.FileMode.Open))
         Dim i As Integer
         For i = 0 To 8 - Value.Length
             Value = Value & " "
         Next
-        Dim nameby() As Byte
-        nameby = System.Text.ASCIIEncoding.ASCII.GetBytes(Value)
-        Dim temp As Byte()
-        temp = br.ReadBytes(CInt(br.BaseStream.Length))
+        Dim valueBytes() As Byte
+        valueBytes = System.Text.ASCIIEncoding.ASCII.GetBytes(Value)
+        Dim fileBytes As Byte()
+        fileBytes = br.ReadBytes(CInt(br.BaseStream.Length))
         i = 0
         For i = 0 To 8
-            temp(389 + i) = nameby(i)
+            fileBytes(389 + i) = valueBytes(i)
         Next
 
         br.Close()
 
-        bw = New System.IO.BinaryWriter(System.IO.File.Open(FIleName, IO.FileMode.OpenOrCreate))
-        bw.Write(temp)
+        bw = New System.IO.BinaryWriter(System.IO.File.Open(FileName, IO.FileMode.OpenOrCreate))
+        bw.Write(fileBytes)
         bw.Close()
 
     End Sub
@@ -708,28 +708,28 @@ Module Main_Module
     ''' <summary>
     ''' Same steps as SetProject, for the location field at offset 398.
     ''' </summary>
-    Public Sub SetLocation(FIleName As String, Value As String)
+    Public Sub SetLocation(FileName As String, Value As String)
         Dim br As System.IO.BinaryReader = Nothing
         Dim bw As System.IO.BinaryWriter = Nothing
 
-        br = New System.IO.BinaryReader(System.IO.File.Open(FIleName, IO.FileMode.Open))
+        br = New System.IO.BinaryReader(System.IO.File.Open(FileName, IO.FileMode.Open))
         Dim i As Integer
         For i = 0 To 8 - Value.Length
             Value = Value & " "
         Next
-        Dim nameby() As Byte
-        nameby = System.Text.ASCIIEncoding.ASCII.GetBytes(Value)
-        Dim temp As Byte()
-        temp = br.ReadBytes(CInt(br.BaseStream.Length))
+        Dim valueBytes() As Byte
+        valueBytes = System.Text.ASCIIEncoding.ASCII.GetBytes(Value)
+        Dim fileBytes As Byte()
+        fileBytes = br.ReadBytes(CInt(br.BaseStream.Length))
         i = 0
         For i = 0 To 8
-            temp(398 + i) = nameby(i)
+            fileBytes(398 + i) = valueBytes(i)
         Next
 
         br.Close()
 
-        bw = New System.IO.BinaryWriter(System.IO.File.Open(FIleName, IO.FileMode.OpenOrCreate))
-        bw.Write(temp)
+        bw = New System.IO.BinaryWriter(System.IO.File.Open(FileName, IO.FileMode.OpenOrCreate))
+        bw.Write(fileBytes)
         bw.Close()
 
 

@@ -388,7 +388,7 @@ L0:
         paramList.Add(New Microsoft.Reporting.WinForms.ReportParameter("UserName", readData.parameter.user))
         paramList.Add(New Microsoft.Reporting.WinForms.ReportParameter("Company", readData.parameter.company))
         paramList.Add(New Microsoft.Reporting.WinForms.ReportParameter("Location", readData.parameter.location))
-        paramList.Add(New Microsoft.Reporting.WinForms.ReportParameter("DateTime", EnDecord_Module.fromEventTIme(readData.Result.EventTime, True, True, True)))
+        paramList.Add(New Microsoft.Reporting.WinForms.ReportParameter("DateTime", EnDecord_Module.fromEventTime(readData.Result.EventTime, True, True, True)))
         paramList.Add(New Microsoft.Reporting.WinForms.ReportParameter("Measuring", EnDecord_Module.fromMeasureMode(readData.parameter.measmode)))
         paramList.Add(New Microsoft.Reporting.WinForms.ReportParameter("RecordTime", EnDecord_Module.fromREC(readData.Result.rec)))
         paramList.Add(New Microsoft.Reporting.WinForms.ReportParameter("SamplingRate", EnDecord_Module.fromSampling(readData.parameter.sampling)))

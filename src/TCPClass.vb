@@ -108,33 +108,33 @@ Public Class TCPClass
 
     Private Sub Send(ByVal Data As String)
         On Error Resume Next
-        Dim EChar As Byte()
+        Dim sendBytes As Byte()
         ' ASCII encoding turns non-ASCII characters into '?'.
-        EChar = System.Text.ASCIIEncoding.ASCII.GetBytes(Data)
+        sendBytes = System.Text.ASCIIEncoding.ASCII.GetBytes(Data)
 
-        Client.Send(EChar, EChar.Length)
+        Client.Send(sendBytes, sendBytes.Length)
     End Sub
 
     Private Sub tReceiveData()
         Dim WholeString As String = ""
         Dim nBytes(2047) As Byte
         Dim rdob As New Object
-        Dim receiveString As Byte()
+        Dim receivedBytes As Byte()
         Dim RemoteIpEndPoint As New IPEndPoint(IPAddress.Any, 54)
-        Dim ReceiveString_ As String
+        Dim receivedText As String
 
         Do While (1 = 1)
             Try
-                receiveString = Client.Receive(RemoteIpEndPoint)
-                ReceiveString_ = System.Text.ASCIIEncoding.ASCII.GetString(receiveString)
+                receivedBytes = Client.Receive(RemoteIpEndPoint)
+                receivedText = System.Text.ASCIIEncoding.ASCII.GetString(receivedBytes)
 
-                Debug.Print(ReceiveString_.ToString)
+                Debug.Print(receivedText)
 
                 Debug.Print("")
 
                 ' Raised on the receive thread, so handlers that touch forms must marshal to the
                 ' UI thread.
-                RaiseEvent RxData(ReceiveString_)
+                RaiseEvent RxData(receivedText)
 
             Catch ex As Exception
 

@@ -41,7 +41,7 @@ Public Class TCPIPClass
     ''' RemoteIP is stored but not used for binding. The listener takes any local address on
     ''' RemotePort.
     ''' </summary>
-    Sub New(ByVal RemoteIP As String, ByVal RemotePort As Integer, Optional ByVal LIsteningMode As Boolean = False)
+    Sub New(ByVal RemoteIP As String, ByVal RemotePort As Integer, Optional ByVal ListeningMode As Boolean = False)
         '통신이 시작되면 항상 서버모드로 작동..assume as Server
 
 
@@ -56,7 +56,7 @@ Public Class TCPIPClass
         cReadData.Priority = ThreadPriority.Normal
 
         ' Without listening mode nothing starts, and StartListening must be called later.
-        If LIsteningMode = True Then
+        If ListeningMode = True Then
             StartListening()
         Else
 
@@ -146,16 +146,16 @@ Public Class TCPIPClass
 
         If cClient.Connected = True Then
 
-            Dim ab As Byte()
+            Dim sendBytes As Byte()
 
             If Data <> "" Then
                 ' Non-empty text gets a CR terminator. Empty text sends zero bytes.
-                ab = System.Text.UTF8Encoding.UTF8.GetBytes(Data & vbCr)
+                sendBytes = System.Text.UTF8Encoding.UTF8.GetBytes(Data & vbCr)
             Else
-                ab = System.Text.UTF8Encoding.UTF8.GetBytes(Data)    '있을수있음..
+                sendBytes = System.Text.UTF8Encoding.UTF8.GetBytes(Data)    '있을수있음..
             End If
 
-            cClient.Send(ab, ab.Length, SocketFlags.None)
+            cClient.Send(sendBytes, sendBytes.Length, SocketFlags.None)
         End If
 
     End Sub

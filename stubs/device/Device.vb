@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Stand-in for the logger device (the Raspberry Pi box WaveCall talks to). It answers the UDP commands
 ''' of LAN.vb's LAN_Module on 127.0.0.1, keeps what the $SET commands send, writes its event files into
-''' home/pi/usbdisk/yyyyMMdd/HHmmss.txt with WaveCall's own Main_Module.WriteFIle, and while real time
+''' home/pi/usbdisk/yyyyMMdd/HHmmss.txt with WaveCall's own Main_Module.WriteFile, and while real time
 ''' runs writes a chunk file a second into home/pi/realtime. vsftpd serves the tree (see start.sh).
 ''' Usage: mono device.exe ROOT [PORT=5000] [SECONDS between new events=20]; ROOT holds home/pi.
 ''' </summary>
@@ -106,7 +106,7 @@ Module Device
         Return Now + ClockOffset
     End Function
 
-    ''' <summary>Dash parts read as hex (as an event file shows them) back to the decimal parts WriteFIle takes.</summary>
+    ''' <summary>Dash parts read as hex (as an event file shows them) back to the decimal parts WriteFile takes.</summary>
     Function Dec(coded As String) As String
         Return String.Join("-", coded.Split("-"c).Select(Function(p) CInt("&h" & p).ToString()))
     End Function
@@ -178,7 +178,7 @@ Module Device
             End If
         End SyncLock
         Dim fileName As String = Path.Combine(folder, at.ToString("HHmmss") & ".txt")
-        Main_Module.WriteFIle(fileName, e, True)
+        Main_Module.WriteFile(fileName, e, True)
         Console.WriteLine(String.Format(Globalization.CultureInfo.InvariantCulture,
             "event {0} mode {1} GeoMode {2}: X {3} Hz {4:0.0}, Y {5} Hz {6:0.0}, Z {7} Hz {8:0.0} mm/s",
             fileName, measmode, geoMode, e.Result.x_frq, e.Result.x_pzv, e.Result.y_frq, e.Result.y_pzv, e.Result.z_frq, e.Result.z_pzv))

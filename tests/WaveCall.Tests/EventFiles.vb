@@ -1,7 +1,7 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Makes event files in the logger's format through the program's own Main_Module.WriteFIle.
+''' Makes event files in the logger's format through the program's own Main_Module.WriteFile.
 ''' </summary>
 Module EventFiles
 
@@ -68,7 +68,7 @@ Module EventFiles
 
     Function WriteEvent(folder As String, name As String, e As Main_Module.stEventHead) As String
         Dim fileName As String = Path.Combine(folder, name)
-        Main_Module.WriteFIle(fileName, e, True)
+        Main_Module.WriteFile(fileName, e, True)
         Return fileName
     End Function
 
