@@ -32,19 +32,19 @@ Public Class Form1
         DataY.Clear()
         DataZ.Clear()
         DataS.Clear()
-        Dim txt As String = sr.ReadLine
+        Dim lineText As String = sr.ReadLine
 
-        While txt IsNot Nothing
-            Dim Str = txt.Split(","c)
-            Debug.Print(txt)
+        While lineText IsNot Nothing
+            Dim fields = lineText.Split(","c)
+            Debug.Print(lineText)
             ' Columns are time, Z, Y, X, mic in that order; each field is converted to Double
             ' implicitly, so a non-numeric field throws.
-            dTime.Add(Str(0))
-            DataZ.Add(Str(1))
-            DataY.Add(Str(2))
-            DataX.Add(Str(3))
-            DataS.Add(Str(4))
-            txt = sr.ReadLine()
+            dTime.Add(fields(0))
+            DataZ.Add(fields(1))
+            DataY.Add(fields(2))
+            DataX.Add(fields(3))
+            DataS.Add(fields(4))
+            lineText = sr.ReadLine()
         End While
 
         sr.Close()
@@ -65,44 +65,44 @@ Public Class Form1
     Private Function FFT_GRAPH(ByVal RawData() As Double, ByVal SamplingRate As Integer, ByRef fftGraph As ScatterGraph) As Double
         Dim Data() As Double = RawData
         Dim N As Integer = Data.Length
-        Dim dt As Double
+        Dim binWidth As Double
         ' For odd N the half is rounded to an Integer, so 1025 samples give 512 bins.
         Dim NumberofFreq As Integer = N / 2
         Dim Freq(NumberofFreq - 1) As Double
         Dim y(NumberofFreq - 1) As Double
         Dim WaveYAM_FFT(NumberofFreq - 1) As Double
         Dim WaveYPH_FFT() As Double = Nothing
-        Dim WaveYre() As Double = Nothing
-        Dim WaveYim() As Double = Nothing
-        Dim autoSPetrum() As ComplexDouble
-        Dim autoSPetrumR() As Double
-        Dim autoSPetrumI() As Double
-        autoSPetrum = Transforms.RealFft(Data)
-        ReDim autoSPetrumR(autoSPetrum.Length - 1)
-        ReDim WaveYPH_FFT(autoSPetrum.Length - 1)
-        ' Polar decomposition, so WaveYre holds magnitudes and WaveYim phases; magnitudes are
+        Dim WaveYMag() As Double = Nothing
+        Dim WaveYPhase() As Double = Nothing
+        Dim autoSpectrum() As ComplexDouble
+        Dim autoSpectrumR() As Double
+        Dim autoSpectrumI() As Double
+        autoSpectrum = Transforms.RealFft(Data)
+        ReDim autoSpectrumR(autoSpectrum.Length - 1)
+        ReDim WaveYPH_FFT(autoSpectrum.Length - 1)
+        ' Polar decomposition, so WaveYMag holds magnitudes and WaveYPhase phases; magnitudes are
         ' scaled by 1/N below.
-        ComplexDouble.DecomposeArrayPolar(autoSPetrum, WaveYre, WaveYim)
+        ComplexDouble.DecomposeArrayPolar(autoSpectrum, WaveYMag, WaveYPhase)
 
         Dim t = 1 / N
-        ' dt is the bin spacing, SamplingRate / N; 1024 over 2048 samples gives 0.5 Hz per bin, so
-        ' bin i is at i * dt.
-        dt = SamplingRate * t
+        ' binWidth is the bin spacing, SamplingRate / N; 1024 over 2048 samples gives 0.5 Hz per bin, so
+        ' bin i is at i * binWidth.
+        binWidth = SamplingRate * t
         'DC
-        WaveYAM_FFT(0) = WaveYre(0) * t * Math.Sqrt(1)
+        WaveYAM_FFT(0) = WaveYMag(0) * t * Math.Sqrt(1)
         Dim i As Long
         For i = 1 To NumberofFreq - 1
             'FAT frequency
-            Freq(i) = dt * i
-            WaveYAM_FFT(i) = WaveYre(i) * t * Math.Sqrt(1)
-            y(i) = WaveYim(i)
+            Freq(i) = binWidth * i
+            WaveYAM_FFT(i) = WaveYMag(i) * t * Math.Sqrt(1)
+            y(i) = WaveYPhase(i)
         Next
         fftGraph.Plots(0).ClearData()
         fftGraph.Plots(0).PlotXY(Freq, WaveYAM_FFT)
 
-        Dim FLow = 3 / dt
+        Dim FLow = 3 / binWidth
         Dim Max As Double
-        ' The search starts at the bin for 3 Hz, matching the 3 to 100 Hz axis; with dt of 0.5 it
+        ' The search starts at the bin for 3 Hz, matching the 3 to 100 Hz axis; with binWidth of 0.5 it
         ' starts at bin 6.
         For i = FLow To WaveYAM_FFT.Count - 1
 
@@ -125,31 +125,31 @@ Public Class Form1
         End If
 
 
-        Dim fScale As Double = DataZ.Count / 1024 ' seconds of data at the 1024 samples/s Button2 takes
+        Dim recordSeconds As Double = DataZ.Count / 1024 ' seconds of data at the 1024 samples/s Button2 takes
         'Z축 진동속도
-        ReportGraph_Frm.rDataZ = DPM(DataZ.ToArray, DataZ.Count / fScale / 2, 1)
+        ReportGraph_Frm.rDataZ = DPM(DataZ.ToArray, DataZ.Count / recordSeconds / 2, 1)
         'Y축 진동속도
-        ReportGraph_Frm.rDataY = DPM(DataY.ToArray, DataY.Count / fScale / 2, 1)
+        ReportGraph_Frm.rDataY = DPM(DataY.ToArray, DataY.Count / recordSeconds / 2, 1)
         'X축 진동속도
-        ReportGraph_Frm.rDataX = DPM(DataX.ToArray, DataX.Count / fScale / 2, 1)
+        ReportGraph_Frm.rDataX = DPM(DataX.ToArray, DataX.Count / recordSeconds / 2, 1)
 
 
         ReportGraph_Frm.Show()
         ReportGraph_Frm.DrawGraph()
     End Sub
     'DPM
-    Private Function DPM(ByVal rData() As Double, ByVal fSacle As Integer, ByVal vScale As Double) As List(Of Main_Module.stDpm)
+    Private Function DPM(ByVal rData() As Double, ByVal fScale As Integer, ByVal vScale As Double) As List(Of Main_Module.stDpm)
 
         Dim rDpm As New List(Of Main_Module.stDpm)
         Dim i As Integer
         Dim j As Integer
         Dim temp_Max As Double
-        Dim minSide As Integer = rData.Length
+        Dim sampleCount As Integer = rData.Length
 
         ' rData is passed ByVal, so this new array stays local and the caller's array keeps its
         ' length.
         ReDim Preserve rData(rData.Length)
-        For i = 1 To minSide - 1
+        For i = 1 To sampleCount - 1
             ' A sign change opens a half-cycle; a sample of exactly 0 never opens one, since the
             ' product is 0.
             If rData(i - 1) * rData(i) < 0 Then
@@ -157,16 +157,16 @@ Public Class Form1
                 j = i + 1
                 ' The run ends at the next sign change or zero sample; a half-cycle still open at
                 ' the end of the data is dropped.
-                While j < minSide And rData(j - 1) * rData(j) > 0
+                While j < sampleCount And rData(j - 1) * rData(j) > 0
                     j += 1
                 End While
 
-                If j < minSide Then
+                If j < sampleCount Then
                     temp_Max = MaxElement(i, j, rData)
                     Dim tDpm As Main_Module.stDpm
-                    ' j - i is at least 1, so this never divides by zero; fSacle 512 over 8
+                    ' j - i is at least 1, so this never divides by zero; fScale 512 over 8
                     ' samples gives 64.
-                    tDpm.Freq = fSacle / (j - i)
+                    tDpm.Freq = fScale / (j - i)
                     tDpm.Value = temp_Max
                     rDpm.Add(tDpm)
                 End If
@@ -177,11 +177,11 @@ Public Class Form1
 
         Return rDpm
     End Function
-    Private Function MaxElement(ByVal Data1 As Double, ByVal Data2 As Double, ByVal rData As Double()) As Double
+    Private Function MaxElement(ByVal StartIndex As Double, ByVal EndIndex As Double, ByVal rData As Double()) As Double
         Dim i As Integer
         Dim maxData As Double
 
-        For i = CInt(Data1) To CInt(Data2)
+        For i = CInt(StartIndex) To CInt(EndIndex)
             ' The peak is absolute, taken over samples i to j inclusive, and never below 0.
             If Abs(rData(i)) >= maxData Then
                 maxData = Abs(rData(i))

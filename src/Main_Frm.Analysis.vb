@@ -52,12 +52,12 @@ Partial Public Class Main_Frm
     Private Sub Panel2_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
 
     End Sub
-    Public Function AnalData(ByRef outVctor As Double, ByVal bUseFile As Boolean) As Boolean
-        If bUseFile Then Call Save_FIle(Application.StartupPath & "\\tempcsv.csv", False)
-        Dim sCCC() As String = System.IO.File.ReadAllLines(Application.StartupPath & "\\tempcsv.csv")
+    Public Function AnalData(ByRef outVector As Double, ByVal bUseFile As Boolean) As Boolean
+        If bUseFile Then Call Save_File(Application.StartupPath & "\\tempcsv.csv", False)
+        Dim csvLines() As String = System.IO.File.ReadAllLines(Application.StartupPath & "\\tempcsv.csv")
         Try
-            Dim fSampleNum As Double = Convert.ToDouble(sCCC(5).Split(",")(1))
-            Dim fSampleTime As Double = Convert.ToDouble(sCCC(4).Split(",")(3).Split(" ")(0))
+            Dim fSampleNum As Double = Convert.ToDouble(csvLines(5).Split(",")(1))
+            Dim fSampleTime As Double = Convert.ToDouble(csvLines(4).Split(",")(3).Split(" ")(0))
             Dim fV(fSampleNum - 1) As Double
             Dim fT(fSampleNum - 1) As Double
             Dim x, y, z As Double
@@ -72,9 +72,9 @@ Partial Public Class Main_Frm
                     ' 0.002 for the first sample and 2.0 for the last.
                     fT(iNo - 13) = fSampleTime / fSampleNum + fT(iNo - 13 - 1)
                 End If
-                x = Convert.ToDouble(sCCC(iNo).Split(",")(0))
-                y = Convert.ToDouble(sCCC(iNo).Split(",")(1))
-                z = Convert.ToDouble(sCCC(iNo).Split(",")(2))
+                x = Convert.ToDouble(csvLines(iNo).Split(",")(0))
+                y = Convert.ToDouble(csvLines(iNo).Split(",")(1))
+                z = Convert.ToDouble(csvLines(iNo).Split(",")(2))
                 fV(iNo - 13) = Math.Sqrt(Math.Pow(x, 2) + Math.Pow(y, 2) + Math.Pow(z, 2))
                 ' The strict comparison keeps the earliest sample on ties. Magnitudes are never
                 ' negative, so the first sample always replaces the initial value.
@@ -90,7 +90,7 @@ Partial Public Class Main_Frm
                 ' Time is stored times 1000.
                 dConvertTime = fT(iMaxNO) * 1000
                 dConvertVecSum = fV(iMaxNO)
-                outVctor = dConvertVecSum
+                outVector = dConvertVecSum
             End If
             Return True
         Catch ex As Exception
@@ -127,7 +127,7 @@ Partial Public Class Main_Frm
 
         Me.Cursor = Cursors.Default
     End Sub
-    Private Function DPM(ByVal rData() As Double, ByVal fSacle As Integer, ByVal vScale As Double) As List(Of stDpm)
+    Private Function DPM(ByVal rData() As Double, ByVal fScale As Integer, ByVal vScale As Double) As List(Of stDpm)
         Dim stDpmList As New List(Of stDpm)
         Dim iLen As Integer = rData.Length
         ' The array is reallocated with one extra zero element; the caller's array keeps its
@@ -137,17 +137,17 @@ Partial Public Class Main_Frm
             ' A negative product marks a sign change. A sample of exactly zero is neither a
             ' crossing nor a continuation.
             If rData(ix - 1) * rData(ix) < 0 Then
-                Dim Num As Integer = ix + 1
-                While Num < iLen And rData(Num - 1) * rData(Num) > 0
-                    Num = Num + 1
+                Dim halfCycleEnd As Integer = ix + 1
+                While halfCycleEnd < iLen And rData(halfCycleEnd - 1) * rData(halfCycleEnd) > 0
+                    halfCycleEnd = halfCycleEnd + 1
                 End While
                 ' A half-cycle still open at the end of the data is dropped.
-                If Num < iLen Then
+                If halfCycleEnd < iLen Then
                     Dim DpmItem As stDpm
-                    ' The peak is the largest absolute value from ix to Num inclusive.
-                    Dim dMax As Double = MaxElement(ix, Num, rData)
-                    ' Num - ix is the sample count of one half-cycle.
-                    DpmItem.Freq = fSacle / (Num - ix)
+                    ' The peak is the largest absolute value from ix to halfCycleEnd inclusive.
+                    Dim dMax As Double = MaxElement(ix, halfCycleEnd, rData)
+                    ' halfCycleEnd - ix is the sample count of one half-cycle.
+                    DpmItem.Freq = fScale / (halfCycleEnd - ix)
                     DpmItem.Value = dMax
                     stDpmList.Add(DpmItem)
                 End If
@@ -155,11 +155,11 @@ Partial Public Class Main_Frm
         Next
         Return stDpmList
     End Function
-    Private Function MaxElement(ByVal Data1 As Double, Data2 As Double, ByVal rData() As Double) As Double
+    Private Function MaxElement(ByVal StartIndex As Double, EndIndex As Double, ByVal rData() As Double) As Double
         Dim Max As Double
-        For num As Integer = Data1 To Data2 Step 1
-            If Math.Abs(rData(num)) >= Max Then
-                Max = Math.Abs(rData(num))
+        For i As Integer = StartIndex To EndIndex Step 1
+            If Math.Abs(rData(i)) >= Max Then
+                Max = Math.Abs(rData(i))
             End If
         Next
         Return Max
@@ -174,7 +174,7 @@ Partial Public Class Main_Frm
         End If
         ReportGraph_Frm.GraphDGMS = cmbDPM.SelectedIndex = 2
         ReportGraph_Frm.Legend2.Visible = ReportGraph_Frm.GraphDGMS
-        ' fSacle is Length / rec / 2, rounded to Integer. With 2048 samples and a rec value of 2
+        ' fScale is Length / rec / 2, rounded to Integer. With 2048 samples and a rec value of 2
         ' it is 512, so a half-cycle spanning 8 samples gives Freq 64.
         ReportGraph_Frm.rDataX = DPM(rData.RawData.Geo_X, rData.RawData.Geo_X.Length / Val(fromREC(rData.Result.rec)) / 2, 1)
         ReportGraph_Frm.rDataY = DPM(rData.RawData.Geo_Y, rData.RawData.Geo_Y.Length / Val(fromREC(rData.Result.rec)) / 2, 1)
@@ -186,11 +186,11 @@ Partial Public Class Main_Frm
 
     Private Function Differential(ByVal Value() As Double, ByVal RecTime As Double) As Double()
         Dim fValue(Value.Length - 1) As Double
-        Dim deraltT As Double = RecTime / Value.Length
+        Dim deltaT As Double = RecTime / Value.Length
         Dim i As Integer
         'Middle
         For i = 1 To Value.Length - 2
-            fValue(i) = (Value(i + 1) - Value(i - 1)) / (2 * deraltT)
+            fValue(i) = (Value(i + 1) - Value(i - 1)) / (2 * deltaT)
         Next
         'UpBound and Downbound
         fValue(0) = fValue(1)
@@ -199,13 +199,13 @@ Partial Public Class Main_Frm
         Return fValue
 
     End Function
-    Private Function Intergrate(ByVal Value() As Double, ByVal RecTime As Double) As Double()
+    Private Function Integrate(ByVal Value() As Double, ByVal RecTime As Double) As Double()
         Dim fValue(Value.Length - 1) As Double
-        Dim deraltT As Double = RecTime / Value.Length
-        fValue(0) = Value(0) * deraltT
+        Dim deltaT As Double = RecTime / Value.Length
+        fValue(0) = Value(0) * deltaT
         For i = 1 To Value.Length - 1
             ' This is a running rectangle sum; [1,1,1,1] over time 1 gives 0.25, 0.5, 0.75, 1.0.
-            fValue(i) = fValue(i - 1) + Value(i) * deraltT
+            fValue(i) = fValue(i - 1) + Value(i) * deltaT
         Next
         Return fValue
     End Function

@@ -49,46 +49,46 @@ Partial Public Class Main_Frm
         'ploting point and line
         If rData.geo_z_NumOfEvents > 0 Then
 
-            Dim iCurr As Double
-            ' iCurr is the X span of the event plot: the event count divided by the sample count
+            Dim XSpan As Double
+            ' XSpan is the X span of the event plot: the event count divided by the sample count
             ' tied to each sampling code. For example, 4096 events at code 1 (2048) give a span of
-            ' 2. Any other code leaves iCurr at 0.
+            ' 2. Any other code leaves XSpan at 0.
             Select Case Val(rData.parameter.sampling)
                 Case 0
-                    iCurr = rData.geo_z_NumOfEvents / 1024
+                    XSpan = rData.geo_z_NumOfEvents / 1024
                 Case 1
-                    iCurr = rData.geo_z_NumOfEvents / 2048
+                    XSpan = rData.geo_z_NumOfEvents / 2048
                 Case 2
-                    iCurr = rData.geo_z_NumOfEvents / 4096
+                    XSpan = rData.geo_z_NumOfEvents / 4096
             End Select
-            ' A single X ramp from 0 to iCurr is shared by all four channels. The Y, X and dBl
+            ' A single X ramp from 0 to XSpan is shared by all four channels. The Y, X and dBl
             ' arrays are therefore expected to be as long as Geo_Z.
-            Dim XData() As Double = NationalInstruments.Analysis.SignalGeneration.PatternGeneration.Ramp(rData.RawData.Geo_Z.Count, 0, CDbl(iCurr))
+            Dim XData() As Double = NationalInstruments.Analysis.SignalGeneration.PatternGeneration.Ramp(rData.RawData.Geo_Z.Count, 0, XSpan)
             grpZ.Plots(0).PlotXYAppend(XData, rData.RawData.Geo_Z)
             grpY.Plots(0).PlotXYAppend(XData, rData.RawData.Geo_Y)
             grpX.Plots(0).PlotXYAppend(XData, rData.RawData.Geo_X)
             grpdb.Plots(0).PlotXYAppend(XData, rData.RawData.Geo_dBl)
 
             ' Plots(1) and Plots(2) hold the +threshold and -threshold lines. Each line is two
-            ' points across the full span, so both ends must use the same iCurr as the ramp.
+            ' points across the full span, so both ends must use the same XSpan as the ramp.
             grpZ.Plots(1).PlotXYAppend(0, yEventZ)
             grpY.Plots(1).PlotXYAppend(0, yEventY)
             grpX.Plots(1).PlotXYAppend(0, yEventX)
             grpdb.Plots(1).PlotXYAppend(0, ydb)
-            grpZ.Plots(1).PlotXYAppend(iCurr, yEventZ)
-            grpY.Plots(1).PlotXYAppend(iCurr, yEventY)
-            grpX.Plots(1).PlotXYAppend(iCurr, yEventX)
-            grpdb.Plots(1).PlotXYAppend(iCurr, ydb)
+            grpZ.Plots(1).PlotXYAppend(XSpan, yEventZ)
+            grpY.Plots(1).PlotXYAppend(XSpan, yEventY)
+            grpX.Plots(1).PlotXYAppend(XSpan, yEventX)
+            grpdb.Plots(1).PlotXYAppend(XSpan, ydb)
 
 
             grpZ.Plots(2).PlotXYAppend(0, yEventZ * (-1))
             grpY.Plots(2).PlotXYAppend(0, yEventY * (-1))
             grpX.Plots(2).PlotXYAppend(0, yEventX * (-1))
             grpdb.Plots(2).PlotXYAppend(0, ydb * (-1))
-            grpZ.Plots(2).PlotXYAppend(iCurr, yEventZ * (-1))
-            grpY.Plots(2).PlotXYAppend(iCurr, yEventY * (-1))
-            grpX.Plots(2).PlotXYAppend(iCurr, yEventX * (-1))
-            grpdb.Plots(2).PlotXYAppend(iCurr, ydb * (-1))
+            grpZ.Plots(2).PlotXYAppend(XSpan, yEventZ * (-1))
+            grpY.Plots(2).PlotXYAppend(XSpan, yEventY * (-1))
+            grpX.Plots(2).PlotXYAppend(XSpan, yEventX * (-1))
+            grpdb.Plots(2).PlotXYAppend(XSpan, ydb * (-1))
 
             'RTGragh
             dvMax.Rows.Clear()
@@ -103,20 +103,20 @@ Partial Public Class Main_Frm
             grpRTG_Y.Plots(1).PlotXYAppend(0, yEventY)
             grpRTG_X.Plots(1).PlotXYAppend(0, yEventX)
             grpRTG_S.Plots(1).PlotXYAppend(0, ydb)
-            grpRTG_Z.Plots(1).PlotXYAppend(iCurr, yEventZ)
-            grpRTG_Y.Plots(1).PlotXYAppend(iCurr, yEventY)
-            grpRTG_X.Plots(1).PlotXYAppend(iCurr, yEventX)
-            grpRTG_S.Plots(1).PlotXYAppend(iCurr, ydb)
+            grpRTG_Z.Plots(1).PlotXYAppend(XSpan, yEventZ)
+            grpRTG_Y.Plots(1).PlotXYAppend(XSpan, yEventY)
+            grpRTG_X.Plots(1).PlotXYAppend(XSpan, yEventX)
+            grpRTG_S.Plots(1).PlotXYAppend(XSpan, ydb)
 
 
             grpRTG_Z.Plots(2).PlotXYAppend(0, yEventZ * (-1))
             grpRTG_Y.Plots(2).PlotXYAppend(0, yEventY * (-1))
             grpRTG_X.Plots(2).PlotXYAppend(0, yEventX * (-1))
             grpRTG_S.Plots(2).PlotXYAppend(0, ydb * (-1))
-            grpRTG_Z.Plots(2).PlotXYAppend(iCurr, yEventZ * (-1))
-            grpRTG_Y.Plots(2).PlotXYAppend(iCurr, yEventY * (-1))
-            grpRTG_X.Plots(2).PlotXYAppend(iCurr, yEventX * (-1))
-            grpRTG_S.Plots(2).PlotXYAppend(iCurr, ydb * (-1))
+            grpRTG_Z.Plots(2).PlotXYAppend(XSpan, yEventZ * (-1))
+            grpRTG_Y.Plots(2).PlotXYAppend(XSpan, yEventY * (-1))
+            grpRTG_X.Plots(2).PlotXYAppend(XSpan, yEventX * (-1))
+            grpRTG_S.Plots(2).PlotXYAppend(XSpan, ydb * (-1))
 
             dvMax_RTG.Rows.Clear()
             dvMax_RTG.Rows.Add() 'Row 0
@@ -156,11 +156,11 @@ Partial Public Class Main_Frm
             grpdb.Cursors(0).YPosition = yCurr
             dvMax.Rows(0).Cells(3).Value = Math.Round(yCurr, RoundPoint)
             dvMax_RTG.Rows(0).Cells(3).Value = Math.Round(yCurr, RoundPoint)
-            Dim hzX As Double, hyY As Double, hzZ As Double, hDB As Double
+            Dim hzX As Double, hzY As Double, hzZ As Double, hDB As Double
             ' FFT_GRAPH fills the given fft graph and returns the dominant frequency. The spectrum
             ' graphs below copy that fft graph's data, so these calls must run first.
             hzZ = FFT_GRAPH(rData.RawData.Geo_Z, fromSampling(rData.parameter.sampling), fftZ)
-            hyY = FFT_GRAPH(rData.RawData.Geo_Y, fromSampling(rData.parameter.sampling), fftY)
+            hzY = FFT_GRAPH(rData.RawData.Geo_Y, fromSampling(rData.parameter.sampling), fftY)
             hzX = FFT_GRAPH(rData.RawData.Geo_X, fromSampling(rData.parameter.sampling), fftX)
             hDB = FFT_GRAPH(rData.RawData.Geo_dBl, fromSampling(rData.parameter.sampling), fftDB)
 
@@ -169,21 +169,21 @@ Partial Public Class Main_Frm
             grpSpecZ.Plots(0).PlotXYAppend(fftZ.Plots(0).GetXData, fftZ.Plots(0).GetYData)
             grpSpecS.Plots(0).PlotXYAppend(fftDB.Plots(0).GetXData, fftDB.Plots(0).GetYData)
             grpSpecX.Cursors(0).XPosition = hzX
-            grpSpecY.Cursors(0).XPosition = hyY
+            grpSpecY.Cursors(0).XPosition = hzY
             grpSpecZ.Cursors(0).XPosition = hzZ
             grpSpecS.Cursors(0).XPosition = hDB
 
             dvSpectrumMax.Rows.Clear()
             dvSpectrumMax.Rows.Add()
             dvSpectrumMax.Rows(0).Cells(0).Value = hzZ
-            dvSpectrumMax.Rows(0).Cells(1).Value = hyY
+            dvSpectrumMax.Rows(0).Cells(1).Value = hzY
             dvSpectrumMax.Rows(0).Cells(2).Value = hzX
             dvSpectrumMax.Rows(0).Cells(3).Value = hDB
 
             ' A record that also takes the environmental branch ends on tab 5 instead.
             TabControl1.SelectedIndex = 0
             lbFFT_Z.Text = hzZ & " Hz"
-            lbFFT_Y.Text = hyY & " Hz"
+            lbFFT_Y.Text = hzY & " Hz"
             lbFFT_X.Text = hzX & " Hz"
             lbFFT_S.Text = hDB & " Hz"
 
@@ -199,15 +199,15 @@ Partial Public Class Main_Frm
         End If
         'Vibration and sound Over Environment 
         If rData.GeoMode = "01" Then
-            Dim XTmp As Date
-            Dim iRec As Double, DATE_POINT_CURR As Double, DateTimeReco() As Double
-            XTmp = fromEventTime(rData.Result.EventTime, True, True, True)
+            Dim EventStart As Date
+            Dim iRec As Double, SecondsPerPoint As Double, DateTimeReco() As Double
+            EventStart = fromEventTime(rData.Result.EventTime, True, True, True)
 
             iRec = CDbl(fromREC_Value(rData.parameter.rec))
             ' Spacing between environmental points. For example, a record length of 3600 with 1800
             ' points gives 2 seconds per point. The spacing comes from Eco_X's length, as does the
             ' time axis below.
-            DATE_POINT_CURR = iRec / rData.RawData.Eco_X.Length
+            SecondsPerPoint = iRec / rData.RawData.Eco_X.Length
             ' The graphs get DateTime labels because the X values below are dates converted to
             ' Double.
             grpRTE_X.XAxes(0).MajorDivisions.LabelFormat = New NationalInstruments.UI.FormatString(NationalInstruments.UI.FormatStringMode.DateTime, "yy-MM-dd HH:mm:ss")
@@ -246,7 +246,7 @@ Partial Public Class Main_Frm
                 For i As Integer = 0 To rData.RawData.Eco_X.Length - 1
                     ' DataConverter turns each DateTime into the Double form the
                     ' DateTime-formatted axis expects.
-                    DateTimeReco(i) = CDbl(NationalInstruments.DataConverter.Convert(XTmp.AddSeconds(DATE_POINT_CURR * i), GetType(Double)))
+                    DateTimeReco(i) = CDbl(NationalInstruments.DataConverter.Convert(EventStart.AddSeconds(SecondsPerPoint * i), GetType(Double)))
 
                     ' The bar's Maximum is the array length, so the last value set here is Length
                     ' - 1.
@@ -302,22 +302,22 @@ Partial Public Class Main_Frm
             Me.Cursor = Cursors.Default
 
             'Add for Visual
-            grpRTE_Z.Plots(1).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(XTmp, GetType(Double))), yEventZ)
-            grpRTE_Y.Plots(1).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(XTmp, GetType(Double))), yEventY)
-            grpRTE_X.Plots(1).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(XTmp, GetType(Double))), yEventX)
-            grpRTE_S.Plots(1).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(XTmp, GetType(Double))), ydb)
-            grpRTE_Z.Plots(1).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(XTmp.AddSeconds(iRec), GetType(Double))), yEventZ)
-            grpRTE_Y.Plots(1).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(XTmp.AddSeconds(iRec), GetType(Double))), yEventY)
-            grpRTE_X.Plots(1).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(XTmp.AddSeconds(iRec), GetType(Double))), yEventX)
-            grpRTE_S.Plots(1).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(XTmp.AddSeconds(iRec), GetType(Double))), ydb)
-            grpRTE_Z.Plots(2).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(XTmp, GetType(Double))), yEventZ * (-1))
-            grpRTE_Y.Plots(2).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(XTmp, GetType(Double))), yEventY * (-1))
-            grpRTE_X.Plots(2).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(XTmp, GetType(Double))), yEventX * (-1))
-            grpRTE_S.Plots(2).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(XTmp, GetType(Double))), ydb * (-1))
-            grpRTE_Z.Plots(2).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(XTmp.AddSeconds(iRec), GetType(Double))), yEventZ * (-1))
-            grpRTE_Y.Plots(2).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(XTmp.AddSeconds(iRec), GetType(Double))), yEventY * (-1))
-            grpRTE_X.Plots(2).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(XTmp.AddSeconds(iRec), GetType(Double))), yEventX * (-1))
-            grpRTE_S.Plots(2).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(XTmp.AddSeconds(iRec), GetType(Double))), ydb * (-1))
+            grpRTE_Z.Plots(1).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(EventStart, GetType(Double))), yEventZ)
+            grpRTE_Y.Plots(1).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(EventStart, GetType(Double))), yEventY)
+            grpRTE_X.Plots(1).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(EventStart, GetType(Double))), yEventX)
+            grpRTE_S.Plots(1).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(EventStart, GetType(Double))), ydb)
+            grpRTE_Z.Plots(1).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(EventStart.AddSeconds(iRec), GetType(Double))), yEventZ)
+            grpRTE_Y.Plots(1).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(EventStart.AddSeconds(iRec), GetType(Double))), yEventY)
+            grpRTE_X.Plots(1).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(EventStart.AddSeconds(iRec), GetType(Double))), yEventX)
+            grpRTE_S.Plots(1).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(EventStart.AddSeconds(iRec), GetType(Double))), ydb)
+            grpRTE_Z.Plots(2).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(EventStart, GetType(Double))), yEventZ * (-1))
+            grpRTE_Y.Plots(2).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(EventStart, GetType(Double))), yEventY * (-1))
+            grpRTE_X.Plots(2).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(EventStart, GetType(Double))), yEventX * (-1))
+            grpRTE_S.Plots(2).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(EventStart, GetType(Double))), ydb * (-1))
+            grpRTE_Z.Plots(2).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(EventStart.AddSeconds(iRec), GetType(Double))), yEventZ * (-1))
+            grpRTE_Y.Plots(2).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(EventStart.AddSeconds(iRec), GetType(Double))), yEventY * (-1))
+            grpRTE_X.Plots(2).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(EventStart.AddSeconds(iRec), GetType(Double))), yEventX * (-1))
+            grpRTE_S.Plots(2).PlotXYAppend(CDbl(NationalInstruments.DataConverter.Convert(EventStart.AddSeconds(iRec), GetType(Double))), ydb * (-1))
             ' Columns 1 to 9 are level, Leq, Lmax, Lmin, L05, L10, L50, L90 and L95, in the same
             ' order for every row of both tables.
             dvVib.Rows(0).Cells(1).Value = (Math.Round((rData.Result.z_dBV), RoundPoint))

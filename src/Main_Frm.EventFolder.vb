@@ -22,22 +22,22 @@ Partial Public Class Main_Frm
     Private Sub FindPeakVector(ByVal inpath As String)
         ' The low starting value lets any real sample above it become the maximum.
         Dim SignalInstVmax As Double = -999999.0
-        Dim Signaltmax As Integer
+        Dim PeakRow As Integer
         Dim SumVmax As Double = -999999.0
-        Signaltmax = -1
+        PeakRow = -1
         For i = 1 To dvList.RowCount
             ' Column 8 holds the vector sum SearchDir read from the event's header.
             If dvList.Rows(i - 1).Cells(8).Value > SignalInstVmax Then
                 SignalInstVmax = dvList.Rows(i - 1).Cells(8).Value
-                Signaltmax = i - 1
+                PeakRow = i - 1
             End If
         Next
         ' Minus one means no peak index was recorded, so the grid cell keeps its previous value.
-        If Signaltmax <= -1 Then Exit Sub
+        If PeakRow <= -1 Then Exit Sub
         ' Math.Round uses banker's rounding by default, so 0.125 to 2 places gives 0.12, not 0.13.
         dvMaxV.Rows(0).Cells(4).Value = Format(System.Math.Round(SignalInstVmax, RoundPoint), "")
-        dvMaxV.Rows(1).Cells(4).Value = MaxVelocity(Signaltmax).dTime
-        MaxVectorFile = dvList.Rows(Signaltmax).Cells(12).Value
+        dvMaxV.Rows(1).Cells(4).Value = MaxVelocity(PeakRow).dTime
+        MaxVectorFile = dvList.Rows(PeakRow).Cells(12).Value
     End Sub
 #End Region
 #End Region
@@ -83,7 +83,7 @@ Partial Public Class Main_Frm
             stEvent = EnDecord_Module.ReadFile(sFile, False)
             If EnDecord_Module.fromMeasureMode(stEvent.parameter.measmode) = "" Then Continue For
 
-            ' Column 3 is the title LoadData, Save_FIle and Preview read, column 12 the path
+            ' Column 3 is the title LoadData, Save_File and Preview read, column 12 the path
             ' they open.
             dvList.Rows.Add(dvList.RowCount + 1, EnDecord_Module.fromEventTime(stEvent.Result.EventTime, True, True, True), stEvent.ProductNo, _
                             EnDecord_Module.fromMeasureMode(stEvent.parameter.measmode), _

@@ -29,17 +29,17 @@ Partial Public Class Main_Frm
 
             ' Both branches write graph2 to graph4 from the Z, Y and X graphs. Only the sound
             ' report adds graph5.
-            GRAPH_BMP_SAVE("c:\wavecall\graph2.png", grpHistoZ, New Point(3500, 1050))
-            GRAPH_BMP_SAVE("c:\wavecall\graph3.png", grpHistoY, New Point(3500, 1050))
-            GRAPH_BMP_SAVE("c:\wavecall\graph4.png", grpHistoX, New Point(3500, 1050))
-            GRAPH_BMP_SAVE("c:\wavecall\graph5.png", grpHistoS, New Point(3500, 1050))
+            GRAPH_PNG_SAVE("c:\wavecall\graph2.png", grpHistoZ, New Point(3500, 1050))
+            GRAPH_PNG_SAVE("c:\wavecall\graph3.png", grpHistoY, New Point(3500, 1050))
+            GRAPH_PNG_SAVE("c:\wavecall\graph4.png", grpHistoX, New Point(3500, 1050))
+            GRAPH_PNG_SAVE("c:\wavecall\graph5.png", grpHistoS, New Point(3500, 1050))
 
         Else
             ReportView_Frm.rvMain.LocalReport.ReportEmbeddedResource = "WaveCall.rptHistogram_NoneSound.rdlc"
 
-            GRAPH_BMP_SAVE("c:\wavecall\graph2.png", grpHistoZ, New Point(3500, 1050))
-            GRAPH_BMP_SAVE("c:\wavecall\graph3.png", grpHistoY, New Point(3500, 1050))
-            GRAPH_BMP_SAVE("c:\wavecall\graph4.png", grpHistoX, New Point(3500, 1050))
+            GRAPH_PNG_SAVE("c:\wavecall\graph2.png", grpHistoZ, New Point(3500, 1050))
+            GRAPH_PNG_SAVE("c:\wavecall\graph3.png", grpHistoY, New Point(3500, 1050))
+            GRAPH_PNG_SAVE("c:\wavecall\graph4.png", grpHistoX, New Point(3500, 1050))
 
         End If
 
@@ -140,14 +140,14 @@ Partial Public Class Main_Frm
         ' With sound, four graphs are saved and each is passed 500 as the second value. Without
         ' sound, the three remaining graphs are passed 1100.
         If SoundEnable = True Then
-            GRAPH_BMP_SAVE("c:\wavecall\graph2.png", grpRTE_Z, New Point(3500, 500))
-            GRAPH_BMP_SAVE("c:\wavecall\graph3.png", grpRTE_Y, New Point(3500, 500))
-            GRAPH_BMP_SAVE("c:\wavecall\graph4.png", grpRTE_X, New Point(3500, 500))
-            GRAPH_BMP_SAVE("c:\wavecall\graph5.png", grpRTE_S, New Point(3500, 500))
+            GRAPH_PNG_SAVE("c:\wavecall\graph2.png", grpRTE_Z, New Point(3500, 500))
+            GRAPH_PNG_SAVE("c:\wavecall\graph3.png", grpRTE_Y, New Point(3500, 500))
+            GRAPH_PNG_SAVE("c:\wavecall\graph4.png", grpRTE_X, New Point(3500, 500))
+            GRAPH_PNG_SAVE("c:\wavecall\graph5.png", grpRTE_S, New Point(3500, 500))
         Else
-            GRAPH_BMP_SAVE("c:\wavecall\graph2.png", grpRTE_Z, New Point(3500, 1100))
-            GRAPH_BMP_SAVE("c:\wavecall\graph3.png", grpRTE_Y, New Point(3500, 1100))
-            GRAPH_BMP_SAVE("c:\wavecall\graph4.png", grpRTE_X, New Point(3500, 1100))
+            GRAPH_PNG_SAVE("c:\wavecall\graph2.png", grpRTE_Z, New Point(3500, 1100))
+            GRAPH_PNG_SAVE("c:\wavecall\graph3.png", grpRTE_Y, New Point(3500, 1100))
+            GRAPH_PNG_SAVE("c:\wavecall\graph4.png", grpRTE_X, New Point(3500, 1100))
         End If
 
 

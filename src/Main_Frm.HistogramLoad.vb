@@ -7,7 +7,7 @@ Partial Public Class Main_Frm
         ' Errors are swallowed line by line, so a failing step leaves its graph or table cell
         ' unfilled and loading carries on. The form is still re-enabled further down.
         On Error Resume Next
-        Dim int1 As Int32
+        Dim i As Int32
         Dim ConvertTime As Date
         Dim ConvertTimeIndex As Int32
         Dim CVert, CLong, CTran, CSound As Double
@@ -15,7 +15,7 @@ Partial Public Class Main_Frm
         Dim VectorMinValue As Double
         Dim VectorMaxValueIdx As Int32
         Dim VectorMinValueIdx As Int32
-        Dim VectorResize As Double
+        Dim VectorSum As Double
         Dim GraphX1() As Double
         Dim DeltaTime As Double
         Dim ti As Int32
@@ -75,16 +75,16 @@ Partial Public Class Main_Frm
 
         ' Builds the shared time axis for all four history graphs. DoEvents keeps the progress bar
         ' painting and lets LoadCancel be set during the loop.
-        For int1 = 0 To rData.RawData.Histo_Z.Length - 1
-            GraphX1(int1) = DataConverter.Convert(ConvertTime.AddSeconds(DeltaTime * int1), GetType(Double))
-            ToolStripProgressBar1.Value = int1
+        For i = 0 To rData.RawData.Histo_Z.Length - 1
+            GraphX1(i) = DataConverter.Convert(ConvertTime.AddSeconds(DeltaTime * i), GetType(Double))
+            ToolStripProgressBar1.Value = i
             Application.DoEvents()
             ' LoadCancel is cleared here so the next load does not start cancelled. The time axis
             ' keeps only the entries filled so far, and the graphs plot only that many points.
             If LoadCancel = True Then
                 LoadCancel = False
                 ToolStripProgressBar1.Value = 0
-                ReDim Preserve GraphX1(int1)
+                ReDim Preserve GraphX1(i)
                 Exit For
             End If
         Next
@@ -182,10 +182,10 @@ Partial Public Class Main_Frm
         ' The search starts from Max, which is the result when no sample is closer to zero.
         VectorMaxValue = grpHistoZ.Plots(0).GetYData.Max
         VectorMinValue = VectorMaxValue
-        For int1 = 0 To grpHistoZ.Plots(0).GetYData.Length - 1
-            If VectorMaxValue > Abs(grpHistoZ.Plots(0).GetYData(int1)) Then
-                VectorMaxValue = Abs(grpHistoZ.Plots(0).GetYData(int1))
-                VectorMinValue = grpHistoZ.Plots(0).GetYData(int1)
+        For i = 0 To grpHistoZ.Plots(0).GetYData.Length - 1
+            If VectorMaxValue > Abs(grpHistoZ.Plots(0).GetYData(i)) Then
+                VectorMaxValue = Abs(grpHistoZ.Plots(0).GetYData(i))
+                VectorMinValue = grpHistoZ.Plots(0).GetYData(i)
             End If
         Next
         ConvertTimeIndex = Array.IndexOf(grpHistoZ.Plots(0).GetYData(), VectorMinValue)
@@ -208,10 +208,10 @@ Partial Public Class Main_Frm
         '220.1112
         VectorMaxValue = grpHistoY.Plots(0).GetYData.Max
         VectorMinValue = VectorMaxValue
-        For int1 = 0 To grpHistoY.Plots(0).GetYData.Length - 1
-            If VectorMaxValue > Abs(grpHistoY.Plots(0).GetYData(int1)) Then
-                VectorMaxValue = Abs(grpHistoY.Plots(0).GetYData(int1))
-                VectorMinValue = grpHistoY.Plots(0).GetYData(int1)
+        For i = 0 To grpHistoY.Plots(0).GetYData.Length - 1
+            If VectorMaxValue > Abs(grpHistoY.Plots(0).GetYData(i)) Then
+                VectorMaxValue = Abs(grpHistoY.Plots(0).GetYData(i))
+                VectorMinValue = grpHistoY.Plots(0).GetYData(i)
             End If
         Next
 
@@ -234,10 +234,10 @@ Partial Public Class Main_Frm
 
         VectorMaxValue = grpHistoX.Plots(0).GetYData.Max
         VectorMinValue = VectorMaxValue
-        For int1 = 0 To grpHistoX.Plots(0).GetYData.Length - 1
-            If VectorMaxValue > Abs(grpHistoX.Plots(0).GetYData(int1)) Then
-                VectorMaxValue = Abs(grpHistoX.Plots(0).GetYData(int1))
-                VectorMinValue = grpHistoX.Plots(0).GetYData(int1)
+        For i = 0 To grpHistoX.Plots(0).GetYData.Length - 1
+            If VectorMaxValue > Abs(grpHistoX.Plots(0).GetYData(i)) Then
+                VectorMaxValue = Abs(grpHistoX.Plots(0).GetYData(i))
+                VectorMinValue = grpHistoX.Plots(0).GetYData(i)
             End If
         Next
 
@@ -261,10 +261,10 @@ Partial Public Class Main_Frm
 
         VectorMaxValue = grpHistoS.Plots(0).GetYData.Max
         VectorMinValue = VectorMaxValue
-        For int1 = 0 To grpHistoS.Plots(0).GetYData.Length - 1
-            If VectorMaxValue > Abs(grpHistoS.Plots(0).GetYData(int1)) Then
-                VectorMaxValue = Abs(grpHistoS.Plots(0).GetYData(int1))
-                VectorMinValue = grpHistoS.Plots(0).GetYData(int1)
+        For i = 0 To grpHistoS.Plots(0).GetYData.Length - 1
+            If VectorMaxValue > Abs(grpHistoS.Plots(0).GetYData(i)) Then
+                VectorMaxValue = Abs(grpHistoS.Plots(0).GetYData(i))
+                VectorMinValue = grpHistoS.Plots(0).GetYData(i)
             End If
         Next
 
@@ -281,21 +281,21 @@ Partial Public Class Main_Frm
         ' Vector sum of the three axes at each sample. For example, x=3, y=4, z=0 gives 5. Sample
         ' 0 seeds both extremes, and the indexes default to 0 when it stays the extreme. The y and
         ' z series must be at least as long as x.
-        VectorResize = Sqrt((grpHistoX.Plots(0).GetYData(0) ^ 2) + (grpHistoY.Plots(0).GetYData(0) ^ 2) + (grpHistoZ.Plots(0).GetYData(0) ^ 2))
-        VectorMaxValue = VectorResize
-        VectorMinValue = VectorResize
+        VectorSum = Sqrt((grpHistoX.Plots(0).GetYData(0) ^ 2) + (grpHistoY.Plots(0).GetYData(0) ^ 2) + (grpHistoZ.Plots(0).GetYData(0) ^ 2))
+        VectorMaxValue = VectorSum
+        VectorMinValue = VectorSum
 
-        For int1 = 1 To grpHistoX.Plots(0).GetYData.Length - 1
-            VectorResize = Sqrt((grpHistoX.Plots(0).GetYData(int1) ^ 2) + (grpHistoY.Plots(0).GetYData(int1) ^ 2) + (grpHistoZ.Plots(0).GetYData(int1) ^ 2))
+        For i = 1 To grpHistoX.Plots(0).GetYData.Length - 1
+            VectorSum = Sqrt((grpHistoX.Plots(0).GetYData(i) ^ 2) + (grpHistoY.Plots(0).GetYData(i) ^ 2) + (grpHistoZ.Plots(0).GetYData(i) ^ 2))
 
             ' Strict comparisons keep the earliest sample when equal sums repeat.
-            If VectorResize > VectorMaxValue Then
-                VectorMaxValue = VectorResize
-                VectorMaxValueIdx = int1
+            If VectorSum > VectorMaxValue Then
+                VectorMaxValue = VectorSum
+                VectorMaxValueIdx = i
             End If
-            If VectorResize < VectorMinValue Then
-                VectorMinValue = VectorResize
-                VectorMinValueIdx = int1
+            If VectorSum < VectorMinValue Then
+                VectorMinValue = VectorSum
+                VectorMinValueIdx = i
             End If
         Next
 
@@ -323,15 +323,15 @@ Partial Public Class Main_Frm
         '-----------------------------------------------------------------------------
         '   fft 그리는거 대체
         '-----------------------------------------------------------------------------
-        Dim int1 As Int64
-        Dim int2 As Int64
+        Dim bin As Int64
+        Dim scanBin As Int64
         Dim fftData() As Double = RawData
         Dim FFTArrayLength As Int32 = fftData.Length()
         Dim ScalingFactor As Double
         ' VB "/" yields a Double, and the assignment rounds it to even. 1000 samples give 500
         ' bins, and 1001 samples also give 500.
         Dim HalfFFTArrayLength As Int32 = FFTArrayLength / 2
-        Dim DeltaFrequency(HalfFFTArrayLength - 1) As Double
+        Dim FrequencyAxis(HalfFFTArrayLength - 1) As Double
         Dim FFTArrayMagnitude(HalfFFTArrayLength - 1), FFTArrayPhase(HalfFFTArrayLength - 1) As Double
         Dim FFTMaxValue As Double
         Dim FFTArrayXPositive() As NationalInstruments.ComplexDouble
@@ -355,26 +355,26 @@ Partial Public Class Main_Frm
         FFTArrayMagnitude(0) = FFTArrayMagnitudeX(0) * InverseFFTarrayLength
 
         '218.1102
-        For int1 = 1 To HalfFFTArrayLength - 1
+        For bin = 1 To HalfFFTArrayLength - 1
 
-            DeltaFrequency(int1) = (ScalingFactor * int1)
-            FFTArrayMagnitude(int1) = FFTArrayMagnitudeX(int1) * InverseFFTarrayLength * Sqrt(1)
-            FFTArrayPhase(int1) = FFTArrayPhaseX(int1)
+            FrequencyAxis(bin) = (ScalingFactor * bin)
+            FFTArrayMagnitude(bin) = FFTArrayMagnitudeX(bin) * InverseFFTarrayLength * Sqrt(1)
+            FFTArrayPhase(bin) = FFTArrayPhaseX(bin)
         Next
 
         fftGraph.Plots(0).ClearData()
-        fftGraph.Plots(0).PlotXY(DeltaFrequency, FFTArrayMagnitude)
+        fftGraph.Plots(0).PlotXY(FrequencyAxis, FFTArrayMagnitude)
 
         '220.112
-        For int2 = 3 / ScalingFactor To 100 / ScalingFactor
-            If FFTMaxValue < FFTArrayMagnitude(int2) Then
-                FFTMaxValue = FFTArrayMagnitude(int2)
+        For scanBin = 3 / ScalingFactor To 100 / ScalingFactor
+            If FFTMaxValue < FFTArrayMagnitude(scanBin) Then
+                FFTMaxValue = FFTArrayMagnitude(scanBin)
             End If
-        Next int2
+        Next scanBin
 
         ' IndexOf returns the first bin holding the peak magnitude. If every scanned bin is zero,
         ' FFTMaxValue stays 0 and the first zero bin is used, which can be bin 0, giving 0 Hz.
-        Return Math.Round(DeltaFrequency(Array.IndexOf(FFTArrayMagnitude, FFTMaxValue)), RoundPoint)
+        Return Math.Round(FrequencyAxis(Array.IndexOf(FFTArrayMagnitude, FFTMaxValue)), RoundPoint)
 
     End Function
 End Class

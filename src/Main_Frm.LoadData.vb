@@ -7,9 +7,9 @@ Partial Public Class Main_Frm
     Inherits System.Windows.Forms.Form
 
 #Region "Report를 Save파일로부터 만듬"
-    Private Sub Save_FIle_Find(ByVal fname As String, ByVal bMsg As Boolean, ByVal fname_org As String)
+    Private Sub Save_File_Find(ByVal fname As String, ByVal bMsg As Boolean, ByVal fname_org As String)
 
-        Dim d As Double() 'Sound Data
+        Dim soundData As Double() 'Sound Data
         Dim text_out As System.IO.StreamWriter = Nothing
 
         Try
@@ -34,14 +34,14 @@ Partial Public Class Main_Frm
 
 
             ' printer_option2 picks which mic array fills the histogram's last column; LoadData
-            ' names the same codes in its headers. With any other code, d is left unset.
+            ' names the same codes in its headers. With any other code, soundData is left unset.
             Select Case stEvent.parameter.printer_option2
                 Case "00"
-                    d = stEvent.RawData.Eco_dba
+                    soundData = stEvent.RawData.Eco_dba
                 Case "01"
-                    d = stEvent.RawData.Eco_dbc
+                    soundData = stEvent.RawData.Eco_dbc
                 Case "02"
-                    d = stEvent.RawData.Eco_dbl
+                    soundData = stEvent.RawData.Eco_dbl
             End Select
 
             ' The layout follows the title in column 3 of the row selected in dvList, not the
@@ -49,11 +49,11 @@ Partial Public Class Main_Frm
             If dvList.CurrentRow.Cells(3).Value = "HISTOGRAM" Then
                 text_out.WriteLine("HISTOGRAM GEO (X), HISTOGRAM GEO(Y), HISTOGRAM GEO(Z), Mic")
 
-                ' Histo_X, Histo_Y, Histo_Z and d must each hold at least histo_x_mms_NumOfEvents
+                ' Histo_X, Histo_Y, Histo_Z and soundData must each hold at least histo_x_mms_NumOfEvents
                 ' entries.
                 For i As Integer = 0 To stEvent.histo_x_mms_NumOfEvents - 1
 
-                    text_out.WriteLine(stEvent.RawData.Histo_X(i) & "," & stEvent.RawData.Histo_Y(i) & "," & stEvent.RawData.Histo_Z(i) & "," & d(i))
+                    text_out.WriteLine(stEvent.RawData.Histo_X(i) & "," & stEvent.RawData.Histo_Y(i) & "," & stEvent.RawData.Histo_Z(i) & "," & soundData(i))
 
                 Next
             Else

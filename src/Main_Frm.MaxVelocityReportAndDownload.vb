@@ -43,15 +43,15 @@ Partial Public Class Main_Frm
         If SoundEnable = True Then
             ReportView_Frm.rvMain.LocalReport.ReportEmbeddedResource = "WaveCall.rptMaxVelocity.rdlc"
             ' The graph is rendered at 3500/1.7 by 1050/1.7, truncated to 2058 x 617 pixels.
-            GRAPH_BMP_SAVE("c:\wavecall\graph2.png", grpMaxV_Z, New Point(3500, 1050))
-            GRAPH_BMP_SAVE("c:\wavecall\graph3.png", grpMaxV_Y, New Point(3500, 1050))
-            GRAPH_BMP_SAVE("c:\wavecall\graph4.png", grpMaxV_X, New Point(3500, 1050))
-            GRAPH_BMP_SAVE("c:\wavecall\graph5.png", grpMaxV_Mic, New Point(3500, 1050))
+            GRAPH_PNG_SAVE("c:\wavecall\graph2.png", grpMaxV_Z, New Point(3500, 1050))
+            GRAPH_PNG_SAVE("c:\wavecall\graph3.png", grpMaxV_Y, New Point(3500, 1050))
+            GRAPH_PNG_SAVE("c:\wavecall\graph4.png", grpMaxV_X, New Point(3500, 1050))
+            GRAPH_PNG_SAVE("c:\wavecall\graph5.png", grpMaxV_Mic, New Point(3500, 1050))
         Else
             ReportView_Frm.rvMain.LocalReport.ReportEmbeddedResource = "WaveCall.rptMaxVelocity_NoneSound.rdlc"
-            GRAPH_BMP_SAVE("c:\wavecall\graph2.png", grpMaxV_Z, New Point(3500, 1050))
-            GRAPH_BMP_SAVE("c:\wavecall\graph3.png", grpMaxV_Y, New Point(3500, 1050))
-            GRAPH_BMP_SAVE("c:\wavecall\graph4.png", grpMaxV_X, New Point(3500, 1050))
+            GRAPH_PNG_SAVE("c:\wavecall\graph2.png", grpMaxV_Z, New Point(3500, 1050))
+            GRAPH_PNG_SAVE("c:\wavecall\graph3.png", grpMaxV_Y, New Point(3500, 1050))
+            GRAPH_PNG_SAVE("c:\wavecall\graph4.png", grpMaxV_X, New Point(3500, 1050))
         End If
 
 
@@ -121,26 +121,26 @@ Partial Public Class Main_Frm
             ' throws on an empty array, so the file must contain samples.
             If fromMeasureMode(rMaxData.parameter.measmode) <> "HISTOGRAM" Then
                 Acc_X = Differential(rMaxData.RawData.Geo_X, Val(fromREC(rMaxData.Result.rec)))
-                Disp_X = Intergrate(rMaxData.RawData.Geo_X, Val(fromREC(rMaxData.Result.rec)))
+                Disp_X = Integrate(rMaxData.RawData.Geo_X, Val(fromREC(rMaxData.Result.rec)))
 
                 Acc_Y = Differential(rMaxData.RawData.Geo_Y, Val(fromREC(rMaxData.Result.rec)))
-                Disp_Y = Intergrate(rMaxData.RawData.Geo_Y, Val(fromREC(rMaxData.Result.rec)))
+                Disp_Y = Integrate(rMaxData.RawData.Geo_Y, Val(fromREC(rMaxData.Result.rec)))
 
                 Acc_Z = Differential(rMaxData.RawData.Geo_Z, Val(fromREC(rMaxData.Result.rec)))
-                Disp_Z = Intergrate(rMaxData.RawData.Geo_Z, Val(fromREC(rMaxData.Result.rec)))
+                Disp_Z = Integrate(rMaxData.RawData.Geo_Z, Val(fromREC(rMaxData.Result.rec)))
 
                 _rp.Add(New ReportParameter("Disp_Z", "Z: " & CStr(Round(Disp_Z.Max, RoundPoint))))
                 _rp.Add(New ReportParameter("Disp_Y", "Y: " & CStr(Round(Disp_Y.Max, RoundPoint))))
                 _rp.Add(New ReportParameter("Disp_X", "X: " & CStr(Round(Disp_X.Max, RoundPoint))))
             Else
                 Acc_X = Differential(rMaxData.RawData.Histo_X, Val(fromREC(rMaxData.Result.rec)))
-                Vel_X = Intergrate(rMaxData.RawData.Histo_X, Val(fromREC(rMaxData.Result.rec)))
+                Vel_X = Integrate(rMaxData.RawData.Histo_X, Val(fromREC(rMaxData.Result.rec)))
 
                 Acc_Y = Differential(rMaxData.RawData.Histo_Y, Val(fromREC(rMaxData.Result.rec)))
-                Vel_Y = Intergrate(rMaxData.RawData.Histo_Y, Val(fromREC(rMaxData.Result.rec)))
+                Vel_Y = Integrate(rMaxData.RawData.Histo_Y, Val(fromREC(rMaxData.Result.rec)))
 
                 Acc_Z = Differential(rMaxData.RawData.Histo_Z, Val(fromREC(rMaxData.Result.rec)))
-                Vel_Z = Intergrate(rMaxData.RawData.Histo_Z, Val(fromREC(rMaxData.Result.rec)))
+                Vel_Z = Integrate(rMaxData.RawData.Histo_Z, Val(fromREC(rMaxData.Result.rec)))
 
                 ' In histogram mode the Disp_ parameters carry the integrated histogram values.
                 _rp.Add(New ReportParameter("Disp_Z", "Z: " & CStr(Round(Vel_Z.Max, RoundPoint))))
@@ -180,8 +180,8 @@ Partial Public Class Main_Frm
     ''' restores the size. After an error the remaining steps still run, so the graph is restored,
     ''' and the error is shown at the end.
     ''' </summary>
-    Public Overridable Overloads Sub GRAPH_BMP_SAVE(ByVal FileName As String, _
-                                        ByRef GRAPHNAME As NationalInstruments.UI.WindowsForms.ScatterGraph, _
+    Public Overridable Overloads Sub GRAPH_PNG_SAVE(ByVal FileName As String, _
+                                        ByRef Graph As NationalInstruments.UI.WindowsForms.ScatterGraph, _
                                         ByVal GSize As System.Drawing.Point)
 
         On Error Resume Next
@@ -190,41 +190,41 @@ Partial Public Class Main_Frm
         ' Holds the on-screen size so it can be restored after the export.
         Dim myRect As System.Drawing.Rectangle
 
-        GIMG = New Bitmap(GRAPHNAME.Width, GRAPHNAME.Height)
+        GIMG = New Bitmap(Graph.Width, Graph.Height)
         myRect = New System.Drawing.Rectangle
         myRect.X = 0
         myRect.Y = 0
-        myRect.Width = GRAPHNAME.Width
-        myRect.Height = GRAPHNAME.Height
+        myRect.Width = Graph.Width
+        myRect.Height = Graph.Height
 
 
         ' BeginUpdate suspends redrawing while the graph is resized only for the file output.
-        GRAPHNAME.BeginUpdate()
-        GRAPHNAME.Width = Fix(GSize.X / 1.7)
-        GRAPHNAME.Height = Fix(GSize.Y / 1.7)
+        Graph.BeginUpdate()
+        Graph.Width = Fix(GSize.X / 1.7)
+        Graph.Height = Fix(GSize.Y / 1.7)
 
 
         ' This minimum width is not set back after the export.
-        GRAPHNAME.YAxes(0).MinimumWidth = 70
+        Graph.YAxes(0).MinimumWidth = 70
 
         Dim myFont As System.Drawing.Font
-        myFont = GRAPHNAME.YAxes(0).CaptionFont
-        GRAPHNAME.YAxes(0).CaptionFont = New Font(myFont.FontFamily, 18, myFont.Style, GraphicsUnit.Point)
-        GRAPHNAME.XAxes(0).CaptionFont = New Font(myFont.FontFamily, 18, myFont.Style, GraphicsUnit.Point)
+        myFont = Graph.YAxes(0).CaptionFont
+        Graph.YAxes(0).CaptionFont = New Font(myFont.FontFamily, 18, myFont.Style, GraphicsUnit.Point)
+        Graph.XAxes(0).CaptionFont = New Font(myFont.FontFamily, 18, myFont.Style, GraphicsUnit.Point)
 
-        GRAPHNAME.ToFile(FileName, NationalInstruments.UI.ImageType.Png)
+        Graph.ToFile(FileName, NationalInstruments.UI.ImageType.Png)
 
         ' Captions are set back to 9 point whatever size they had before the call.
-        GRAPHNAME.YAxes(0).CaptionFont = New Font(myFont.FontFamily, 9, myFont.Style, GraphicsUnit.Point)
-        GRAPHNAME.XAxes(0).CaptionFont = New Font(myFont.FontFamily, 9, myFont.Style, GraphicsUnit.Point)
+        Graph.YAxes(0).CaptionFont = New Font(myFont.FontFamily, 9, myFont.Style, GraphicsUnit.Point)
+        Graph.XAxes(0).CaptionFont = New Font(myFont.FontFamily, 9, myFont.Style, GraphicsUnit.Point)
 
-        GRAPHNAME.Width = myRect.Width
-        GRAPHNAME.Height = myRect.Height
+        Graph.Width = myRect.Width
+        Graph.Height = myRect.Height
 
-        GRAPHNAME.EndUpdate()
+        Graph.EndUpdate()
 
-        GRAPHNAME.Update()
-        GRAPHNAME.Refresh()
+        Graph.Update()
+        Graph.Refresh()
         GIMG.Dispose()
 
 IMGSAVE_ERR:
@@ -236,8 +236,8 @@ IMGSAVE_ERR:
     ''' <summary>
     ''' Same export for a legend, scaling the legend font instead of the axis captions.
     ''' </summary>
-    Public Overridable Overloads Sub GRAPH_BMP_SAVE(ByVal FileName As String, _
-                                    ByRef GRAPHNAME As NationalInstruments.UI.WindowsForms.Legend, _
+    Public Overridable Overloads Sub GRAPH_PNG_SAVE(ByVal FileName As String, _
+                                    ByRef GraphLegend As NationalInstruments.UI.WindowsForms.Legend, _
                                     ByVal GSize As System.Drawing.Point)
 
         On Error Resume Next
@@ -245,32 +245,32 @@ IMGSAVE_ERR:
 
         Dim myRect As System.Drawing.Rectangle
 
-        GIMG = New Bitmap(GRAPHNAME.Width, GRAPHNAME.Height)
+        GIMG = New Bitmap(GraphLegend.Width, GraphLegend.Height)
         myRect = New System.Drawing.Rectangle
         myRect.X = 0
         myRect.Y = 0
-        myRect.Width = GRAPHNAME.Width
-        myRect.Height = GRAPHNAME.Height
+        myRect.Width = GraphLegend.Width
+        myRect.Height = GraphLegend.Height
 
-        GRAPHNAME.BeginUpdate()
-        GRAPHNAME.Width = Fix(GSize.X / 1.7)
-        GRAPHNAME.Height = Fix(GSize.Y / 1.7)
+        GraphLegend.BeginUpdate()
+        GraphLegend.Width = Fix(GSize.X / 1.7)
+        GraphLegend.Height = Fix(GSize.Y / 1.7)
 
         Dim myFont As System.Drawing.Font
-        myFont = GRAPHNAME.Font
-        GRAPHNAME.Font = New Font(myFont.FontFamily, 18, myFont.Style, GraphicsUnit.Point)
+        myFont = GraphLegend.Font
+        GraphLegend.Font = New Font(myFont.FontFamily, 18, myFont.Style, GraphicsUnit.Point)
 
 
-        GRAPHNAME.ToFile(FileName, NationalInstruments.UI.ImageType.Png)
-        GRAPHNAME.Font = New Font(myFont.FontFamily, 9, myFont.Style, GraphicsUnit.Point)
+        GraphLegend.ToFile(FileName, NationalInstruments.UI.ImageType.Png)
+        GraphLegend.Font = New Font(myFont.FontFamily, 9, myFont.Style, GraphicsUnit.Point)
 
-        GRAPHNAME.Width = myRect.Width
-        GRAPHNAME.Height = myRect.Height
-        GRAPHNAME.EndUpdate()
-        GRAPHNAME.Refresh()
+        GraphLegend.Width = myRect.Width
+        GraphLegend.Height = myRect.Height
+        GraphLegend.EndUpdate()
+        GraphLegend.Refresh()
 
 
-        GRAPHNAME.EndUpdate()
+        GraphLegend.EndUpdate()
         GIMG.Dispose()
 
 IMGSAVE_ERR:
@@ -314,7 +314,7 @@ IMGSAVE_ERR:
 
         RealTimeFlag = True
         ToolStripStatusLabel1.BackColor = Color.LightGreen
-        RealTIme_StartTIme = Now
+        RealTime_StartTime = Now
         CheckFTP()
 
         RealTime_Timer.Enabled = True
@@ -333,10 +333,10 @@ IMGSAVE_ERR:
     Private Sub RealTime_Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RealTime_Timer.Tick
         ' DateDiff counts whole seconds, so the real period is the interval rounded up to the next
         ' timer tick.
-        If DateDiff(DateInterval.Second, RealTIme_StartTIme, Now) >= Realtime_Interval Then
+        If DateDiff(DateInterval.Second, RealTime_StartTime, Now) >= Realtime_Interval Then
             ' The start time is reset before CheckFTP runs. A tick during its DoEvents calls
             ' therefore does not poll again until the interval passes again.
-            RealTIme_StartTIme = Now
+            RealTime_StartTime = Now
             CheckFTP()
         End If
 
@@ -383,9 +383,9 @@ IMGSAVE_ERR:
 
                 ' sContent is expected as "folder/file". A name that is not .txt is still marked
                 ' as seen and still triggers RefreshDir.
-                If sContent.ToString.EndsWith(".txt") Then
-                    Dim Str() As String = sContent.Split("/")
-                    Download_FTP(Str(0), sRoot, Str(1))
+                If sContent.EndsWith(".txt") Then
+                    Dim parts() As String = sContent.Split("/")
+                    Download_FTP(parts(0), sRoot, parts(1))
 
                 End If
                 System.Windows.Forms.Application.DoEvents()
@@ -419,7 +419,7 @@ IMGSAVE_ERR:
         End If
 
         ToolStripStatusLabel1.BackColor = Color.LightGreen
-        RealSaveFileName = saveFileDialog1.FileName.ToString
+        RealSaveFileName = saveFileDialog1.FileName
         DownloadCount = 0
         ' The flag is cleared before the connection command, so only a flag set after it starts
         ' the request step.
@@ -475,10 +475,10 @@ IMGSAVE_ERR:
 
             Debug.Print(sContent)
 
-            If sContent.ToString.EndsWith(".txt") Then
-                Dim Str() As String = sContent.Split("/")
-                RealDownload_FTP(Str(0), sRoot, Str(1))
-                WriteFile(sRoot & "\" & Str(0) & Str(1))
+            If sContent.EndsWith(".txt") Then
+                Dim parts() As String = sContent.Split("/")
+                RealDownload_FTP(parts(0), sRoot, parts(1))
+                WriteFile(sRoot & "\" & parts(0) & parts(1))
             End If
             System.Windows.Forms.Application.DoEvents()
 
@@ -563,12 +563,12 @@ IMGSAVE_ERR:
     Private Sub WriteFile(ByVal FileName As String)
         Dim text_out As New StreamWriter(RealSaveFileName, True, System.Text.Encoding.UTF8)
         For Each txt As String In File.ReadAllLines(FileName)
-            Dim Str() As String = txt.Split(","c)
+            Dim parts() As String = txt.Split(","c)
             text_out.WriteLine(txt)
-            grpRTG_Z.Plots(0).PlotXYAppend(Val(Str(0)), Val(Str(1)))
-            grpRTG_Y.Plots(0).PlotXYAppend(Val(Str(0)), Val(Str(2)))
-            grpRTG_X.Plots(0).PlotXYAppend(Val(Str(0)), Val(Str(3)))
-            grpRTG_S.Plots(0).PlotXYAppend(Val(Str(0)), Val(Str(4)))
+            grpRTG_Z.Plots(0).PlotXYAppend(Val(parts(0)), Val(parts(1)))
+            grpRTG_Y.Plots(0).PlotXYAppend(Val(parts(0)), Val(parts(2)))
+            grpRTG_X.Plots(0).PlotXYAppend(Val(parts(0)), Val(parts(3)))
+            grpRTG_S.Plots(0).PlotXYAppend(Val(parts(0)), Val(parts(4)))
             RTCount += 1
         Next
         text_out.Close()

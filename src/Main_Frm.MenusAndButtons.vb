@@ -400,7 +400,7 @@ Partial Public Class Main_Frm
 
     Private Sub btConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btConnect.Click
         Dim target, outPath As String
-        Dim objFolder As FolderBrowserDialog
+        Dim folderDialog As FolderBrowserDialog
 
         ' Connect does nothing while real-time mode is active, so no settings are saved then.
         If (RealTimeFlag = True) Then
@@ -417,13 +417,13 @@ Partial Public Class Main_Frm
 
         target = ""
         INIControl.GetINI("SAVE", "PATH", target)
-        objFolder = New System.Windows.Forms.FolderBrowserDialog
+        folderDialog = New System.Windows.Forms.FolderBrowserDialog
         ' The dialog opens at the last saved output folder.
-        objFolder.SelectedPath = target
+        folderDialog.SelectedPath = target
         ' The new path is saved and the download window opened only when the user confirms a
         ' folder.
-        If objFolder.ShowDialog = Windows.Forms.DialogResult.OK Then
-            outPath = objFolder.SelectedPath
+        If folderDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+            outPath = folderDialog.SelectedPath
             INIControl.SetINI("SAVE", "PATH", outPath)
 
             DataLogger_Frm.Show()
@@ -432,18 +432,18 @@ Partial Public Class Main_Frm
     End Sub
 
     Private Sub btExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btExport.Click
-        Dim saveDailog As New SaveFileDialog()
-        saveDailog.Filter = "CSV file (*.csv)|*.csv"
-        If saveDailog.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Save_FIle(saveDailog.FileName, True)
+        Dim saveDialog As New SaveFileDialog()
+        saveDialog.Filter = "CSV file (*.csv)|*.csv"
+        If saveDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+            Save_File(saveDialog.FileName, True)
         End If
     End Sub
 
-    Private Sub Save_FIle(ByVal fname As String, ByVal bMsg As Boolean)
+    Private Sub Save_File(ByVal fname As String, ByVal bMsg As Boolean)
         Dim ewriter As StreamWriter
         Dim data As stEventHead
         Dim i As Integer
-        Dim dbl() As Double
+        Dim soundData() As Double
         Try
             ' Column 12 of the selected list row holds the event file path. btDelete removes that
             ' same path.
@@ -459,15 +459,15 @@ Partial Public Class Main_Frm
             ewriter.WriteLine("# of Sampling," & data.geo_x_NumOfEvents & ",")
             ewriter.WriteLine("Time Interval(min.)," & fromTi(data.parameter.ti) & ",Trigger Level," & data.parameter.geotrig)
 
-            ' Only "00", "01" and "02" fill dbl. With any other value dbl stays Nothing, the
-            ' histogram branch throws on dbl(i), and the Catch shows the message.
+            ' Only "00", "01" and "02" fill soundData. With any other value soundData stays Nothing, the
+            ' histogram branch throws on soundData(i), and the Catch shows the message.
             Select Case data.parameter.printer_option2
                 Case "00"
-                    dbl = data.RawData.Eco_dba
+                    soundData = data.RawData.Eco_dba
                 Case "01"
-                    dbl = data.RawData.Eco_dbc
+                    soundData = data.RawData.Eco_dbc
                 Case "02"
-                    dbl = data.RawData.Eco_dbl
+                    soundData = data.RawData.Eco_dbl
             End Select
 
             If (dvList.CurrentRow.Cells(3).Value = "HISTOGRAM") Then
@@ -478,7 +478,7 @@ Partial Public Class Main_Frm
                 ' array.
                 For i = 0 To data.histo_x_mms_NumOfEvents - 1
 
-                    ewriter.WriteLine(data.RawData.Histo_X(i) & "," & data.RawData.Histo_Y(i) & "," & data.RawData.Histo_Z(i) & "," & dbl(i))
+                    ewriter.WriteLine(data.RawData.Histo_X(i) & "," & data.RawData.Histo_Y(i) & "," & data.RawData.Histo_Z(i) & "," & soundData(i))
 
                 Next
 

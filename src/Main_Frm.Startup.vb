@@ -5,7 +5,7 @@ Partial Public Class Main_Frm
     Friend MaxVelocity As New List(Of stMax_Velocity)
     Public Select_title As String = ""
     Public DefaultLocation As New Point
-    Public RealTIme_StartTIme As New DateTime
+    Public RealTime_StartTime As New DateTime
 
     Public Sub New()
         InitializeComponent()
@@ -30,7 +30,7 @@ Partial Public Class Main_Frm
 
     Private Sub Main_Frm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim Flag As Boolean = True
-        Dim str As String
+        Dim entry As String
         If e.Control Then
             If e.KeyCode = Keys.M Then
             ElseIf e.KeyCode = Keys.C Then
@@ -58,9 +58,9 @@ Partial Public Class Main_Frm
             If e.KeyCode = Keys.T Then
                 ' The current calibration is the default text. Cancel, an empty or a non-numeric
                 ' entry keeps the old value, but it is still written back below.
-                str = InputBox("Histogram Data", , HistoCalibration)
-                If IsNumeric(str) Then
-                    HistoCalibration = Val(str)
+                entry = InputBox("Histogram Data", , HistoCalibration)
+                If IsNumeric(entry) Then
+                    HistoCalibration = Val(entry)
                 End If
                 INIControl.SetINI("SETUP", "HISTOCAL", HistoCalibration)
             End If

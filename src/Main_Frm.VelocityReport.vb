@@ -21,13 +21,13 @@ Partial Public Class Main_Frm
         End If
 
         ' Each channel goes through both helpers with the record time parsed from rec; their
-        ' maxima become the PAV (Differential) and PDV (Intergrate) fields below.
-        Dim weightX() As Double = Differential(rData.RawData.Geo_X, Val(EnDecord_Module.fromREC(rData.Result.rec)))
-        Dim IntgerateX() As Double = Intergrate(rData.RawData.Geo_X, Val(EnDecord_Module.fromREC(rData.Result.rec)))
-        Dim weightY() As Double = Differential(rData.RawData.Geo_Y, Val(EnDecord_Module.fromREC(rData.Result.rec)))
-        Dim IntgerateY() As Double = Intergrate(rData.RawData.Geo_Y, Val(EnDecord_Module.fromREC(rData.Result.rec)))
-        Dim weightZ() As Double = Differential(rData.RawData.Geo_Z, Val(EnDecord_Module.fromREC(rData.Result.rec)))
-        Dim IntgerateZ() As Double = Intergrate(rData.RawData.Geo_Z, Val(EnDecord_Module.fromREC(rData.Result.rec)))
+        ' maxima become the PAV (Differential) and PDV (Integrate) fields below.
+        Dim Acc_X() As Double = Differential(rData.RawData.Geo_X, Val(EnDecord_Module.fromREC(rData.Result.rec)))
+        Dim Disp_X() As Double = Integrate(rData.RawData.Geo_X, Val(EnDecord_Module.fromREC(rData.Result.rec)))
+        Dim Acc_Y() As Double = Differential(rData.RawData.Geo_Y, Val(EnDecord_Module.fromREC(rData.Result.rec)))
+        Dim Disp_Y() As Double = Integrate(rData.RawData.Geo_Y, Val(EnDecord_Module.fromREC(rData.Result.rec)))
+        Dim Acc_Z() As Double = Differential(rData.RawData.Geo_Z, Val(EnDecord_Module.fromREC(rData.Result.rec)))
+        Dim Disp_Z() As Double = Integrate(rData.RawData.Geo_Z, Val(EnDecord_Module.fromREC(rData.Result.rec)))
 
 
         ' Index 0 is USBM, 1 is DIN 4150 and 2 is DGMS, matching the report texts set further
@@ -63,14 +63,14 @@ Partial Public Class Main_Frm
 
         ' All images are taken from ReportGraph_Frm before it is disposed below, so every save
         ' that uses its controls must stay above the Dispose call.
-        GRAPH_BMP_SAVE("c:\wavecall\graph_L.png", ReportGraph_Frm.Legend1, New Point(876, 54))
+        GRAPH_PNG_SAVE("c:\wavecall\graph_L.png", ReportGraph_Frm.Legend1, New Point(876, 54))
         If cmbDPM.SelectedIndex = 2 Then
-            GRAPH_BMP_SAVE("c:\wavecall\graph_L2.png", ReportGraph_Frm.Legend2, New Point(876, 170))
+            GRAPH_PNG_SAVE("c:\wavecall\graph_L2.png", ReportGraph_Frm.Legend2, New Point(876, 170))
         End If
         If cmbDPM.SelectedIndex = 0 Or cmbDPM.SelectedIndex = 2 Then
-            GRAPH_BMP_SAVE("c:\wavecall\graphDPM.png", ReportGraph_Frm.grpMain, New Point(1950, 1550))
+            GRAPH_PNG_SAVE("c:\wavecall\graphDPM.png", ReportGraph_Frm.grpMain, New Point(1950, 1550))
         Else
-            GRAPH_BMP_SAVE("c:\wavecall\graphDPM.png", ReportGraph_Frm.grpDin, New Point(1950, 1550))
+            GRAPH_PNG_SAVE("c:\wavecall\graphDPM.png", ReportGraph_Frm.grpDin, New Point(1950, 1550))
         End If
         ReportGraph_Frm.Dispose()
         ' The chart is reloaded from disk so the legend images can be drawn onto it; the result is
@@ -100,15 +100,15 @@ Partial Public Class Main_Frm
         ' only the three axis charts are saved, at height 700.
         If SoundEnable = True Then
 
-            GRAPH_BMP_SAVE("c:\wavecall\graph2.png", grpZ, New Point(3500, 500))
-            GRAPH_BMP_SAVE("c:\wavecall\graph3.png", grpY, New Point(3500, 500))
-            GRAPH_BMP_SAVE("c:\wavecall\graph4.png", grpX, New Point(3500, 500))
-            GRAPH_BMP_SAVE("c:\wavecall\graph5.png", grpdb, New Point(3500, 500))
+            GRAPH_PNG_SAVE("c:\wavecall\graph2.png", grpZ, New Point(3500, 500))
+            GRAPH_PNG_SAVE("c:\wavecall\graph3.png", grpY, New Point(3500, 500))
+            GRAPH_PNG_SAVE("c:\wavecall\graph4.png", grpX, New Point(3500, 500))
+            GRAPH_PNG_SAVE("c:\wavecall\graph5.png", grpdb, New Point(3500, 500))
 
         Else
-            GRAPH_BMP_SAVE("c:\wavecall\graph2.png", grpZ, New Point(3500, 700))
-            GRAPH_BMP_SAVE("c:\wavecall\graph3.png", grpY, New Point(3500, 700))
-            GRAPH_BMP_SAVE("c:\wavecall\graph4.png", grpX, New Point(3500, 700))
+            GRAPH_PNG_SAVE("c:\wavecall\graph2.png", grpZ, New Point(3500, 700))
+            GRAPH_PNG_SAVE("c:\wavecall\graph3.png", grpY, New Point(3500, 700))
+            GRAPH_PNG_SAVE("c:\wavecall\graph4.png", grpX, New Point(3500, 700))
 
         End If
 
@@ -161,13 +161,13 @@ Partial Public Class Main_Frm
         parameters.Add(New ReportParameter("Time_Y", CStr(Math.Round(rData.Result.y_time / 1000, RoundPoint))))
         parameters.Add(New ReportParameter("Time_X", CStr(Math.Round(rData.Result.x_time / 1000, RoundPoint))))
 
-        parameters.Add(New ReportParameter("PDV_Z", CStr(Math.Round(IntgerateZ.Max, RoundPoint))))
-        parameters.Add(New ReportParameter("PDV_Y", CStr(Math.Round(IntgerateY.Max, RoundPoint))))
-        parameters.Add(New ReportParameter("PDV_X", CStr(Math.Round(IntgerateX.Max, RoundPoint))))
+        parameters.Add(New ReportParameter("PDV_Z", CStr(Math.Round(Disp_Z.Max, RoundPoint))))
+        parameters.Add(New ReportParameter("PDV_Y", CStr(Math.Round(Disp_Y.Max, RoundPoint))))
+        parameters.Add(New ReportParameter("PDV_X", CStr(Math.Round(Disp_X.Max, RoundPoint))))
 
-        parameters.Add(New ReportParameter("PAV_Z", CStr(Math.Round(weightZ.Max, RoundPoint))))
-        parameters.Add(New ReportParameter("PAV_Y", CStr(Math.Round(weightY.Max, RoundPoint))))
-        parameters.Add(New ReportParameter("PAV_X", CStr(Math.Round(weightX.Max, RoundPoint))))
+        parameters.Add(New ReportParameter("PAV_Z", CStr(Math.Round(Acc_Z.Max, RoundPoint))))
+        parameters.Add(New ReportParameter("PAV_Y", CStr(Math.Round(Acc_Y.Max, RoundPoint))))
+        parameters.Add(New ReportParameter("PAV_X", CStr(Math.Round(Acc_X.Max, RoundPoint))))
 
 
         ' This is the span from lowest to highest sample; e.g. max 3.2 and min -2.8 give 6.0.
@@ -197,10 +197,10 @@ Partial Public Class Main_Frm
         parameters.Add(New ReportParameter("RMS_X", CStr(ERMSX)))
 
 
-        parameters.Add(New ReportParameter("SensorCheck_Z", CStr("PASS")))
-        parameters.Add(New ReportParameter("SensorCheck_Y", CStr("PASS")))
-        parameters.Add(New ReportParameter("SensorCheck_X", CStr("PASS")))
-        parameters.Add(New ReportParameter("CHTest", CStr("PASS")))
+        parameters.Add(New ReportParameter("SensorCheck_Z", "PASS"))
+        parameters.Add(New ReportParameter("SensorCheck_Y", "PASS"))
+        parameters.Add(New ReportParameter("SensorCheck_X", "PASS"))
+        parameters.Add(New ReportParameter("CHTest", "PASS"))
         parameters.Add(New ReportParameter("PeakVib", CStr(Math.Round(rData.Result.vecsum, RoundPoint)) & " mm/s at " & CStr(rData.Result.vptime / 1000)))
 
         strA_Type = ""
@@ -222,11 +222,11 @@ Partial Public Class Main_Frm
         End Select
         Debug.Print(Val(lbFFT_S.Text))
 
-        Dim dA_Freq As Double = Revision(Val(lbFFT_S.Text))
+        Dim AWeighting As Double = Revision(Val(lbFFT_S.Text))
 
         ' The absolute dB(L) peak plus the A-weighting at the sound's main frequency is printed
         ' here; e.g. 120 at 50 Hz gives 120 - 26.2 = 93.8.
-        parameters.Add(New ReportParameter("DBA", "dB(A): " & CStr(Math.Round((Math.Abs(rData.Result.dBL_pv) + dA_Freq), RoundPoint))))
+        parameters.Add(New ReportParameter("DBA", "dB(A): " & CStr(Math.Round((Math.Abs(rData.Result.dBL_pv) + AWeighting), RoundPoint))))
 
         parameters.Add(New ReportParameter("SoundFrq", "Freq(Hz): " & CStr(Math.Round(Val(lbFFT_S.Text), RoundPoint))))
 

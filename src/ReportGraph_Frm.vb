@@ -50,11 +50,11 @@ Public Class ReportGraph_Frm
             grpMain.Plots(2).PlotXY(x_transition, y_transition)
 
             ' tickmarks...
-            CType(grpMain.YAxes(0).CustomDivisions(0), NationalInstruments.UI.AxisCustomDivision).Value = 5
-            CType(grpMain.YAxes(0).CustomDivisions(1), NationalInstruments.UI.AxisCustomDivision).Value = 10
-            CType(grpMain.YAxes(0).CustomDivisions(2), NationalInstruments.UI.AxisCustomDivision).Value = 50
-            CType(grpMain.YAxes(0).CustomDivisions(3), NationalInstruments.UI.AxisCustomDivision).Value = 100
-            CType(grpMain.YAxes(0).CustomDivisions(4), NationalInstruments.UI.AxisCustomDivision).Value = 254
+            grpMain.YAxes(0).CustomDivisions(0).Value = 5
+            grpMain.YAxes(0).CustomDivisions(1).Value = 10
+            grpMain.YAxes(0).CustomDivisions(2).Value = 50
+            grpMain.YAxes(0).CustomDivisions(3).Value = 100
+            grpMain.YAxes(0).CustomDivisions(4).Value = 254
 
         Else
 
@@ -74,11 +74,11 @@ Public Class ReportGraph_Frm
             grpMain.Plots(1).PlotXY(x_Skeletal, y_Skeletal)
             grpMain.Plots(0).PlotXY(x_Tight, y_Tight)
 
-            CType(grpMain.YAxes(0).CustomDivisions(0), NationalInstruments.UI.AxisCustomDivision).Value = 5
-            CType(grpMain.YAxes(0).CustomDivisions(1), NationalInstruments.UI.AxisCustomDivision).Value = 25
-            CType(grpMain.YAxes(0).CustomDivisions(2), NationalInstruments.UI.AxisCustomDivision).Value = 50
-            CType(grpMain.YAxes(0).CustomDivisions(3), NationalInstruments.UI.AxisCustomDivision).Value = 125
-            CType(grpMain.YAxes(0).CustomDivisions(4), NationalInstruments.UI.AxisCustomDivision).Value = 254
+            grpMain.YAxes(0).CustomDivisions(0).Value = 5
+            grpMain.YAxes(0).CustomDivisions(1).Value = 25
+            grpMain.YAxes(0).CustomDivisions(2).Value = 50
+            grpMain.YAxes(0).CustomDivisions(3).Value = 125
+            grpMain.YAxes(0).CustomDivisions(4).Value = 254
         End If
 
         ' x starts at 0, which grpDin's linear axis allows. grpMain's logarithmic axes need

@@ -20,28 +20,28 @@ Public Class SHAChart_Frm
     Private Sub CalcData(ByVal rData As Main_Module.stEventHead)
         ' Any runtime error restores the cursor and shows its description instead of leaving the
         ' wait cursor on.
-        On Error GoTo L0
-        Dim xTemp As Integer, yTemp As Integer, zTemp As Integer
+        On Error GoTo ErrorHandler
+        Dim zMinIndex As Integer, yMinIndex As Integer, xMinIndex As Integer
         Dim z As Integer, y As Integer, x As Integer
         Dim SamplingNumber As Double
         Dim i As Integer, j As Integer, k, l, m, n, o, p, q, r As Integer
         Dim Hole As Integer
-        Dim zFFT As Double, yFFT As Double, xFFT As Double, DPF As Double
+        Dim zFFT As Double, yFFT As Double, xFFT As Double, SecPerSample As Double
         Dim TimeSec As Double
 
-        Dim RowNumber, RowTime_ms, StartNumber, EndNumber, nIncum As Integer
-        Dim HRD_ms, HRD_Start, HRD_End, HRD_IncNum, HRD_Row As Integer
+        Dim RowNumber, RowTime_ms, RowEnd_ms, EndNumber, nIncNum As Integer
+        Dim HRD_HolesPerRow, HRD_Start, HRD_End, HRD_IncNum, HRD_Row As Integer
 
         Dim RowSampleCnt As Integer
 
         ' The TextBox text is converted to Integer. Non-numeric text raises an error, which On
-        ' Error sends to L0.
+        ' Error sends to ErrorHandler.
         RowNumber = txtIRD_Row.Text           'row loop
         RowTime_ms = txtIRD_Start.Text
-        StartNumber = txtIRD_End.Text
-        nIncum = txtIRD_Inc.Text
+        RowEnd_ms = txtIRD_End.Text
+        nIncNum = txtIRD_Inc.Text
 
-        HRD_ms = txtHR_Delay.Text
+        HRD_HolesPerRow = txtHR_Delay.Text
         HRD_Start = txtHR_Start.Text
         HRD_End = txtHR_End.Text
         HRD_IncNum = txtHR_Inc.Text
@@ -50,7 +50,7 @@ Public Class SHAChart_Frm
         ' Slot 0 counts the copies added. Slot 1 is the hole delay, 2 the row delay, 3 the hole
         ' index, 4 the loop number and 5 the delay in ms. AddRow shows slots 1 to 5.
         Dim nPeakData(5) As Integer
-        Dim RamplData As Double()
+        Dim RampData As Double()
         Dim RawData_X As Double()
         Dim RawData_Y As Double()
         Dim RawData_Z As Double()
@@ -65,7 +65,7 @@ Public Class SHAChart_Frm
 
         Dim PPVTemp As stSumData
 
-        Dim i_tmp As Integer
+        Dim sumIndex As Integer
 
         ' Sampling codes 0, 1 and 2 mean 1024, 2048 and 4096 samples per second. TimeSec is the
         ' record length in seconds. Example: 4096 events at code 1 gives 2 s.
@@ -100,7 +100,7 @@ Public Class SHAChart_Frm
         MaxArrayData = rData.geo_z_NumOfEvents
 
         ' Seconds per sample.
-        DPF = 1 / RowSampleCnt
+        SecPerSample = 1 / RowSampleCnt
         PPVData = New List(Of stSumData)
 
         RawData_X = rData.RawData.Geo_X
@@ -118,7 +118,7 @@ Public Class SHAChart_Frm
 
             '' Calc column
             For c = 0 To RowNumber - 1
-                nPeakData(2) = (c * nIncum + RowTime_ms)
+                nPeakData(2) = (c * nIncNum + RowTime_ms)
 
                 ' New arrays for each delay combination, so every stSumData entry keeps its own
                 ' sums. MaxArrayData is not reset, so later combinations start at the largest size
@@ -131,40 +131,40 @@ Public Class SHAChart_Frm
                 For n = 1 To RowNumber - 1
                     nPeakData(3) = n
                     'Loop number
-                    For k = 0 To HRD_ms - 1
+                    For k = 0 To HRD_HolesPerRow - 1
                         nPeakData(4) = k + 1
                         ' Delay in ms for this copy. Example with the form defaults (hole delay
                         ' 15, row delay 100, increment 5): for n = 2 and k = 1 it is 100*1 + 5*1 +
                         ' 15*1 + 15*1 = 135. For n = 1 and k = 0 it is 0, so the first copy is
                         ' unshifted.
-                        nPeakData(5) = nPeakData(2) * (nPeakData(3) - 1) + nIncum * (nPeakData(3) - 1) + nPeakData(1) * (nPeakData(4) - 1) + nPeakData(1) * (nPeakData(3) - 1)
+                        nPeakData(5) = nPeakData(2) * (nPeakData(3) - 1) + nIncNum * (nPeakData(3) - 1) + nPeakData(1) * (nPeakData(4) - 1) + nPeakData(1) * (nPeakData(3) - 1)
 
 
                         ' One grid row for each shifted copy, so the grid lists every delay
                         ' actually summed.
                         Call AddRow(nPeakData)
 
-                        RamplData = PatternGeneration.Ramp(RawData_Z.Count, nPeakData(5) / 1000, TimeSec + (nPeakData(5) / 1000))
+                        RampData = PatternGeneration.Ramp(RawData_Z.Count, nPeakData(5) / 1000, TimeSec + (nPeakData(5) / 1000))
 
                         ' The last ramp value is TimeSec plus the delay. If the shifted copy would
                         ' run past the arrays, they grow, and ReDim Preserve keeps the sums
                         ' already added. Example: 2048 events at 1024 samples/s with 135 ms gives
                         ' 2.135 s * 1024 = 2186.24.
-                        If MaxArrayData < RamplData.Last * RowSampleCnt Then
-                            MaxArrayData = RamplData.Last * RowSampleCnt
+                        If MaxArrayData < RampData.Last * RowSampleCnt Then
+                            MaxArrayData = RampData.Last * RowSampleCnt
                             ReDim Preserve SUM_Z(MaxArrayData)
                             ReDim Preserve SUM_Y(MaxArrayData)
                             ReDim Preserve SUM_X(MaxArrayData)
                         End If
 
 
-                        For i = 0 To RamplData.Count - 1
+                        For i = 0 To RampData.Count - 1
                             ' Converts the delay in seconds to a sample offset and truncates it.
                             ' Example: 135 ms at 1024 samples/s gives Fix(138.24) = 138.
-                            i_tmp = Fix(nPeakData(5) / 1000 / DPF) + i
-                            SUM_Z(i_tmp) = SUM_Z(i_tmp) + RawData_Z(i)
-                            SUM_Y(i_tmp) = SUM_Y(i_tmp) + RawData_Y(i)
-                            SUM_X(i_tmp) = SUM_X(i_tmp) + RawData_X(i)
+                            sumIndex = Fix(nPeakData(5) / 1000 / SecPerSample) + i
+                            SUM_Z(sumIndex) = SUM_Z(sumIndex) + RawData_Z(i)
+                            SUM_Y(sumIndex) = SUM_Y(sumIndex) + RawData_Y(i)
+                            SUM_X(sumIndex) = SUM_X(sumIndex) + RawData_X(i)
                         Next
 
                         nPeakData(0) = nPeakData(0) + 1
@@ -192,73 +192,71 @@ Public Class SHAChart_Frm
 
         Dim PPVMin_X, PPVMin_Y, PPVMin_Z As Double
 
-        ' Index 0 is the starting minimum. The temp indices stay 0 when no later entry is smaller.
-        ' An empty list makes PPVData(0) raise, which ends at L0.
+        ' Index 0 is the starting minimum. The minimum indices stay 0 when no later entry is smaller.
+        ' An empty list makes PPVData(0) raise, which ends at ErrorHandler.
         x = 0
         PPVMin_X = PPVData(x).PPVX
         PPVMin_Y = PPVData(x).PPVY
         PPVMin_Z = PPVData(x).PPVZ
 
-        ' zTemp follows the X minimum and xTemp the Z minimum. The chart code below uses the same
-        ' pairing (grpZ with xTemp, grpX with zTemp).
         For x = 1 To PPVData.Count - 1
             If PPVData(x).PPVX < PPVMin_X Then
                 PPVMin_X = PPVData(x).PPVX
-                zTemp = x
+                xMinIndex = x
             End If
             If PPVData(x).PPVY < PPVMin_Y Then
                 PPVMin_Y = PPVData(x).PPVY
-                yTemp = x
+                yMinIndex = x
             End If
             If PPVData(x).PPVZ < PPVMin_Z Then
                 PPVMin_Z = PPVData(x).PPVZ
-                xTemp = x
+                zMinIndex = x
             End If
         Next
 
         ' i picks the combination used for the vector-sum chart and the result labels: the one
         ' with the smallest of the three minima.
-        i = IIf(PPVData(zTemp).PPVX < PPVData(yTemp).PPVY, zTemp, yTemp)
-        i = IIf(Math.Min(PPVData(zTemp).PPVX, PPVData(yTemp).PPVY) < PPVData(xTemp).PPVZ, i, xTemp)
+        i = IIf(PPVData(xMinIndex).PPVX < PPVData(yMinIndex).PPVY, xMinIndex, yMinIndex)
+        i = IIf(Math.Min(PPVData(xMinIndex).PPVX, PPVData(yMinIndex).PPVY) < PPVData(zMinIndex).PPVZ, i, zMinIndex)
 
-        Debug.Print(zTemp & "/" & yTemp & "/" & xTemp)
+        Debug.Print(xMinIndex & "/" & yMinIndex & "/" & zMinIndex)
 
         MaxArrayData = RawData_Z.Count
-        RamplData = PatternGeneration.Ramp(RawData_Z.Count, 0, MaxArrayData / RowSampleCnt)
+        RampData = PatternGeneration.Ramp(RawData_Z.Count, 0, MaxArrayData / RowSampleCnt)
 
-        grpRawZ.Plots(0).PlotXY(RamplData, RawData_Z)
+        grpRawZ.Plots(0).PlotXY(RampData, RawData_Z)
         grpRawZ.Plots(0).LineWidth = 1
-        grpRawY.Plots(0).PlotXY(RamplData, RawData_Y)
+        grpRawY.Plots(0).PlotXY(RampData, RawData_Y)
         grpRawY.Plots(0).LineWidth = 1
-        grpRawX.Plots(0).PlotXY(RamplData, RawData_X)
+        grpRawX.Plots(0).PlotXY(RampData, RawData_X)
         grpRawX.Plots(0).LineWidth = 1
 
         ' Overwrites the copy counter. The value is not used again here.
         nPeakData(0) = grpZ.Plots.Count              ' chart number
 
-        MaxArrayData = PPVData(xTemp).zData.Count
-        RamplData = PatternGeneration.Ramp(PPVData(xTemp).zData.Count, 0, MaxArrayData / RowSampleCnt)
-        grpZ.Plots(0).PlotXY(RamplData, PPVData(xTemp).zData)
+        MaxArrayData = PPVData(zMinIndex).zData.Count
+        RampData = PatternGeneration.Ramp(PPVData(zMinIndex).zData.Count, 0, MaxArrayData / RowSampleCnt)
+        grpZ.Plots(0).PlotXY(RampData, PPVData(zMinIndex).zData)
 
-        MaxArrayData = PPVData(yTemp).yData.Count
-        RamplData = PatternGeneration.Ramp(PPVData(yTemp).yData.Count, 0, MaxArrayData / RowSampleCnt)
-        grpY.Plots(0).PlotXY(RamplData, PPVData(yTemp).yData)
+        MaxArrayData = PPVData(yMinIndex).yData.Count
+        RampData = PatternGeneration.Ramp(PPVData(yMinIndex).yData.Count, 0, MaxArrayData / RowSampleCnt)
+        grpY.Plots(0).PlotXY(RampData, PPVData(yMinIndex).yData)
 
-        MaxArrayData = PPVData(zTemp).xData.Count
-        RamplData = PatternGeneration.Ramp(PPVData(zTemp).xData.Count, 0, MaxArrayData / RowSampleCnt)
-        grpX.Plots(0).PlotXY(RamplData, PPVData(zTemp).xData)
+        MaxArrayData = PPVData(xMinIndex).xData.Count
+        RampData = PatternGeneration.Ramp(PPVData(xMinIndex).xData.Count, 0, MaxArrayData / RowSampleCnt)
+        grpX.Plots(0).PlotXY(RampData, PPVData(xMinIndex).xData)
 
-        Dim XMinValue As Double
+        Dim XMaxValue As Double
         ' All charts share this X range, truncated to 0.1 s, so they line up. Example: 2187
         ' samples / 1024 = 2.1357 gives 2.1.
-        XMinValue = Fix(RamplData.Last * 10) / 10
+        XMaxValue = Fix(RampData.Last * 10) / 10
 
-        grpRawZ.Plots(0).XAxis.Range = New NationalInstruments.UI.Range(0, XMinValue)
-        grpRawY.Plots(0).XAxis.Range = New NationalInstruments.UI.Range(0, XMinValue)
-        grpRawX.Plots(0).XAxis.Range = New NationalInstruments.UI.Range(0, XMinValue)
-        grpZ.Plots(0).XAxis.Range = New NationalInstruments.UI.Range(0, XMinValue)
-        grpY.Plots(0).XAxis.Range = New NationalInstruments.UI.Range(0, XMinValue)
-        grpX.Plots(0).XAxis.Range = New NationalInstruments.UI.Range(0, XMinValue)
+        grpRawZ.Plots(0).XAxis.Range = New NationalInstruments.UI.Range(0, XMaxValue)
+        grpRawY.Plots(0).XAxis.Range = New NationalInstruments.UI.Range(0, XMaxValue)
+        grpRawX.Plots(0).XAxis.Range = New NationalInstruments.UI.Range(0, XMaxValue)
+        grpZ.Plots(0).XAxis.Range = New NationalInstruments.UI.Range(0, XMaxValue)
+        grpY.Plots(0).XAxis.Range = New NationalInstruments.UI.Range(0, XMaxValue)
+        grpX.Plots(0).XAxis.Range = New NationalInstruments.UI.Range(0, XMaxValue)
 
         grpRawZ.Plots(0).XAxis.Visible = False
         grpRawY.Plots(0).XAxis.Visible = False
@@ -277,9 +275,9 @@ Public Class SHAChart_Frm
         grpFinal.ClearData()
 
         MaxArrayData = PPVData(i).zData.Count
-        RamplData = PatternGeneration.Ramp(PPVData(i).zData.Count, 0, MaxArrayData / RowSampleCnt)
-        grpFinal.Plots(0).PlotXY(RamplData, VectorChart)
-        grpFinal.Plots(0).XAxis.Range = New NationalInstruments.UI.Range(0, XMinValue)
+        RampData = PatternGeneration.Ramp(PPVData(i).zData.Count, 0, MaxArrayData / RowSampleCnt)
+        grpFinal.Plots(0).PlotXY(RampData, VectorChart)
+        grpFinal.Plots(0).XAxis.Range = New NationalInstruments.UI.Range(0, XMaxValue)
 
         lbHoleNumber.Text = PPVData(i).HoleNum
         lbRowNumber.Text = PPVData(i).RowNumber
@@ -317,7 +315,7 @@ Public Class SHAChart_Frm
         MsgBox("Calculation Complete...")
         Debug.Print(MaxArrayData)
         Exit Sub
-L0:
+ErrorHandler:
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description)
 
@@ -364,15 +362,15 @@ L0:
 
         ' The images go to fixed paths that the Chart parameters below point to. The paths must
         ' stay in step.
-        Main_Frm.GRAPH_BMP_SAVE("c:\wavecall\graph1.png", grpRawZ, New Point(3500, 500))
-        Main_Frm.GRAPH_BMP_SAVE("c:\wavecall\graph2.png", grpRawY, New Point(3500, 500))
-        Main_Frm.GRAPH_BMP_SAVE("c:\wavecall\graph3.png", grpRawX, New Point(3500, 500))
+        Main_Frm.GRAPH_PNG_SAVE("c:\wavecall\graph1.png", grpRawZ, New Point(3500, 500))
+        Main_Frm.GRAPH_PNG_SAVE("c:\wavecall\graph2.png", grpRawY, New Point(3500, 500))
+        Main_Frm.GRAPH_PNG_SAVE("c:\wavecall\graph3.png", grpRawX, New Point(3500, 500))
 
-        Main_Frm.GRAPH_BMP_SAVE("c:\wavecall\graph4.png", grpZ, New Point(3500, 500))
-        Main_Frm.GRAPH_BMP_SAVE("c:\wavecall\graph5.png", grpY, New Point(3500, 500))
-        Main_Frm.GRAPH_BMP_SAVE("c:\wavecall\graph6.png", grpX, New Point(3500, 500))
+        Main_Frm.GRAPH_PNG_SAVE("c:\wavecall\graph4.png", grpZ, New Point(3500, 500))
+        Main_Frm.GRAPH_PNG_SAVE("c:\wavecall\graph5.png", grpY, New Point(3500, 500))
+        Main_Frm.GRAPH_PNG_SAVE("c:\wavecall\graph6.png", grpX, New Point(3500, 500))
 
-        Main_Frm.GRAPH_BMP_SAVE("c:\wavecall\graph7.png", grpFinal, New Point(3500, 500))
+        Main_Frm.GRAPH_PNG_SAVE("c:\wavecall\graph7.png", grpFinal, New Point(3500, 500))
 
         Dim paramList As New List(Of Microsoft.Reporting.WinForms.ReportParameter)
 
@@ -440,7 +438,7 @@ L0:
 
     Private Function FFT_Calc(ByVal RawData As Double(), ByVal SamplingRate As Integer) As Double
         Dim RecLen As Integer = RawData.Length
-        Dim SampleNo As Double
+        Dim binWidth As Double
         Dim n As Integer
 
         ' Only the first half of the FFT bins is used. Integer assignment rounds, so an odd length
@@ -454,7 +452,7 @@ L0:
         Dim cnv() As NationalInstruments.ComplexDouble
         Dim ampTmp(), winTmp(), phsTmp() As Double
 
-        Dim ampMIN As Double
+        Dim ampScale As Double
         Dim ampChart As Double()
         Dim phsChart As Double()
 
@@ -474,20 +472,20 @@ L0:
 
         NationalInstruments.ComplexDouble.DecomposeArrayPolar(cnv, ampTmp, phsTmp)
 
-        ' Amplitudes are scaled by 1/N. SampleNo is the bin width in Hz. Example: 1024 samples/s
+        ' Amplitudes are scaled by 1/N. binWidth is the bin width in Hz. Example: 1024 samples/s
         ' over 2048 samples gives 0.5 Hz.
-        ampMIN = 1 / RecLen
-        SampleNo = SamplingRate * ampMIN
-        amp(0) = ampTmp(0) * ampMIN
+        ampScale = 1 / RecLen
+        binWidth = SamplingRate * ampScale
+        amp(0) = ampTmp(0) * ampScale
         For i = 1 To n - 1
-            f(i) = SampleNo * i
-            amp(i) = ampTmp(i) * ampMIN * Math.Sqrt(1)
+            f(i) = binWidth * i
+            amp(i) = ampTmp(i) * ampScale * Math.Sqrt(1)
             phs(i) = phsTmp(i)
         Next
 
         ' Search window is 3 to 100 Hz. The bounds are rounded to bin indices, for example bins 6
-        ' to 200 at 0.5 Hz per bin. The record must hold more than 100/SampleNo bins.
-        For i = 3 / SampleNo To 100 / SampleNo
+        ' to 200 at 0.5 Hz per bin. The record must hold more than 100/binWidth bins.
+        For i = 3 / binWidth To 100 / binWidth
             If maxValue < amp(i) Then maxValue = amp(i)
         Next
 

@@ -76,8 +76,8 @@ Public Class ScaleDistance_Frm
     Private Sub PrintData(ByVal PPV As Boolean)
         ' Both images are taken from the graph form's controls, so they must be saved before the
         ' form is disposed.
-        Main_Frm.GRAPH_BMP_SAVE("c:\wavecall\graph_L.png", ScaledDistanceGraph_Frm.Legend1, New Point(876, 54))
-        Main_Frm.GRAPH_BMP_SAVE("c:\wavecall\graphScaled.png", ScaledDistanceGraph_Frm.grpMain, New Point(3500, 2250))
+        Main_Frm.GRAPH_PNG_SAVE("c:\wavecall\graph_L.png", ScaledDistanceGraph_Frm.Legend1, New Point(876, 54))
+        Main_Frm.GRAPH_PNG_SAVE("c:\wavecall\graphScaled.png", ScaledDistanceGraph_Frm.grpMain, New Point(3500, 2250))
         ScaledDistanceGraph_Frm.Dispose()
 
         Dim BMP_main As New Bitmap("c:\wavecall\graphScaled.png")
@@ -129,13 +129,13 @@ Public Class ScaleDistance_Frm
 
     Private Sub SaveData(ByVal FileName As String)
         Dim outData As String = ""
-        Dim strCVS As New System.IO.StreamWriter(FileName, False, System.Text.Encoding.UTF8)
+        Dim csvWriter As New System.IO.StreamWriter(FileName, False, System.Text.Encoding.UTF8)
         For Each column As DataGridViewColumn In dvMain.Columns
             outData &= column.HeaderText & ","
         Next
         ' Removes the trailing comma.
         outData = Microsoft.VisualBasic.Left(outData, outData.Count - 1)
-        strCVS.WriteLine(outData)
+        csvWriter.WriteLine(outData)
         Debug.Print(outData)
         outData = ""
         For Each row As DataGridViewRow In dvMain.Rows
@@ -148,19 +148,19 @@ Public Class ScaleDistance_Frm
                 outData &= cellText & ","
             Next
             outData = Microsoft.VisualBasic.Left(outData, outData.Count - 1)
-            strCVS.WriteLine(outData)
+            csvWriter.WriteLine(outData)
             outData = ""
         Next
-        strCVS.Close()
+        csvWriter.Close()
 
     End Sub
 
     Private Sub btLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btLoad.Click
-        Dim MSave As New OpenFileDialog
-        MSave.Filter = "WaveCall SD file (*.wsdf)|*.wsdf"
-        MSave.Multiselect = False
-        If MSave.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-            Call ReadData(MSave.FileName)
+        Dim MOpen As New OpenFileDialog
+        MOpen.Filter = "WaveCall SD file (*.wsdf)|*.wsdf"
+        MOpen.Multiselect = False
+        If MOpen.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+            Call ReadData(MOpen.FileName)
         End If
     End Sub
 

@@ -40,32 +40,30 @@ Public Class ScaledDistanceGraph_Frm
 
         Dim Slope1, Dy1, MSE1 As Double
         Dim MeanLine = NationalInstruments.Analysis.Math.CurveFit.LinearFit(grpMain.Plots(3).GetXData, grpMain.Plots(3).GetYData, NationalInstruments.Analysis.Math.FitMethod.LeastSquare, Slope1, Dy1, MSE1)
-        Dim StartPt1, EndPt1, MeanIntersepct As Double
-        MeanIntersepct = Slope1 * grpMain.Plots.Item(3).GetXData.Min * -1.5 + Dy1
+        Dim StartPt1, EndPt1, LineStartY As Double
+        LineStartY = Slope1 * grpMain.Plots.Item(3).GetXData.Min * -1.5 + Dy1
         EndPt1 = Slope1 * grpMain.Plots.Item(3).GetXData.Max * 1.5 + Dy1
-        grpMain.Plots.Item(4).PlotXY(grpMain.Plots.Item(3).GetXData.Min * -1.5, MeanIntersepct)
+        grpMain.Plots.Item(4).PlotXY(grpMain.Plots.Item(3).GetXData.Min * -1.5, LineStartY)
         grpMain.Plots.Item(4).PlotXYAppend(grpMain.Plots.Item(3).GetXData.Max * 1.5, EndPt1)
 
-        Dim AvgLSE As Double
-        AvgLSE = MeanLine.Average
-        Dim step2 As Double
+        Dim UpperShift As Double
         ' Example: with a highest Y of 40 and a fitted average of 10, every fitted value rises by
         ' (40 - 10) * 0.95 = 28.5.
-        step2 = (grpMain.Plots.Item(3).GetYData.Max - AvgLSE) * 0.95
+        UpperShift = (grpMain.Plots.Item(3).GetYData.Max - MeanLine.Average) * 0.95
         Dim RealLine(MeanLine.Count - 1) As Double
 
 
         For I = 0 To MeanLine.Count - 1
-            RealLine(I) = MeanLine(I) + step2
+            RealLine(I) = MeanLine(I) + UpperShift
         Next
 
         Dim Slope2, Dy2, MSE2 As Double
         Dim UpperLine = NationalInstruments.Analysis.Math.CurveFit.LinearFit(grpMain.Plots.Item(3).GetXData, RealLine, NationalInstruments.Analysis.Math.FitMethod.LeastSquare, Slope2, Dy2, MSE2)
 
-        MeanIntersepct = Slope2 * grpMain.Plots.Item(3).GetXData.Min * -1.5 + Dy2
+        LineStartY = Slope2 * grpMain.Plots.Item(3).GetXData.Min * -1.5 + Dy2
         EndPt1 = Slope2 * grpMain.Plots.Item(3).GetXData.Max * 1.5 + Dy2
 
-        grpMain.Plots.Item(5).PlotXY(grpMain.Plots.Item(3).GetXData.Min * -1.5, MeanIntersepct)
+        grpMain.Plots.Item(5).PlotXY(grpMain.Plots.Item(3).GetXData.Min * -1.5, LineStartY)
         grpMain.Plots.Item(5).PlotXYAppend(grpMain.Plots.Item(3).GetXData.Max * 1.5, EndPt1)
         System.Diagnostics.Debug.Print(MeanLine.Count)
     End Sub

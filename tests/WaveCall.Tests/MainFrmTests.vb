@@ -152,7 +152,7 @@ Public Class MainFrmTests
         Open(0)
         Dim csv = Path.Combine(folder, "out.csv")
 
-        Run("Save_FIle", csv, False)
+        Run("Save_File", csv, False)
 
         Dim lines = File.ReadAllLines(csv)
         Assert.Equal("Project,PROJECT-1,Company,COMPANY-2", lines(0))

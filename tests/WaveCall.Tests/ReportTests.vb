@@ -144,7 +144,7 @@ Partial Public Class MainFrmTests
                                     Next
                                 End Sub
         answer.Start()
-        frm.GRAPH_BMP_SAVE(Path.Combine(folder, "missing", "graph.png"), frm.grpZ, New System.Drawing.Point(3500, 1050))
+        frm.GRAPH_PNG_SAVE(Path.Combine(folder, "missing", "graph.png"), frm.grpZ, New System.Drawing.Point(3500, 1050))
         answer.Stop()
 
         Assert.Equal(size, frm.grpZ.Size)
