@@ -72,23 +72,23 @@ Partial Public Class Main_Frm
         ' for the vertical and longitudinal graphs. The three histogram plots must therefore hold
         ' the same number of samples in the same time order. Each axis Max/Min is that axis's
         ' value at the vector-sum max/min index, not the axis's own extreme.
-        Dim VMaxTime As Date = CDate(DataConverter.Convert(CType(grpHistoX.Plots(0), XYPlot).GetXData()(HistogramVectorMaxIndex), GetType(System.DateTime)))
-        Dim VMinTime As Date = CDate(DataConverter.Convert(CType(grpHistoX.Plots(0), XYPlot).GetXData()(HistogramVectorMinIndex), GetType(System.DateTime)))
+        Dim VMaxTime As Date = CDate(DataConverter.Convert(grpHistoX.Plots(0).GetXData()(HistogramVectorMaxIndex), GetType(System.DateTime)))
+        Dim VMinTime As Date = CDate(DataConverter.Convert(grpHistoX.Plots(0).GetXData()(HistogramVectorMinIndex), GetType(System.DateTime)))
 
-        parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Vert_Max", CStr(System.Math.Round(CType(grpHistoZ.Plots(0), XYPlot).GetYData()(HistogramVectorMaxIndex), RoundPoint))))
+        parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Vert_Max", CStr(System.Math.Round(grpHistoZ.Plots(0).GetYData()(HistogramVectorMaxIndex), RoundPoint))))
         parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Vert_MaxTime", Format$(VMaxTime, "yyyy-MM-dd HH:mm:ss")))
 
-        parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Vert_Min", CStr(System.Math.Round(CType(grpHistoZ.Plots(0), XYPlot).GetYData()(HistogramVectorMinIndex), RoundPoint))))
+        parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Vert_Min", CStr(System.Math.Round(grpHistoZ.Plots(0).GetYData()(HistogramVectorMinIndex), RoundPoint))))
         parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Vert_MinTime", Format$(VMinTime, "yyyy-MM-dd HH:mm:ss")))
 
-        parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Long_Max", CStr(System.Math.Round(CType(grpHistoY.Plots(0), XYPlot).GetYData()(HistogramVectorMaxIndex), RoundPoint))))
+        parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Long_Max", CStr(System.Math.Round(grpHistoY.Plots(0).GetYData()(HistogramVectorMaxIndex), RoundPoint))))
         parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Long_MaxTime", Format$(VMaxTime, "yyyy-MM-dd HH:mm:ss")))
-        parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Long_Min", CStr(System.Math.Round(CType(grpHistoY.Plots(0), XYPlot).GetYData()(HistogramVectorMinIndex), RoundPoint))))
+        parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Long_Min", CStr(System.Math.Round(grpHistoY.Plots(0).GetYData()(HistogramVectorMinIndex), RoundPoint))))
         parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Long_MinTime", Format$(VMinTime, "yyyy-MM-dd HH:mm:ss")))
 
-        parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Trans_Max", CStr(System.Math.Round(CType(grpHistoX.Plots(0), XYPlot).GetYData()(HistogramVectorMaxIndex), RoundPoint))))
+        parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Trans_Max", CStr(System.Math.Round(grpHistoX.Plots(0).GetYData()(HistogramVectorMaxIndex), RoundPoint))))
         parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Trans_MaxTime", Format$(VMaxTime, "yyyy-MM-dd HH:mm:ss")))
-        parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Trans_Min", CStr(System.Math.Round(CType(grpHistoX.Plots(0), XYPlot).GetYData()(HistogramVectorMinIndex), RoundPoint))))
+        parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Trans_Min", CStr(System.Math.Round(grpHistoX.Plots(0).GetYData()(HistogramVectorMinIndex), RoundPoint))))
         parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter("Trans_MinTime", Format$(VMinTime, "yyyy-MM-dd HH:mm:ss")))
 
         ' dvHistoMax holds the maximum in row 0, its time in row 1, the minimum in row 2 and its
